@@ -1,0 +1,57 @@
+Partial Class frmMain
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents PrintDialog As System.Windows.Forms.PrintDialog
+    Private WithEvents MenuStrip1 As System.Windows.Forms.MenuStrip
+    Private WithEvents FileToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents UnlockFullVersionToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents NewBudgetToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents OpenBudgetToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem7 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents SaveBudgetToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents SaveBudgetAsToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem4 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ExportBudgetTocsvToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ExportTransactionsTocsvToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ImportTransactionsToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem5 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents PrintSummarySheetToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents PrintBudgetToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem6 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ExitToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Financi As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem2 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents SavingsAccountsToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem3 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents TransactionLogToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents AddTransactionToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem1 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents BillTrackingToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents AssetManagementToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolsToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents FinancialReportsToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem8 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents NotesToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ShowAllNotesToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem9 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents NotepadToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents OptionsStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuCloseTransWindow As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents AdvancedIncomeTransactionsToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuEnableNotifications As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ShowSidebarToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents AutoPayBillsMarkedAsAutomaticWithdrawlToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ShowCommentsToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem10 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents mnuBillsSoonMenu As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuBillsSoon1Day As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuBillsSoon3Days As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuBillsSoon7Days As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuBillsSoon10Days As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuBillsSoon14Days As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuBillsSoon30Days As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents PasswordProtectedToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents PasswordProtectionToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ChangePasswordToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents HelpToolStripMenuItem1 As ToolStripMenuItem
+End Class

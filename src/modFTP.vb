@@ -1,0 +1,102 @@
+Imports System.IO
+Imports System.Net
+
+Module modFTP
+
+    ''' <summary>
+    ''' Shared by every call. Only the 550 case below sets it, and nothing here clears it, so it
+    ''' stays True once set.
+    ''' </summary>
+    Public booNoFile As Boolean = False
+
+    Public Sub DLFTP(ByVal booDelete As Boolean, ByVal localFile As String, ByVal remoteFile As String, ByVal username As String, ByVal password As String, ByVal URIPathOnly As String)
+        'PURPOSE:   Download or delete a single file on FTP
+
+        Dim RequestURI As String = URIPathOnly & remoteFile
+        ' Plain concatenation adds no separator, so URIPathOnly must end with "/" or remoteFile
+        ' must start with one.
+        Dim wrGETRequest As FtpWebRequest = FtpWebRequest.Create(RequestURI)
+        wrGETRequest.Credentials = New NetworkCredential(username, password)
+        ' Closes the control connection after this single request.
+        wrGETRequest.KeepAlive = False
+        ' Binary mode copies the bytes unchanged, with no line-ending conversion.
+        wrGETRequest.UseBinary = True
+
+        If booDelete = False Then
+            Try
+                wrGETRequest.Method = WebRequestMethods.Ftp.DownloadFile
+                Using wrGETResponse As FtpWebResponse = wrGETRequest.GetResponse
+                    Using responseStream As Stream = wrGETResponse.GetResponseStream
+                        ' Opened only after the server has responded, so a failed request leaves
+                        ' any existing local file untouched. FileMode.Create overwrites it
+                        ' otherwise.
+                        Using fs As New FileStream(localFile, FileMode.Create)
+                            Dim bytBuffer(2047) As Byte
+                            Dim intReadCount As Integer = 0
+                            ' Ends when Read returns 0, at end of stream. That final zero-length
+                            ' write adds nothing.
+                            Do
+                                intReadCount = responseStream.Read(bytBuffer, 0, bytBuffer.Length)
+                                fs.Write(bytBuffer, 0, intReadCount)
+                            Loop While Not intReadCount = 0
+                            responseStream.Close()
+                            fs.Flush()
+                            fs.Close()
+                        End Using
+                        responseStream.Close()
+                    End Using
+                    wrGETResponse.Close()
+                End Using
+            Catch ex As Exception
+                ' Only this exact message text counts as "file missing". Any other error, or the
+                ' same error with different wording, goes to the message box.
+                If ex.Message.ToString = "The remote server returned an error: (550) File unavailable (e.g., file not found, no access)." Then
+                    booNoFile = True
+                Else
+                    MsgBox(ex.Message, MsgBoxStyle.Critical)
+                End If
+            End Try
+        Else
+            ' This branch has no Try, so a failed delete raises to the caller.
+            wrGETRequest.Method = WebRequestMethods.Ftp.DeleteFile
+            Dim wrGETResponse As FtpWebResponse = wrGETRequest.GetResponse
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' Any error is swallowed by the empty Catch, so callers get no sign of failure.
+    ''' </summary>
+    Public Sub FtpFile(ByVal URL As String, ByVal user_name As String, ByVal password As String)
+        Dim response As WebResponse = Nothing
+
+        Try
+            Dim reqFTP As FileWebRequest
+            ' Create the request object from the URL provided
+            reqFTP = DirectCast(FileWebRequest.Create(URL), FileWebRequest)
+            ' Specify the command to be executed.
+            reqFTP.Method = WebRequestMethods.Ftp.DownloadFile
+            ' Provide the WebPermission Credintials
+            reqFTP.Credentials = New NetworkCredential(user_name, password)
+
+            ' Get the Server's Response Stream
+            response = reqFTP.GetResponse()
+            Dim answerstream As Stream = response.GetResponseStream()
+            Dim buffer As Byte() = New Byte(1024) {}
+            Dim bytesread As Long = 0
+            Dim response_string As String = ""
+            ' Loop through the response stream
+            Dim count As Integer = answerstream.Read(buffer, 0, buffer.Length)
+
+            While count > 0
+                bytesread += count
+                count = answerstream.Read(buffer, 0, 1024)
+                response_string &= count
+            End While
+            ' Reading is done. Close network stream 
+            answerstream.Close()
+
+        Catch
+
+        End Try
+    End Sub
+End Module
