@@ -1420,4 +1420,69 @@ Partial Class frmAssets
         Me.ResumeLayout(False)
 
     End Sub
+    Public Sub New()
+        InitializeComponent()
+    End Sub
+
+    Private components As System.ComponentModel.IContainer
+    Friend WithEvents mnuDelete As System.Windows.Forms.ContextMenuStrip
+    Friend WithEvents mnuDeleteInvestPoint As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents panForm As System.Windows.Forms.Panel
+    Friend WithEvents lblTotAssets As System.Windows.Forms.Label
+    Friend WithEvents lblAssetslabel As System.Windows.Forms.Label
+    Friend WithEvents lblNetWorth As System.Windows.Forms.Label
+    Friend WithEvents lblNetworthlabel As System.Windows.Forms.Label
+    Friend WithEvents lblFormHeader As System.Windows.Forms.Label
+    Friend WithEvents Label5 As System.Windows.Forms.Label
+    Friend WithEvents tabAssets As System.Windows.Forms.TabControl
+    Friend WithEvents AssetDetails As System.Windows.Forms.TabPage
+    Friend WithEvents cmdNewAsset As System.Windows.Forms.Button
+    Friend WithEvents TrNum As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents EventDate As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents Descript As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents Category As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents Label13 As System.Windows.Forms.Label
+    Friend WithEvents Label14 As System.Windows.Forms.Label
+    Friend WithEvents Label11 As System.Windows.Forms.Label
+    Friend WithEvents Label9 As System.Windows.Forms.Label
+    Friend WithEvents Label4 As System.Windows.Forms.Label
+    Friend WithEvents Label2 As System.Windows.Forms.Label
+    Friend WithEvents Label3 As System.Windows.Forms.Label
+    Friend WithEvents Label8 As System.Windows.Forms.Label
+    Friend WithEvents cmdSave As System.Windows.Forms.Button
+    Friend WithEvents cmdDeleteAsset As System.Windows.Forms.Button
+    Friend WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents Label12 As System.Windows.Forms.Label
+    Friend WithEvents Label6 As System.Windows.Forms.Label
+    Friend WithEvents lblTransactionsTiedToAssetLabel As System.Windows.Forms.Label
+    Friend WithEvents Graph As System.Windows.Forms.TabPage
+    Friend WithEvents DataGridViewTextBoxColumn5 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn7 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents cmdUpdateInvestment As System.Windows.Forms.Button
+    Friend WithEvents Label20 As System.Windows.Forms.Label
+    Friend WithEvents datDateOfInvestment As System.Windows.Forms.DateTimePicker
+    Friend WithEvents Label17 As System.Windows.Forms.Label
+    Friend WithEvents cmdAddNewInvestment As System.Windows.Forms.Button
+    Friend WithEvents Label7 As System.Windows.Forms.Label
+    Friend WithEvents Label10 As System.Windows.Forms.Label
+    Friend WithEvents Label15 As System.Windows.Forms.Label
+    Friend WithEvents txtInvestTotVal As System.Windows.Forms.TextBox
+    Friend WithEvents cmdSaveInvestment As System.Windows.Forms.Button
+    Friend WithEvents cmdDeleteInvestment As System.Windows.Forms.Button
+    Friend WithEvents Label16 As System.Windows.Forms.Label
+    Friend WithEvents Label18 As System.Windows.Forms.Label
+    Friend WithEvents Label19 As System.Windows.Forms.Label
+    Friend WithEvents Debts As System.Windows.Forms.TabPage
+    Friend WithEvents DataGridViewTextBoxColumn1 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn2 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents cmdUpdateLoan As System.Windows.Forms.Button
+    Friend WithEvents Label21 As System.Windows.Forms.Label
+    Friend WithEvents Label22 As System.Windows.Forms.Label
+    Friend WithEvents cmdAddNewLoan As System.Windows.Forms.Button
+    Friend WithEvents Label23 As System.Windows.Forms.Label
+    Friend WithEvents Label24 As System.Windows.Forms.Label
+    Friend WithEvents Label25 As System.Windows.Forms.Label
+    Friend WithEvents cmdSaveLoan As System.Windows.Forms.Button
+    Friend WithEvents cmdDeleteLoan As System.Windows.Forms.Button
+    Friend WithEvents Label26 As System.Windows.Forms.Label
 End Class

@@ -25,11 +25,11 @@ Partial Public Class frmMain
         Dim strTokens() As String
         Dim strValues() As String
         Dim intTransCntr As Int32 = 0
-        DLFTP(False, "C:\MobileTransactions.txt", LCase("MobileTransactions " + My.Settings.strUserPin + " .txt"), "ftpuser", "<FTP_PASSWORD>", "ftp://ftpuser@ftp.sample-host.example/public_html/mobile_transactions/")
+        DLFTP(False, CommonDirectory & "\MobileTransactions.txt", LCase("MobileTransactions " + My.Settings.strUserPin + " .txt"), "ftpuser", "<FTP_PASSWORD>", "ftp://ftpuser@ftp.sample-host.example/public_html/mobile_transactions/")
         If booNoFile = False Then
-            If System.IO.File.Exists("C:\MobileTransactions.txt") Then
+            If System.IO.File.Exists(CommonDirectory & "\MobileTransactions.txt") Then
                 'Read in the file containing the mobile transactions
-                Dim readerFile As New IO.StreamReader("C:\MobileTransactions.txt")
+                Dim readerFile As New IO.StreamReader(CommonDirectory & "\MobileTransactions.txt")
                 strMobileTrans = readerFile.ReadToEnd
                 readerFile.Close()
 
@@ -82,10 +82,10 @@ Partial Public Class frmMain
                 Next
 
                 'Remove the file with the mobile transactions
-                If System.IO.File.Exists("C:\MobileTransactions.txt") Then Kill("C:\MobileTransactions.txt")
+                If System.IO.File.Exists(CommonDirectory & "\MobileTransactions.txt") Then Kill(CommonDirectory & "\MobileTransactions.txt")
 
                 'Although we successfully logged the mobile transactions, we didn't really delete them from the server.  So delete them since they are now in the transaction file.
-                DLFTP(True, "C:\MobileTransactions.txt", LCase("MobileTransactions " + My.Settings.strUserPin + " .txt"), "ftpuser", "<FTP_PASSWORD>", "ftp://ftpuser@ftp.sample-host.example/public_html/mobile_transactions/")
+                DLFTP(True, CommonDirectory & "\MobileTransactions.txt", LCase("MobileTransactions " + My.Settings.strUserPin + " .txt"), "ftpuser", "<FTP_PASSWORD>", "ftp://ftpuser@ftp.sample-host.example/public_html/mobile_transactions/")
             End If
         End If
 

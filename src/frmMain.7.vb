@@ -103,9 +103,9 @@ Partial Public Class frmMain
         Dim strLine As String = ""
         strVersionCur = strVersionCur.Replace(".", "")
 
-        DLFTP(False, "C:\VersionNumber.txt", "VersionNumber.txt", "ftpuser", "<ftp-password>", "ftp://ftpuser@ftp.downloads.example/public_html/")
+        DLFTP(False, CommonDirectory & "\VersionNumber.txt", "VersionNumber.txt", "ftpuser", "<ftp-password>", "ftp://ftpuser@ftp.downloads.example/public_html/")
         FileClose(1)
-        FileOpen(1, "C:\VersionNumber.txt", OpenMode.Input, OpenAccess.Default, OpenShare.Default)
+        FileOpen(1, CommonDirectory & "\VersionNumber.txt", OpenMode.Input, OpenAccess.Default, OpenShare.Default)
         Input(1, strLine)
         FileClose(1)
 
@@ -113,11 +113,11 @@ Partial Public Class frmMain
             If MessageBox.Show("You have an old version of MoneyPlan, would you like to download the update?", "MoneyPlan", MessageBoxButtons.YesNo, MessageBoxIcon.Question) = DialogResult.Yes Then
 
                 FileClose(1)
-                FileOpen(1, "C:\MoneyPlanPath.txt", OpenMode.Output, OpenAccess.Default, OpenShare.Default)
+                FileOpen(1, CommonDirectory & "\MoneyPlanPath.txt", OpenMode.Output, OpenAccess.Default, OpenShare.Default)
                 Write(1, strMoneyPlanPath)
                 FileClose(1)
 
-                DLFTP(False, "C:\MoneyPlanNewVersion.exe", "MoneyPlanLatestVersion.exe", "ftpuser", "<ftp-password>", "ftp://ftpuser@ftp.downloads.example/public_html/")
+                DLFTP(False, CommonDirectory & "\MoneyPlanNewVersion.exe", "MoneyPlanLatestVersion.exe", "ftpuser", "<ftp-password>", "ftp://ftpuser@ftp.downloads.example/public_html/")
                 If File.Exists(strMoneyPlanPath & "\MoneyPlanUpdator.exe") = True Then
                     Kill(strMoneyPlanPath & "\MoneyPlanUpdator.exe")
                 End If
@@ -131,7 +131,7 @@ Partial Public Class frmMain
                 End If
             End If
         Else
-            Kill("C:\VersionNumber.txt")
+            Kill(CommonDirectory & "\VersionNumber.txt")
             toolStatusMsg.Visible = False
             timStatusBlinker.Enabled = False
             MessageBox.Show("Finished checking for updates... You have the latest version.", "MoneyPlan", MessageBoxButtons.OK, MessageBoxIcon.Information)
@@ -167,12 +167,12 @@ Partial Public Class frmMain
             strTxt = "User_" & Today.Year & Today.Month & Today.Day & "_" & TimeOfDay.Hour & TimeOfDay.Minute & ".txt"
 
             FileClose(1)
-            FileOpen(1, "C:/" & strTxt, OpenMode.Output, OpenAccess.Default, OpenShare.Default)
+            FileOpen(1, CommonDirectory & "\" & strTxt, OpenMode.Output, OpenAccess.Default, OpenShare.Default)
             Write(1, Environment.MachineName)
             FileClose(1)
 
-            My.Computer.Network.UploadFile("C:/" & strTxt, "ftp://ftpuser@ftp.downloads.example/public_html/softwareaccess/registrations/" & strTxt, "ftpuser", "<ftp-password>", False, 100000)
-            Kill("C:/" & strTxt)
+            My.Computer.Network.UploadFile(CommonDirectory & "\" & strTxt, "ftp://ftpuser@ftp.downloads.example/public_html/softwareaccess/registrations/" & strTxt, "ftpuser", "<ftp-password>", False, 100000)
+            Kill(CommonDirectory & "\" & strTxt)
         Catch
         End Try
     End Sub

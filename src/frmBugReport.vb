@@ -1,0 +1,3 @@
+Public Class frmBugReport
+
+End Class

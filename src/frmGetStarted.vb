@@ -1,0 +1,3 @@
+Public Class frmGetStarted
+
+End Class

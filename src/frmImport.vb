@@ -1,0 +1,3 @@
+Public Class frmImport
+
+End Class

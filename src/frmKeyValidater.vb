@@ -1,0 +1,3 @@
+Public Class frmKeyValidater
+
+End Class
