@@ -14,6 +14,18 @@ Public Module TestSupport
     Private ReadOnly queAnswers As New Queue(Of String)
     Private WithEvents timAnswer As System.Windows.Forms.Timer
 
+    ''' <summary>The program's own default instances of its forms, and its settings.</summary>
+    Friend ReadOnly Property Forms As MoneyPlanPro.My.MyProject.MyForms
+        Get
+            Return MoneyPlanPro.My.MyProject.Forms
+        End Get
+    End Property
+    Friend ReadOnly Property Settings As MoneyPlanPro.My.MySettings
+        Get
+            Return MoneyPlanPro.My.MySettings.Default
+        End Get
+    End Property
+
     ''' <summary>The text of every dialog answered since the test began.</summary>
     Public lstDialogs As New List(Of String)
 
@@ -52,8 +64,8 @@ Public Module TestSupport
             frmOpen.Dispose()
         Next
         FileClose()
-        My.Settings.Reset()
-        My.Settings.booFirstTimeOpen = False
+        Settings.Reset()
+        Settings.booFirstTimeOpen = False
         queAnswers.Clear()
         lstDialogs.Clear()
         CommonDirectory = Path.Combine(Path.GetTempPath(), "MoneyPlanTest_" & Guid.NewGuid().ToString("N"))
@@ -67,7 +79,7 @@ Public Module TestSupport
 
     ''' <summary>Starts the main window as the program's start does (its Load runs).</summary>
     Public Sub StartMain()
-        My.Forms.frmMain.Show()
+        Forms.frmMain.Show()
         Pump()
     End Sub
 
@@ -99,7 +111,7 @@ Public Module TestSupport
 
     Private Sub timAnswer_Tick(ByVal sender As Object, ByVal e As EventArgs) Handles timAnswer.Tick
         For Each frmDialog As Form In Application.OpenForms.Cast(Of Form).ToList()
-            If frmDialog.GetType.Assembly Is GetType(frmMain).Assembly OrElse Not frmDialog.Modal Then Continue For
+            If frmDialog.GetType.Assembly Is GetType(MoneyPlanPro.frmMain).Assembly OrElse Not frmDialog.Modal Then Continue For
             Dim fldText = frmDialog.GetType.GetField("msgbox_text", BindingFlags.Instance Or BindingFlags.NonPublic)
             Dim strText = If(fldText IsNot Nothing, CStr(fldText.GetValue(frmDialog)),
                              String.Join(" ", frmDialog.Controls.OfType(Of Label).Select(Function(l) l.Text)))
