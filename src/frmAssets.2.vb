@@ -15,7 +15,7 @@ Partial Public Class frmAssets
     Friend WithEvents datLoanAquired As System.Windows.Forms.DateTimePicker
     Friend WithEvents txtLoanName As System.Windows.Forms.TextBox
 
-    Private Sub lstAssets_SelectionIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub lstAssets_SelectionIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles lstAssets.SelectedIndexChanged
 
         Dim datCalcDate As Date
         Dim intMonth As Integer
@@ -111,10 +111,10 @@ Partial Public Class frmAssets
             intDateDiff = DateDiff(DateInterval.Month, datAquired.Value, Today)
 
             For intCounter = 0 To (fxgEventRecord.Rows.Count - 1)
-                sinTotalCost = sinTotalCost + Val(fxgEventRecord.Item(3, intCounter).Value)
+                sinTotalCost = sinTotalCost + CSng(fxgEventRecord.Item(3, intCounter).Value)
                 datConvertDate = fxgEventRecord.Item(1, intCounter).Value
                 If datConvertDate > Today.AddYears(-1) Then
-                    sinTotalCostLastYr = sinTotalCostLastYr + Val(fxgEventRecord.Item(3, intCounter).Value)
+                    sinTotalCostLastYr = sinTotalCostLastYr + CSng(fxgEventRecord.Item(3, intCounter).Value)
                 End If
             Next
 
@@ -161,11 +161,11 @@ Partial Public Class frmAssets
                     ' This is the total for the chart month only. Both month and year must match,
                     ' so the same month from another year is excluded.
                     If Month(datConvertDate) = Month(Today.AddMonths(-11 + intCounter)) And Year(datConvertDate) = Year(Today.AddMonths(-11 + intCounter)) Then
-                        sinAvgForecast(intCounter) = sinAvgForecast(intCounter) + Val(fxgEventRecord.Item(3, intCounter2).Value)
+                        sinAvgForecast(intCounter) = sinAvgForecast(intCounter) + CSng(fxgEventRecord.Item(3, intCounter2).Value)
                     End If
                     'For Average Since Aquisition Values
                     If datConvertDate.Date < CDate("01-" & strMonths(intCounter)).Date.AddMonths(1) Then
-                        sinAvgByDateActual(intCounter) = sinAvgByDateActual(intCounter) + Val(fxgEventRecord.Item(3, intCounter2).Value)
+                        sinAvgByDateActual(intCounter) = sinAvgByDateActual(intCounter) + CSng(fxgEventRecord.Item(3, intCounter2).Value)
                     End If
                 Next
                 ' This is the running average monthly cost since acquisition as it stood at the
@@ -312,7 +312,7 @@ Partial Public Class frmAssets
     End Sub
 
 
-    Private Sub cmdDeleteAsset_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub cmdDeleteAsset_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdDeleteAsset.Click
 
         Dim intMsgBoxResult As Integer
 
@@ -384,7 +384,9 @@ Partial Public Class frmAssets
 
                 ' The list entry is removed only after the asset and transaction files have been
                 ' rewritten.
-                lstAssets.Items.RemoveAt(lstAssets.SelectedIndex)
+                For intCounter As Integer = lstAssets.Items.Count - 1 To 0 Step -1
+                    If lstAssets.Items(intCounter).ToString.StartsWith(lblIDNum.Text & " - ") Then lstAssets.Items.RemoveAt(intCounter)
+                Next
                 TotalAssetsDebt()
             End If
         End If

@@ -44,6 +44,7 @@ Partial Public Class frmAssets
 
                 FileClose(2)
                 FileOpen(2, CommonDirectory & "\Investments - " & intIDNum & "i.txt", OpenMode.Input, OpenAccess.Default)
+                sinTotalVal = 0
                 ' Stops at the first record dated in the current month and year. If there is none,
                 ' the loop runs to the end of the file and the last record read is the one added,
                 ' so file order matters.
@@ -70,6 +71,7 @@ Partial Public Class frmAssets
 
                 FileClose(2)
                 FileOpen(2, CommonDirectory & "\Loans - " & intIDNum & "L.txt", OpenMode.Input, OpenAccess.Default)
+                sinTotalVal = 0
                 ' As with investments, the current month's loan value is used, or else the last
                 ' record in the file.
                 While Not EOF(2)
@@ -105,7 +107,7 @@ Partial Public Class frmAssets
 
     End Sub
 
-    Private Sub cmdAddNewInvestment_Click(sender As Object, e As EventArgs)
+    Private Sub cmdAddNewInvestment_Click(sender As Object, e As EventArgs) Handles cmdAddNewInvestment.Click
         txtInvestName.Clear()
         txtInvestNotes.Clear()
         txtInvestTotVal.Clear()
@@ -129,14 +131,14 @@ Partial Public Class frmAssets
         txtInvestName.Focus()
     End Sub
 
-    Private Sub cmdSaveInvestment_Click(sender As Object, e As EventArgs)
+    Private Sub cmdSaveInvestment_Click(sender As Object, e As EventArgs) Handles cmdSaveInvestment.Click
 
         Dim bolExists As Boolean = False
         If lstAssets.Items.Count = 0 Then lblIDNum.Text = "101"
         Dim intListIndex As Integer
 
         For intListIndex = 0 To lstAssets.Items.Count - 1
-            If lstAssets.Text = lblInvestID.Text & " - " & txtInvestName.Text Then
+            If lstAssets.Items(intListIndex).ToString.StartsWith(lblInvestID.Text & " - ") Then
                 bolExists = True
                 Exit For
             End If
@@ -181,11 +183,12 @@ Partial Public Class frmAssets
             FileClose(1)
             ' List entries take the form "ID" & "i - " & name. The ID code reads the first three
             ' characters back out of this text.
-            lstAssets.Items.Add(intIDNum & "i - " & txtInvestName.Text)
+            lstAssets.SelectedIndex = lstAssets.Items.Add(intIDNum & "i - " & txtInvestName.Text)
         End If
+        TotalAssetsDebt()
     End Sub
 
-    Private Sub cmdUpdateInvestment_Click(sender As Object, e As EventArgs)
+    Private Sub cmdUpdateInvestment_Click(sender As Object, e As EventArgs) Handles cmdUpdateInvestment.Click
         Dim intRowIndex As Integer
         Dim bolFound As Boolean = False
         Dim strID As String = ""
@@ -258,6 +261,7 @@ Partial Public Class frmAssets
         For intRowIndex = 0 To fxgInvestment.RowCount - 1
             chtInvestmentChart.Series("Investment Value").Points.AddXY(fxgInvestment.Item(0, intRowIndex).Value, fxgInvestment.Item(1, intRowIndex).Value)
         Next
+        TotalAssetsDebt()
     End Sub
     Private Sub SortFlexGrid(ByRef DGV As DataGridView, ByRef SortColumnIndex As Integer)
         Dim ctr As Integer
@@ -277,7 +281,7 @@ Partial Public Class frmAssets
 
     End Sub
 
-    Private Sub mnuDeleteInvestPoint_Click(sender As Object, e As EventArgs)
+    Private Sub mnuDeleteInvestPoint_Click(sender As Object, e As EventArgs) Handles mnuDeleteInvestPoint.Click
         Dim intRowIndex As Integer
         If File.Exists(CommonDirectory & "\Investments - " & lblInvestID.Text & ".txt") Then
 
@@ -309,17 +313,17 @@ Partial Public Class frmAssets
             For intRowIndex = 0 To fxgInvestment.RowCount - 1
                 chtInvestmentChart.Series("Investment Value").Points.AddXY(fxgInvestment.Item(0, intRowIndex).Value, fxgInvestment.Item(1, intRowIndex).Value)
             Next
-
+            TotalAssetsDebt()
         End If
     End Sub
 
-    Private Sub fxgInvestment_CellMouseMove(sender As Object, e As DataGridViewCellMouseEventArgs)
+    Private Sub fxgInvestment_CellMouseMove(sender As Object, e As DataGridViewCellMouseEventArgs) Handles fxgInvestment.CellMouseMove
         ' Remembers the row under the pointer, which the delete menu uses to choose the month to
         ' remove.
         intSelRow = e.RowIndex
     End Sub
 
-    Private Sub lblInvestID_TextChanged(sender As Object, e As EventArgs)
+    Private Sub lblInvestID_TextChanged(sender As Object, e As EventArgs) Handles lblInvestID.TextChanged
         ' The update, delete and save buttons work only while an investment ID is shown.
         If lblInvestID.Text.Length > 0 Then
             cmdUpdateInvestment.Enabled = True
@@ -332,7 +336,7 @@ Partial Public Class frmAssets
         End If
     End Sub
 
-    Private Sub lblIDNum_TextChanged(sender As Object, e As EventArgs)
+    Private Sub lblIDNum_TextChanged(sender As Object, e As EventArgs) Handles lblIDNum.TextChanged
         If lblIDNum.Text.Length > 0 Then
             cmdDeleteAsset.Enabled = True
             cmdSave.Enabled = True
@@ -342,7 +346,7 @@ Partial Public Class frmAssets
         End If
     End Sub
 
-    Private Sub cmdDeleteInvestment_Click(sender As Object, e As EventArgs)
+    Private Sub cmdDeleteInvestment_Click(sender As Object, e As EventArgs) Handles cmdDeleteInvestment.Click
         Dim intResponse As Integer
 
         If lblInvestID.Text.Length > 0 Then
@@ -377,7 +381,10 @@ Partial Public Class frmAssets
                         Kill(CommonDirectory & "\Investments - " & lblInvestID.Text & ".txt")
                     End If
 
-                    lstAssets.Items.RemoveAt(lstAssets.SelectedIndex)
+                    For intListIndex As Integer = lstAssets.Items.Count - 1 To 0 Step -1
+                        If lstAssets.Items(intListIndex).ToString.StartsWith(lblInvestID.Text & " - ") Then lstAssets.Items.RemoveAt(intListIndex)
+                    Next
+                    TotalAssetsDebt()
                 End If
             End If
         End If

@@ -13,7 +13,7 @@ Partial Public Class frmAssets
     Friend WithEvents txtLoanOwing As System.Windows.Forms.TextBox
 
 #Region "Loan Data"
-    Private Sub cmdAddNewLoan_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub cmdAddNewLoan_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdAddNewLoan.Click
         txtLoanName.Clear()
         txtLoanNotes.Clear()
         txtLoanOwing.Clear()
@@ -37,15 +37,14 @@ Partial Public Class frmAssets
         txtLoanName.Focus()
     End Sub
 
-    Private Sub cmdSaveLoan_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub cmdSaveLoan_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdSaveLoan.Click
         Dim blnFound As Boolean = False
         If lstAssets.Items.Count = 0 Then 'no Loans so define IDs
             lblIDNum.Text = "101"
         End If
         For inti As Integer = 0 To lstAssets.Items.Count - 1
-            ' A match needs the selected list text to equal the ID and the current name, as in
-            ' "104L - Car".
-            If lstAssets.Text = (lblLoanID.Text & " - " & txtLoanName.Text) Then 'if a match is found then replace all data
+            ' A match needs a list entry to start with the ID, as in "104L - Car".
+            If lstAssets.Items(inti).ToString.StartsWith(lblLoanID.Text & " - ") Then 'if a match is found then replace all data
                 blnFound = True
                 Exit For
             End If
@@ -90,10 +89,10 @@ Partial Public Class frmAssets
             FileSystem.FileClose(1)
             ' The entry format must stay "ID L - name", because the ID parsing and the match above
             ' depend on it.
-            lstAssets.Items.Add(CStr(intIDNum) & "L" & " - " & txtLoanName.Text) 'add the new entry
+            lstAssets.SelectedIndex = lstAssets.Items.Add(CStr(intIDNum) & "L" & " - " & txtLoanName.Text) 'add the new entry
         End If
     End Sub
-    Private Sub cmdDeleteLoan_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub cmdDeleteLoan_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdDeleteLoan.Click
         If lblLoanID.Text.Length > 0 Then  'Only allow deleting of asset if there is information in the lblIDBox
             Dim intAns As Integer
             intAns = (MsgBox("Are you sure you want to delete this Loan?  This cannot be undone.", vbOKCancel + vbQuestion, "Delete Loan"))
@@ -120,15 +119,17 @@ Partial Public Class frmAssets
                     My.Computer.FileSystem.RenameFile(CommonDirectory & "\Loans - Buf.txt", "Loans.txt")   'rename it
                     ' Each loan's monthly amounts live in a separate file named from its label,
                     ' for example "Loans - 104L.txt".
-                    Kill(CommonDirectory & "\Loans - " & lblLoanID.Text & ".txt")
-                    ' This assumes the selected list entry is the loan shown on screen.
-                    lstAssets.Items.RemoveAt(lstAssets.SelectedIndex) 'delete the asset from the list
+                    If File.Exists(CommonDirectory & "\Loans - " & lblLoanID.Text & ".txt") Then Kill(CommonDirectory & "\Loans - " & lblLoanID.Text & ".txt")
+                    For inti As Integer = lstAssets.Items.Count - 1 To 0 Step -1 'delete the loan from the list
+                        If lstAssets.Items(inti).ToString.StartsWith(lblLoanID.Text & " - ") Then lstAssets.Items.RemoveAt(inti)
+                    Next inti
+                    TotalAssetsDebt()
                 End If
             End If
         End If
     End Sub
 
-    Private Sub cmdUpdateLoan_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub cmdUpdateLoan_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdUpdateLoan.Click
         Dim blnProperDate As Boolean = False
         Dim sngTotal As String = ""
         Dim strDateFirst As String = ""
@@ -226,7 +227,7 @@ Partial Public Class frmAssets
         End If
     End Sub
 
-    Private Sub fxgLoan_CellMouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellMouseEventArgs)
+    Private Sub fxgLoan_CellMouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellMouseEventArgs) Handles fxgLoan.CellMouseMove
         ' Remembers the row under the pointer for the delete menu. A DataGridView reports -1 here
         ' for the header row.
         intSelRow = e.RowIndex

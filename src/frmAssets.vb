@@ -28,7 +28,8 @@ Partial Public Class frmAssets
     Friend WithEvents mnuDeleteLoanPoint As System.Windows.Forms.ContextMenuStrip
     Friend WithEvents mnuDeleteLoanPt As System.Windows.Forms.ToolStripMenuItem
 
-    Private Sub frmAssets_Load(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub frmAssets_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        If Me.MdiParent Is frmMain Then Exit Sub 'Mono loads the form again once it has its MDI parent
         Me.MdiParent = frmMain
         '*****************************************************************
         '   Assets Tab
@@ -84,7 +85,6 @@ Partial Public Class frmAssets
             FileClose(1) 'Close the file when we are through with it
         End If
         'This end if ends the check for the investment file
-        If lstAssets.Items.Count > 0 Then lstAssets.SelectedIndex = 0
         '*****************************************************************
         '   Loans
         '*****************************************************************
@@ -113,7 +113,7 @@ Partial Public Class frmAssets
         Call TotalAssetsDebt()
         Call ReadNotes(Me)
     End Sub
-    Private Sub cmdNewAsset_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub cmdNewAsset_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdNewAsset.Click
         txtAssoDebt.Clear()
         txtEstValue.Clear()
         txtNotes.Clear()
@@ -145,15 +145,13 @@ Partial Public Class frmAssets
         lblIDNum.Text = intIDNum & "A"
         txtName.Focus()
     End Sub
-    Private Sub cmdSave_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub cmdSave_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdSave.Click
         Dim bolNewOrOld As Boolean = False
-        ' With an empty list this sets the ID to "101", with no "A" suffix.
-        If lstAssets.Items.Count = 0 Then lblIDNum.Text = "101"
+        If lstAssets.Items.Count = 0 Then lblIDNum.Text = "101A"
         For intCounter3 As Integer = 0 To lstAssets.Items.Count - 1
-            ' A record counts as existing only if both the ID label (with its "A") and the name
-            ' match a list entry exactly. If the name has been edited, nothing matches and the
-            ' save goes down the new-record branch.
-            If lstAssets.Items(intCounter3).ToString = lblIDNum.Text & " - " & txtName.Text Then
+            ' A record counts as existing if a list entry starts with the ID label (with its "A"),
+            ' so an edited name updates the record.
+            If lstAssets.Items(intCounter3).ToString.StartsWith(lblIDNum.Text & " - ") Then
                 bolNewOrOld = True
                 Exit For
             End If
@@ -213,7 +211,7 @@ Partial Public Class frmAssets
             FileClose(1)
             ' The item is rebuilt as "ID" + "A" + " - " + name, so later saves can match it
             ' against the label.
-            lstAssets.Items.Add(intIDNum & "A" & " - " & txtName.Text)
+            lstAssets.SelectedIndex = lstAssets.Items.Add(intIDNum & "A" & " - " & txtName.Text)
         End If
         ' Totals are refreshed after both new and updated saves.
         Call TotalAssetsDebt()
