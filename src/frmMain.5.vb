@@ -112,7 +112,7 @@ Partial Public Class frmMain
                 PrintDocument.PrinterSettings.Copies = PrintDialog.PrinterSettings.Copies
                 ' Only the printer name and copy count are taken from the dialog, and landscape is
                 ' always forced.
-                PrintDocument.PrinterSettings.DefaultPageSettings.Landscape = True
+                PrintDocument.DefaultPageSettings.Landscape = True
                 PrintDocument.DocumentName = "Budget Summary Sheet - " & Today
                 ' This must be set before Print, because PrintPage reads it to choose what to
                 ' draw.

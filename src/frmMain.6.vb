@@ -309,7 +309,7 @@ Partial Public Class frmMain
                 If (returnValue = System.Windows.Forms.DialogResult.OK) Then
                     PrintDocument.PrinterSettings.PrinterName = PrintDialog.PrinterSettings.PrinterName
                     PrintDocument.PrinterSettings.Copies = PrintDialog.PrinterSettings.Copies
-                    PrintDocument.PrinterSettings.DefaultPageSettings.Landscape = True
+                    PrintDocument.DefaultPageSettings.Landscape = True
                     PrintDocument.DocumentName = "Budget Summary Sheet - " & Date.Today
                     intPrintWhat = 3
                     PrintDocument.Print()
