@@ -97,6 +97,7 @@ Partial Public Class frmMain
             If sinTransGroup > 0 Then
                 lstNotifications.Items.Add("You have gone over your monthly budget in " & sinTransGroup & " categories.")
             End If
+        End If
 
             'if you have bills, check if any are due today or in the next couple days, based on user input
             ReDim intBillsDueArray(0)
@@ -187,7 +188,6 @@ Partial Public Class frmMain
 
             toolStatNotifications.Text = "You have " & lstNotifications.Items.Count & _
                 " notifications.  Click here to see/hide."
-        End If
 
     End Sub
     Private Sub mnuEnableNotifications_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuEnableNotifications.Click

@@ -10,6 +10,7 @@ Public Class frmPassword
     End Sub
 
     Private Sub cmdCancel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdCancel.Click
+        frmMain.Enabled = True
         frmMain.Close()
         Me.Close()
     End Sub
