@@ -36,8 +36,9 @@ Public Class PrintTests
              End Sub)
     End Sub
 
-    ' Two incomes, three groups and a savings line, with this month's spending
+    ' Two incomes, three groups and a savings line, with this month's spending; the PDF queue started first
     Private Sub MakeBudget()
+        Run("bash", """" & Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "../../../../stubs/cups.sh") & """")
         Dim strDay = Format(New Date(Today.Year, Today.Month, 1), "dd-MMM-yy")
         File.WriteAllText(Path.Combine(CommonDirectory, "BudgetFileRegistry.txt"), """Home""" & vbCrLf)
         File.WriteAllText(Path.Combine(CommonDirectory, "Home_Inc.txt"), """Salary"",3000" & vbCrLf & """Side Job"",500" & vbCrLf)
@@ -54,7 +55,6 @@ Public Class PrintTests
     ' Runs the print job and returns the text of the PDF that the queue made of it
     Private Function PrintedText(ByVal actPrint As Action) As String
         Dim strPdfs = Path.Combine(Environment.GetEnvironmentVariable("HOME"), "PDF")
-        Run("bash", """" & Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "../../../../stubs/cups.sh") & """")
         Directory.CreateDirectory(strPdfs)
         Dim lstBefore = Directory.GetFiles(strPdfs, "*.pdf").ToList()
         actPrint()
