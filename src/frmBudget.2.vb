@@ -56,7 +56,8 @@ end1:
         ElseIf e.ColumnIndex = 4 Then
             'If savings is selected, check if the savings fund exists [if not, prompt asks if user wants to create one]
             If fxgExpBudget(4, e.RowIndex).Value = "SAVINGS" Then
-                ' When SavingsAccounts.txt does not exist, no lookup or creation prompt happens.
+                ' Append makes an empty SavingsAccounts.txt when there is none, so the first fund is offered too.
+                FileClose(1) : FileOpen(1, CommonDirectory & "\SavingsAccounts.txt", OpenMode.Append) : FileClose(1)
                 If IO.File.Exists(CommonDirectory & "\SavingsAccounts.txt") Then
                     Dim strSavingsName As String = ""
                     Dim strDate As String = ""
@@ -274,6 +275,7 @@ end1:
             .Height = 21
             .MinimumHeight = 21
         End With
+        ResizeFxgIncome()
 
         'Determine width of flexgrid (sum of the column widths)
         lblExpBudgetTitle.Width = 26
@@ -309,6 +311,7 @@ end1:
                 While Not EOF(1)
                     Input(1, strTemp)
                     My.Settings.BudgetInUse = strTemp
+                    strRealBudgetInUse = strTemp
                     booExists = True
                 End While
                 FileClose(1)
@@ -370,6 +373,8 @@ end1:
 
 
         If Not booNewBudget Then
+            ' Under Mono, Show runs Load a second time after Load sets MdiParent, so the rows are read afresh.
+            fxgExpBudget.Rows.Clear() : fxgIncome.Rows.Clear()
             If IO.File.Exists(CommonDirectory & "\" & strRealBudgetInUse & "_Bud.txt") Then
                 FileClose(1)
                 FileOpen(1, CommonDirectory & "\" & strRealBudgetInUse & "_Bud.txt", OpenMode.Input)

@@ -9,6 +9,7 @@ Partial Public Class frmBudget
 
         'now check if new possible savings account and ask to add
         If fxgExpBudget(4, intSelectedRow).Value = "SAVINGS" Then
+            FileClose(1) : FileOpen(1, CommonDirectory & "\SavingsAccounts.txt", OpenMode.Append) : FileClose(1)
             If IO.File.Exists(CommonDirectory & "\SavingsAccounts.txt") Then
                 Dim name, p1, datestart As String, rts As Single
                 Dim sinStartBal As Single, intI As Integer
@@ -383,7 +384,7 @@ Partial Public Class frmBudget
         panIncomeSection.BringToFront()
     End Sub
 
-    Private Sub fxgIncome_RowsAdded(sender As Object, e As System.Windows.Forms.DataGridViewRowsAddedEventArgs) Handles fxgIncome.RowsAdded
+    Private Sub fxgIncome_RowsAdded(sender As Object, e As System.EventArgs) Handles fxgIncome.RowsAdded, fxgIncome.UserAddedRow
         ResizeFxgIncome()
     End Sub
 

@@ -101,9 +101,11 @@ Partial Public Class frmBudget
         Dim clientPoint As Point = FocusedDataGridView.PointToClient(New Point(e.X, e.Y))
         dragIndex = FocusedDataGridView.HitTest(clientPoint.X, clientPoint.Y).RowIndex
 
+        Dim _row As DataGridViewRow = CType(e.Data.GetData(GetType(DataGridViewRow)), DataGridViewRow)
         'If the effect is move, remove the row from the current location and insert it at the specified index.
-        If e.Effect = DragDropEffects.Move Then
-            Dim _row As DataGridViewRow = CType(e.Data.GetData(GetType(DataGridViewRow)), DataGridViewRow)
+        'A row dropped on the other grid is left where it was.
+        If e.Effect = DragDropEffects.Move AndAlso _row.DataGridView Is FocusedDataGridView Then
+            booBudgetChangesMade = True ' File needs to be saved on close
             ' The row is taken out before it is inserted, because a row that still belongs to the
             ' grid can't be added again. fromIndex must still hold the row the drag started from.
             FocusedDataGridView.Rows.RemoveAt(fromIndex)
@@ -120,6 +122,18 @@ Partial Public Class frmBudget
 
     Private Sub DGV_DragOver(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles fxgIncome.DragOver, fxgExpBudget.DragOver
         e.Effect = DragDropEffects.Move
+    End Sub
+
+    Private Sub DGV_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles fxgIncome.MouseDown, fxgExpBudget.MouseDown
+        Dim FocusedDataGridView As DataGridView = CType(sender, DataGridView)
+
+        'Remember the row pressed and a drag-size rectangle around the point (empty when no row is hit)
+        fromIndex = FocusedDataGridView.HitTest(e.X, e.Y).RowIndex
+        If fromIndex <> -1 Then
+            dragRect = New Rectangle(New Point(e.X - SystemInformation.DragSize.Width \ 2, e.Y - SystemInformation.DragSize.Height \ 2), SystemInformation.DragSize)
+        Else
+            dragRect = Rectangle.Empty
+        End If
     End Sub
 
     Private Sub DGV_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles fxgIncome.MouseMove, fxgExpBudget.MouseMove

@@ -127,6 +127,10 @@ Public Class frmBudgetAssistant
         ElseIf intStepNum = 4 Then
             Close()
         End If
+        'The budget window must offer to save what the wizard put in, and show it in the summary and pie
+        booBudgetChangesMade = True
+        frmBudget.CalcSummary()
+        frmBudget.UpdateChart()
     End Sub
 
     Private Sub cmdCancel_Click(sender As System.Object, e As System.EventArgs) Handles cmdCancel.Click

@@ -38,6 +38,8 @@ Public Class frmComment
 
     Private Sub frmComment_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
         Me.Owner = frmMain
+        ' Under Mono the Done label is stacked under the shape container, where it can't be seen or clicked.
+        lblClose.BringToFront()
     End Sub
 
     Private Sub lblClose_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles lblClose.Click

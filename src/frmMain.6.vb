@@ -403,6 +403,7 @@ Partial Public Class frmMain
         intResult = MsgBox("Are you sure you want to delete this budget? (" & ToolStripCmbBudgets.Text & ")  This cannot be undone.", MsgBoxStyle.Question + MsgBoxStyle.OkCancel, "Delete Budget")
         If intResult = 1 Then
             'delete the budget but have to wait to update the budget until the user has closed the current screen
+            booBudgetChangesMade = False
             If System.IO.File.Exists(CommonDirectory & "\" & ToolStripCmbBudgets.Text & "_Bud.txt") Then Kill(CommonDirectory & "\" & ToolStripCmbBudgets.Text & "_Bud.txt")
             If System.IO.File.Exists(CommonDirectory & "\" & ToolStripCmbBudgets.Text & "_Cat.txt") Then Kill(CommonDirectory & "\" & ToolStripCmbBudgets.Text & "_Cat.txt")
             If System.IO.File.Exists(CommonDirectory & "\" & ToolStripCmbBudgets.Text & "_Inc.txt") Then Kill(CommonDirectory & "\" & ToolStripCmbBudgets.Text & "_Inc.txt")
@@ -436,7 +437,6 @@ Partial Public Class frmMain
             Call UpdateTransactions()
 
 
-            booBudgetChangesMade = False
             frmBudget.Close()
             frmBudget.Show()
         End If

@@ -34,6 +34,7 @@ Partial Class frmSavedBudgets
         '
         'lstBudgets
         '
+        Me.lstBudgets.ContextMenuStrip = Me.ContextMenuStrip1
         Me.lstBudgets.FormattingEnabled = True
         Me.lstBudgets.Location = New System.Drawing.Point(12, 28)
         Me.lstBudgets.Name = "lstBudgets"
