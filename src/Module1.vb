@@ -1653,6 +1653,8 @@ Module Module1
         CommentToolTip.UseFading = True
         CommentToolTip.UseAnimation = True
         CommentToolTip.AutoPopDelay = 5000
+        ' Under Mono a tip shows on hover only in the active form, which for this MDI child is the main window.
+        CommentToolTip.ShowAlways = True
 
         Try
 

@@ -319,17 +319,11 @@ end1:
 
             'create a new budget if none exists
             If booExists = False Then
-                frmMain.NewBudgetToolStripMenuItem_Click(sender, e)
-                fxgExpBudget.RowCount = 1
-                fxgIncome.RowCount = 1
-
-                'If new budget wasnt created then close this form
-                If strRealBudgetInUse = "" Then
-                    Me.Close()
-                    Exit Sub
-                Else
-                    booNewBudget = True
-                End If
+                ' Under Mono a window closed during its own Load brings the program down, so New Budget
+                ' (which closes this window and shows the new one, or only closes it when cancelled) waits until it is shown.
+                RemoveHandler Shown, AddressOf frmMain.NewBudgetToolStripMenuItem_Click
+                AddHandler Shown, AddressOf frmMain.NewBudgetToolStripMenuItem_Click
+                Exit Sub
             End If
         End If
 

@@ -285,4 +285,21 @@ Public Class BudgetTests
                  Assert.True(File.Exists(Path.Combine(CommonDirectory, "SavingsAccounts - Holiday.txt")))
              End Sub)
     End Sub
+
+    <Fact>
+    Public Sub BudgetWindowWithNoBudgetAsksForOne()
+        OnUi(Sub()
+                 NewDataFolder()
+                 StartMain()
+                 Answer("=")
+                 Forms.frmMain.toolbuttonBudget.PerformClick()
+                 Pump()
+                 Assert.DoesNotContain(Application.OpenForms.Cast(Of Form), Function(f) f.Name = "frmBudget")
+                 Answer("=First")
+                 Forms.frmMain.toolbuttonBudget.PerformClick()
+                 Pump()
+                 Assert.Equal("Edit Budget - First", Forms.frmBudget.Text)
+                 Assert.Equal(2, lstDialogs.Count)
+             End Sub)
+    End Sub
 End Class
