@@ -56,7 +56,8 @@ end1:
         ElseIf e.ColumnIndex = 4 Then
             'If savings is selected, check if the savings fund exists [if not, prompt asks if user wants to create one]
             If fxgExpBudget(4, e.RowIndex).Value = "SAVINGS" Then
-                ' When SavingsAccounts.txt does not exist, no lookup or creation prompt happens.
+                ' Append makes an empty SavingsAccounts.txt when there is none, so the first fund is offered too.
+                FileClose(1) : FileOpen(1, CommonDirectory & "\SavingsAccounts.txt", OpenMode.Append) : FileClose(1)
                 If IO.File.Exists(CommonDirectory & "\SavingsAccounts.txt") Then
                     Dim strSavingsName As String = ""
                     Dim strDate As String = ""
@@ -274,6 +275,7 @@ end1:
             .Height = 21
             .MinimumHeight = 21
         End With
+        ResizeFxgIncome()
 
         'Determine width of flexgrid (sum of the column widths)
         lblExpBudgetTitle.Width = 26
@@ -309,6 +311,7 @@ end1:
                 While Not EOF(1)
                     Input(1, strTemp)
                     My.Settings.BudgetInUse = strTemp
+                    strRealBudgetInUse = strTemp
                     booExists = True
                 End While
                 FileClose(1)
@@ -316,17 +319,11 @@ end1:
 
             'create a new budget if none exists
             If booExists = False Then
-                frmMain.NewBudgetToolStripMenuItem_Click(sender, e)
-                fxgExpBudget.RowCount = 1
-                fxgIncome.RowCount = 1
-
-                'If new budget wasnt created then close this form
-                If strRealBudgetInUse = "" Then
-                    Me.Close()
-                    Exit Sub
-                Else
-                    booNewBudget = True
-                End If
+                ' Under Mono a window closed during its own Load brings the program down, so New Budget
+                ' (which closes this window and shows the new one, or only closes it when cancelled) waits until it is shown.
+                RemoveHandler Shown, AddressOf frmMain.NewBudgetToolStripMenuItem_Click
+                AddHandler Shown, AddressOf frmMain.NewBudgetToolStripMenuItem_Click
+                Exit Sub
             End If
         End If
 
@@ -370,6 +367,8 @@ end1:
 
 
         If Not booNewBudget Then
+            ' Under Mono, Show runs Load a second time after Load sets MdiParent, so the rows are read afresh.
+            fxgExpBudget.Rows.Clear() : fxgIncome.Rows.Clear()
             If IO.File.Exists(CommonDirectory & "\" & strRealBudgetInUse & "_Bud.txt") Then
                 FileClose(1)
                 FileOpen(1, CommonDirectory & "\" & strRealBudgetInUse & "_Bud.txt", OpenMode.Input)
