@@ -270,7 +270,18 @@ Partial Public Class frmMain
             CheckSavingsDeposits()
             FindFreeBalance(False)
             PayAutoBills()
-            If My.Settings.booEmailDaily = True Then
+            'the day the quick card last went out is kept, so a restart does not send it again
+            Dim strLastCard As String = ""
+            FileClose(1)
+            If System.IO.File.Exists(CommonDirectory & "\DailyQuickCard.txt") Then
+                FileOpen(1, CommonDirectory & "\DailyQuickCard.txt", OpenMode.Input)
+                Input(1, strLastCard)
+                FileClose(1)
+            End If
+            If My.Settings.booEmailDaily = True And strLastCard <> Format(Today, "dd-MMM-yy") Then
+                FileOpen(1, CommonDirectory & "\DailyQuickCard.txt", OpenMode.Output)
+                Write(1, Format(Today, "dd-MMM-yy"))
+                FileClose(1)
                 EmailBudgetQuickCardToolStripMenuItem_Click(sender, e)
             End If
         End If

@@ -110,7 +110,7 @@ Partial Public Class frmMain
         FileClose(1)
 
         If Val(strLine) > Val(strVersionCur) Then
-            If MessageBox.Show("You have an old version of MoneyPlan, would you like to download the update?", "MoneyPlan", MessageBoxButtons.YesNo, MessageBoxIcon.Question) = DialogResult.Yes Then
+            If Invoke(New Func(Of DialogResult)(Function() MessageBox.Show("You have an old version of MoneyPlan, would you like to download the update?", "MoneyPlan", MessageBoxButtons.YesNo, MessageBoxIcon.Question))) = DialogResult.Yes Then
 
                 FileClose(1)
                 FileOpen(1, CommonDirectory & "\MoneyPlanPath.txt", OpenMode.Output, OpenAccess.Default, OpenShare.Default)
@@ -124,7 +124,7 @@ Partial Public Class frmMain
                 ' Copy MoneyPlanUpdator to MoneyPlan folder, rename it "MoneyPlanUpdator.exe"
                 DLFTP(False, strMoneyPlanPath & "\" & "MoneyPlanUpdator.exe", "MoneyPlanUpdator.exe", "ftpuser", "<ftp-password>", "ftp://ftpuser@ftp.downloads.example/public_html/")
                 'Launch MoneyPlanUpdator.exe and end this app
-                If MessageBox.Show("MoneyPlan needs to close to complete the update.  Continue?", "MoneyPlan", MessageBoxButtons.OKCancel, MessageBoxIcon.Question) = DialogResult.OK Then
+                If Invoke(New Func(Of DialogResult)(Function() MessageBox.Show("MoneyPlan needs to close to complete the update.  Continue?", "MoneyPlan", MessageBoxButtons.OKCancel, MessageBoxIcon.Question))) = DialogResult.OK Then
 
                     Shell(strMoneyPlanPath & "\" & "MoneyPlanUpdator.exe", AppWinStyle.MinimizedFocus, False)
                     Me.Close()
@@ -134,7 +134,7 @@ Partial Public Class frmMain
             Kill(CommonDirectory & "\VersionNumber.txt")
             toolStatusMsg.Visible = False
             timStatusBlinker.Enabled = False
-            MessageBox.Show("Finished checking for updates... You have the latest version.", "MoneyPlan", MessageBoxButtons.OK, MessageBoxIcon.Information)
+            Invoke(New Action(Sub() MessageBox.Show("Finished checking for updates... You have the latest version.", "MoneyPlan", MessageBoxButtons.OK, MessageBoxIcon.Information)))
         End If
 
         timStatusBlinker.Enabled = False

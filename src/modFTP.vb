@@ -4,8 +4,7 @@ Imports System.Net
 Module modFTP
 
     ''' <summary>
-    ''' Shared by every call. Only the 550 case below sets it, and nothing here clears it, so it
-    ''' stays True once set.
+    ''' Set by the 550 case below; cleared at the start of each download.
     ''' </summary>
     Public booNoFile As Boolean = False
 
@@ -23,6 +22,7 @@ Module modFTP
         wrGETRequest.UseBinary = True
 
         If booDelete = False Then
+            booNoFile = False
             Try
                 wrGETRequest.Method = WebRequestMethods.Ftp.DownloadFile
                 Using wrGETResponse As FtpWebResponse = wrGETRequest.GetResponse
@@ -47,19 +47,16 @@ Module modFTP
                     End Using
                     wrGETResponse.Close()
                 End Using
+            Catch ex As WebException When TypeOf ex.Response Is FtpWebResponse AndAlso CType(ex.Response, FtpWebResponse).StatusCode = FtpStatusCode.ActionNotTakenFileUnavailable
+                ' Status 550: the file is not there
+                booNoFile = True
             Catch ex As Exception
-                ' Only this exact message text counts as "file missing". Any other error, or the
-                ' same error with different wording, goes to the message box.
-                If ex.Message.ToString = "The remote server returned an error: (550) File unavailable (e.g., file not found, no access)." Then
-                    booNoFile = True
-                Else
-                    MsgBox(ex.Message, MsgBoxStyle.Critical)
-                End If
+                MsgBox(ex.Message, MsgBoxStyle.Critical)
             End Try
         Else
             ' This branch has no Try, so a failed delete raises to the caller.
             wrGETRequest.Method = WebRequestMethods.Ftp.DeleteFile
-            Dim wrGETResponse As FtpWebResponse = wrGETRequest.GetResponse
+            wrGETRequest.GetResponse.Close()
         End If
     End Sub
 
