@@ -5,6 +5,7 @@
 #   ftp.sample-host.example -> python3-pyftpdlib (mobile transaction sync)
 #   smtp.gmail.com:587      -> smtp4dev with STARTTLS (budget quick card, bug report); its mail at
 #                              http://127.0.0.1:5087/api/messages
+#   a printer               -> cupsd with a PDF queue (stubs/cups.sh)
 # Served folders live under $STUB_ROOT (default /tmp/moneyplan-stubs).
 set -u
 STUB_ROOT=${STUB_ROOT:-/tmp/moneyplan-stubs}
@@ -52,4 +53,5 @@ if ! pgrep -f "smtp4dev.*--bindaddress=127.0.0.4" >/dev/null; then
     --db="" --urls=http://127.0.0.1:5087 > "$STUB_ROOT/smtp4dev.log" 2>&1 &
   for i in $(seq 60); do curl -s -o /dev/null http://127.0.0.1:5087/api/messages && break; sleep 1; done
 fi
+bash "$(dirname "$0")/cups.sh"
 sleep 1
