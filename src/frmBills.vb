@@ -589,7 +589,7 @@ Public Class frmBills
         For Each cell As DataGridViewRow In grid.SelectedRows
             NumCellSum += Val(cell.Cells(3).Value)
         Next
-        frmMain.toolSum.Text = "Sum of Selected Cells " + Format(NumCellSum, "#0.00")
+        frmMain.toolSum.Text = "Sum of Selected Cells " + Format(NumCellSum, "#0.00") : frmMain.toolSum.Visible = grid.SelectedRows.Count > 1
     End Sub
 
     Private Sub fxgPayHistory_MouseClick(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles fxgPayHistory.MouseClick
@@ -615,7 +615,7 @@ Public Class frmBills
             ' Val reads the leading number of each cell's text, or 0 when there is none.
             NumCellSum += Val(cell.Value)
         Next
-        frmMain.toolSum.Text = "Sum of Selected Cells " + Format(NumCellSum, "#0.00")
+        frmMain.toolSum.Text = "Sum of Selected Cells " + Format(NumCellSum, "#0.00") : frmMain.toolSum.Visible = grid.SelectedCells.Count > 1
     End Sub
 
     Private Sub CommentsToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CommentsToolStripMenuItem.Click

@@ -859,6 +859,7 @@ Public Class frmSpendingHistory
         ' Writes the total to the main window's status item, which is overwritten by whichever
         ' grid changed selection last.
         frmMain.toolSum.Text = "Sum of Selected Cells " & Format(sinSum, "#0.00")
+        frmMain.toolSum.Visible = dataGridView.SelectedCells.Count > 1
     End Sub
 
     Private Sub optLast90_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles optLast90.CheckedChanged

@@ -282,6 +282,15 @@ Namespace System.Windows.Forms.DataVisualization.Charting
             ChartAreas.objChart = Me : Legends.objChart = Me : Series.objChart = Me : Titles.objChart = Me
         End Sub
 
+        ' Mono leaves the native window at its docked size when Dock goes back to None; put it at the kept bounds
+        Protected Overrides Sub OnDockChanged(e As EventArgs)
+            MyBase.OnDockChanged(e)
+            If Dock = DockStyle.None AndAlso IsHandleCreated Then
+                Dim rctKept As Rectangle = Bounds
+                Bounds = Rectangle.Empty : Bounds = rctKept
+            End If
+        End Sub
+
         Public Sub BeginInit() Implements ISupportInitialize.BeginInit
         End Sub
         Public Sub EndInit() Implements ISupportInitialize.EndInit
