@@ -64,6 +64,8 @@ Public Module TestSupport
             frmOpen.Dispose()
         Next
         FileClose()
+        'the notices a fresh start has none of
+        booMobileSynced = False : booDepositsMade = False : booFailedDeposits = False : booBillsAutoPaid = False
         Settings.Reset()
         Settings.booFirstTimeOpen = False
         queAnswers.Clear()
