@@ -207,10 +207,11 @@ Namespace System.Windows.Forms.DataVisualization.Charting
             Return Count - 1
         End Function
 
-        ' As the chart reads values: empty is 0, dates are OLE dates, text is parsed invariant first, then local, else 0
+        ' As the chart reads values: empty or NaN is 0, dates are OLE dates, text is parsed invariant first, then local, else 0
         Private Shared Function ConvertValue(objValue As Object) As Double
             Dim dblValue As Double
             If objValue Is Nothing OrElse TypeOf objValue Is DBNull Then Return 0
+            If (TypeOf objValue Is Double OrElse TypeOf objValue Is Single) AndAlso Double.IsNaN(CDbl(objValue)) Then Return 0
             If TypeOf objValue Is Date Then Return CDate(objValue).ToOADate()
             If TypeOf objValue Is Boolean Then Return If(CBool(objValue), 1.0, 0.0)
             If TypeOf objValue Is IConvertible AndAlso Not TypeOf objValue Is String AndAlso Not TypeOf objValue Is Char Then Return Convert.ToDouble(objValue, CultureInfo.InvariantCulture)
