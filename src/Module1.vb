@@ -172,7 +172,7 @@ Module Module1
         frmTransactions.fxgCatTotals(0, 0).Value = "MONTHLY BUDGET"
 
         'Add catagories so there is a row for each category in the listbox
-        Dim intCatRow As Integer
+        Dim intCatRow As Integer = 1
         ' Each line of _Cat.txt is one group name. Budget lines are summed into the row whose
         ' label equals their group.
         If File.Exists(CommonDirectory & "\" & My.Settings.BudgetInUse & "_Cat.txt") Then
@@ -192,8 +192,8 @@ Module Module1
 
         End If
 
-        ' SAVINGS divider row. When _Cat.txt was read, intCatRow is the index of this newly added
-        ' row.
+        ' SAVINGS divider row. intCatRow is the index of this newly added row, 1 when there is no
+        ' _Cat.txt.
         frmTransactions.fxgCatTotals.Rows.Add()
         frmTransactions.fxgCatTotals.Rows(intCatRow).DefaultCellStyle.BackColor = Color.Gray
         frmTransactions.fxgCatTotals.Rows(intCatRow).DefaultCellStyle.ForeColor = Color.White
@@ -1211,7 +1211,7 @@ Module Module1
 
                                 ' The label date is parsed back, so the label format below must
                                 ' stay readable by CDate.
-                                If .lblNote.Text = strNote And CDate(.lblDate.Text).Date = datConvertDate.Date Then
+                                If .lblNote.Text = strNote AndAlso CDate(.lblDate.Text).Date = datConvertDate.Date Then
 
                                     booAlreadyShown = True
 

@@ -22,6 +22,7 @@ Public Class frmNotepad
             FileClose(1)
             txtNotes.Text = strNote
         End If
+        frmNotepad_Resize(sender, e)    'Places the box and Done again, as Mono scales them after Resize has run
     End Sub
 
     Private Sub frmNotepad_Resize(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Resize

@@ -20,7 +20,7 @@ Public Class frmNotes
             FileClose(1)
             FileOpen(1, CommonDirectory & "\Notes.txt", OpenMode.Input)
 
-            ' One pop-up per record; pins and date are read only to advance, never used to filter.
+            ' One pop-up per record, whatever its pins and date.
             Do Until EOF(1)
                 Input(1, strNote)
                 Input(1, booPinBudget)
@@ -33,6 +33,7 @@ Public Class frmNotes
                 frmND.Show()
                 frmND.BringToFront()
                 frmND.lblNote.Text = strNote
+                frmND.lblDate.Text = MonthName(datConvertDate.Month) & " " & datConvertDate.Day & ", " & datConvertDate.Year
             Loop
             FileClose(1)
         End If

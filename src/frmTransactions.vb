@@ -58,10 +58,10 @@ Public Class frmTransactions
         intSelectedMonth = Today.Month
         intSelectedYear = Today.Year
 
-        ' Set before UpdateTransactions fills the grids, so the new rows are created at 21 px.
+        ' Set before UpdateTransactions fills the grids, so the new rows are created at these heights.
         fxgExpend.RowTemplate.Height = 21
         fxgExpend.RowTemplate.MinimumHeight = 21
-        fxgCatTotals.RowTemplate.Height = 21
+        fxgCatTotals.RowTemplate.Height = 24      'Under 23 px Mono draws no 12 pt bold budget or spent figure
 
         panFilter.Left = lblCustomFilter.Left
 
@@ -126,7 +126,7 @@ Public Class frmTransactions
         lblInitialBalance.Text = Format(sinInitialBalance, "$  #0.00")
 
         strDate = InputBox("Enter the date for the balance correction (all transactions before this date will be ignored in balance calculations)", "Balance Correction - Date", Format(Date.Today, "dd-MMM-yy"))
-        If strDate = "" Then Exit Sub
+        If Not IsDate(strDate) Then Exit Sub 'Cancel or a date CDate can't read leaves the file as it was
         ' Closes file number 1 first, because FileOpen fails if that number is still open.
         FileClose(1)
         ' Output mode replaces the file, so it holds one record: the balance, then the date.
@@ -141,15 +141,23 @@ Public Class frmTransactions
     Private Sub mnuDeleteTransaction_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuDeleteTransaction.Click
 
         Dim intResult As Integer
+        Dim intDelTransNum As Long
+        ' Which grid has focus decides which column supplies the transaction number. The grids'
+        ' MouseClick handlers focus the grid before the menu opens. Column 5 is "Tr #" in
+        ' fxgExpend's column order (Date, Description, Amount, Category, Asset, Tr). Column 3 is
+        ' "Tr #" in fxgIncome (Date, Source, Amount, Tr). Reordering columns in the designer means
+        ' changing these indexes here, in the edit handlers and in the filters.
         If fxgExpend.Focused Then
             If fxgExpend.RowCount <= 0 Then
                 Exit Sub
             End If
+            intDelTransNum = Val(fxgExpend(5, fxgExpend.CurrentCell.RowIndex).Value)
             intResult = MsgBox("Are you sure you want to delete the selected transaction? (Transaction # " & fxgExpend(5, fxgExpend.CurrentCell.RowIndex).Value & ")", MsgBoxStyle.Question + MsgBoxStyle.YesNo, "Delete Transaction")
         Else
             If fxgIncome.RowCount <= 0 Then
                 Exit Sub
             End If
+            intDelTransNum = Val(fxgIncome(3, fxgIncome.CurrentCell.RowIndex).Value)
             intResult = MsgBox("Are you sure you want to delete the selected transaction? (Transaction # " & fxgIncome(3, fxgIncome.CurrentCell.RowIndex).Value & ")", MsgBoxStyle.Question + MsgBoxStyle.YesNo, "Delete Transaction")
         End If
 
@@ -172,19 +180,8 @@ Public Class frmTransactions
             Input(1, intAssetNum)
             Input(1, intTransNum)
             datConvertDate = CDate(strDate)
-            ' Which grid has focus decides which column supplies the transaction number. The
-            ' grids' MouseClick handlers focus the grid before the menu opens.
-            If fxgExpend.Focused Then
-                ' Column 5 is "Tr #" in fxgExpend's column order (Date, Description, Amount,
-                ' Category, Asset, Tr). Column 3 is "Tr #" in fxgIncome (Date, Source, Amount,
-                ' Tr). Reordering columns in the designer means changing these indexes here, in
-                ' the edit handlers and in the filters.
-                If Val(fxgExpend(5, fxgExpend.CurrentCell.RowIndex).Value) = intTransNum Then Continue Do
-                WriteLine(2, strDate, strCategory, strDescript, sinAmount, intAssetNum, intTransNum)
-            ElseIf fxgIncome.Focused Then
-                If Val(fxgIncome(3, fxgIncome.CurrentCell.RowIndex).Value) = intTransNum Then Continue Do
-                WriteLine(2, strDate, strCategory, strDescript, sinAmount, intAssetNum, intTransNum)
-            End If
+            If intDelTransNum = intTransNum Then Continue Do
+            WriteLine(2, strDate, strCategory, strDescript, sinAmount, intAssetNum, intTransNum)
         Loop
         FileClose(1, 2)
         Kill(CommonDirectory & "\Transactions.txt")
@@ -201,6 +198,7 @@ Public Class frmTransactions
         ' opens in edit mode on that transaction.
         intTransNumEdit = Val(fxgExpend(5, fxgExpend.CurrentCell.RowIndex).Value)
         booTransEdit = True
+        frmAddTransaction.Close()       'An open window would keep what it holds, as Load runs only once
         frmAddTransaction.Show()
         frmAddTransaction.BringToFront()
 
@@ -211,6 +209,7 @@ Public Class frmTransactions
         If fxgIncome.CurrentCell Is Nothing OrElse fxgIncome.CurrentCell.RowIndex < 0 Then Exit Sub
         intTransNumEdit = Val(fxgIncome(3, fxgIncome.CurrentCell.RowIndex).Value)
         booTransEdit = True
+        frmAddTransaction.Close()       'An open window would keep what it holds, as Load runs only once
         frmAddTransaction.Show()
         frmAddTransaction.BringToFront()
 
@@ -539,9 +538,10 @@ Public Class frmTransactions
 
     Private Sub lblShowEverythingButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles lblShowEverythingButton.Click
 
-        ' booShowByMonth is left as it was. Prev and Next are disabled, so the selected month and
-        ' year stay fixed while all transactions are shown.
+        ' Prev and Next are disabled, so the selected month and year stay fixed while all
+        ' transactions are shown. Unspent budget is N/A, as in the year view.
         booShowEverything = True
+        booShowByMonth = False
         lblShowEverythingButton.BackColor = Color.Red
         lblShowByMonthButton.BackColor = Color.SandyBrown
         lblShowByYearButton.BackColor = Color.SandyBrown
@@ -607,6 +607,7 @@ Public Class frmTransactions
             Exit Sub
         End If
         booTransEdit = True
+        frmAddTransaction.Close()       'An open window would keep what it holds, as Load runs only once
         frmAddTransaction.Show()
         frmAddTransaction.BringToFront()
 
