@@ -173,6 +173,7 @@ Public Class TransactionTests
                      Raise(.fxgExpend, "OnCellDoubleClick", New DataGridViewCellEventArgs(1, ExpendRow(7)))
                  End With
                  Assert.Equal("Hotel", Forms.frmAddTransaction.txtDescription.Text)
+                 Forms.frmAddTransaction.cmdCancel.PerformClick()
              End Sub)
     End Sub
 
