@@ -10,8 +10,11 @@ Public Class frmBills
     Dim strDueDate As String
     Dim strTelephone As String
     Dim intSelRow As Integer
+    Public Sub New()
+        InitializeComponent()
+        Me.MdiParent = frmMain                           'Sets the MDI parent before the window is made
+    End Sub
     Private Sub frmBills_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        Me.MdiParent = frmMain                           'Sets the MDI parent
         If IO.File.Exists(CommonDirectory + "\" + strRealBudgetInUse + "_Cat.txt") = True Then      'Checks if the file exists
             ' File numbers are shared across the program; closing first clears any handle left
             ' open on that number.
