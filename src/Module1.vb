@@ -893,10 +893,9 @@ Module Module1
                         'Find transactions that have already been posted this month and calculate
                         datConvertDate = CDate(strDate)
 
-                        ' Only the month number is compared, not the year. If the last deposit was
-                        ' in another month, withdrawals from that month are subtracted. Otherwise
-                        ' withdrawals from the current month are.
-                        If datLastDepDate.Month <> DateAndTime.Today.Month Then
+                        ' If the last deposit was in another month, withdrawals from that month are
+                        ' subtracted. Otherwise withdrawals from the current month are.
+                        If DateDiff(DateInterval.Month, datLastDepDate, DateAndTime.Today) <> 0 Then
 
                             If strCategory = strSavName And datConvertDate.Month = datLastDepDate.Month And datConvertDate.Year = datLastDepDate.Year Then
 
@@ -1011,7 +1010,7 @@ Module Module1
         'Purpose: Checks the savings account values based on the current month vs. the last time the 
         'account was visited. If a new month, automatically makes the monthly deposit.
 
-        Dim strSavName, strYearIndex, strBlank5 As String
+        Dim strSavName, strYearIndex, strBlank5, strTransCategory As String
 
         Dim sinBlank4, sinBlank2, sinBlank3 As Single
         Dim datLastDepDate As Date
@@ -1071,8 +1070,7 @@ Module Module1
 
 
                                 'Check if a deposit has already been made, then make a deposit if this is a new month and deposit has not been made
-                                'also adjusts for the fact that current date will incremeent to next year on December
-                                If datLastDepDate.Month < DateAndTime.Today.Month Or datLastDepDate.Month = 12 And DateAndTime.Today.Month = 1 Then
+                                If DateDiff(DateInterval.Month, datLastDepDate, DateAndTime.Today) > 0 Then
 
                                     'compare the savings account balance to the savings amount to be deposited and make a deposit only if there is 
                                     'sufficicent free savings balance 
@@ -1096,7 +1094,7 @@ Module Module1
                                             While Not EOF(3)
 
                                                 Input(3, strDate)
-                                                Input(3, strCategory)
+                                                Input(3, strTransCategory)
                                                 Input(3, strDescript)
                                                 Input(3, sinAmount)
                                                 Input(3, intAssetNum)
@@ -1107,7 +1105,7 @@ Module Module1
 
                                                 ' Withdrawals from this account in the month of the
                                                 ' previous deposit are taken off the new balance.
-                                                If datConvertDate.Month = datLastDepDate.Month And datConvertDate.Year = datLastDepDate.Year And strCategory = strSavName Then
+                                                If datConvertDate.Month = datLastDepDate.Month And datConvertDate.Year = datLastDepDate.Year And strTransCategory = strSavName Then
 
                                                     sinBlank3 = sinBlank3 - sinAmount
 
@@ -1413,7 +1411,7 @@ Module Module1
         Dim strMostRecentPay As String = ""
         Dim strPayDate As String
 
-        If File.Exists(CommonDirectory & "\" & "BillList.txt") Then
+        If My.Settings.booAutoPayBills And File.Exists(CommonDirectory & "\" & "BillList.txt") Then
             FileClose(1)
             FileOpen(1, CommonDirectory & "\" & "BillList.txt", OpenMode.Input)
 
@@ -1481,11 +1479,6 @@ Module Module1
                         WriteLine(3, strPayDate, strCategory, strDescript, sinBillAmount, intAssetNum, intTransNum)
                         FileClose(3)
 
-                        If frmTransactions.Visible Then
-                            UpdateTransactions()
-                        End If
-
-
                         FileOpen(3, CommonDirectory & "\PayHistory" & intIDNum & ".txt", OpenMode.Append)
                         ' The due date and the paid date are both the computed due date, so
                         ' CalcDueDate counts this payment next time. strMethodPayment here is the
@@ -1503,6 +1496,7 @@ Module Module1
         End If
 
         If booBillsAutoPaid Then
+            If frmTransactions.Visible Then UpdateTransactions()
             frmMain.CompileNotifications()
         End If
 

@@ -414,7 +414,7 @@ Partial Class frmBills
         '
         Me.cmbPayMethod.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
         Me.cmbPayMethod.FormattingEnabled = True
-        Me.cmbPayMethod.Items.AddRange(New Object() {"Automatic Withdrawl", "Mastercard", "Visa", "Online Payment", "Cash", "Cheque"})
+        Me.cmbPayMethod.Items.AddRange(New Object() {"Automatic Withdrawal", "Mastercard", "Visa", "Online Payment", "Cash", "Cheque"})
         Me.cmbPayMethod.Location = New System.Drawing.Point(527, 285)
         Me.cmbPayMethod.Name = "cmbPayMethod"
         Me.cmbPayMethod.Size = New System.Drawing.Size(180, 21)

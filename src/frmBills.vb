@@ -134,8 +134,7 @@ Public Class frmBills
             strMethodPayment = cmbPayMethod.Text
             FileClose(1)
             FileOpen(1, CommonDirectory + "\BillList.txt", OpenMode.Append)                                         'Opens the file for appending
-            ' Writes intIDNum, not lblIDNum; nothing between cmdAddNew or the empty-grid branch
-            ' and this line may change intIDNum.
+            intIDNum = Val(lblIDNum.Text)                       'The new bill takes the ID shown on the form
             WriteLine(1, intIDNum, strService, strCompany, strInterval, sinAmount, strInitialDate, strAccountNum, strWeblink, strTelephone, strCategory, strMethodPayment)    'Outputs the information to the file
             FileClose(1)                                                                                            'Closes file #1
             ' Opening in Append mode creates an empty history file for the new ID so the bill list
@@ -391,9 +390,9 @@ Public Class frmBills
         Dim strActualPaid As String
         strActualPaid = InputBox("Enter the actual amount owing on the bill.  ($)", "Actual Amount Owing", Format(Val(txtAmount.Text), "#0.00"))        'Input gets actual paid
         If strActualPaid = "" Then Exit Sub         'If nothing is entered then exit
-        ' datConvertDate is set from the initial date before CalcDueDate, whose result is then
-        ' read back from datConvertDate.
-        datConvertDate = datInitialDate.Value
+        intIDNum = Val(lblIDNum.Text)                           'CalcDueDate works on the selected bill
+        strInitialDate = Format(datInitialDate.Value, "dd-MMM-yy")
+        strInterval = cmbInterval.Text
         CalcDueDate()                                           'Clalculate Due Date
         ' Offers the calculated due date first; the user may type another.
         strDueDate = Format(datConvertDate, "dd-MMM-yy")        'Assumes First Due Date
@@ -500,9 +499,9 @@ Public Class frmBills
     End Sub
     Private Sub lblOpenBrowser_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles lblOpenBrowser.LinkClicked
         If txtWeblink.Text <> "" Then           'If weblink is not blank then open in browser
-            ' The text is handed to the shell as typed, so it opens with whatever the system
-            ' associates with it.
-            Process.Start(txtWeblink.Text)
+            ' The text is handed as typed to the desktop's opener (xdg-open), which opens it in the
+            ' browser; Mono's shell-execute of an address alone finds no program.
+            Process.Start("xdg-open", txtWeblink.Text)
         End If
     End Sub
     Private Sub chkHidePaid_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chkHidePaid.CheckedChanged
