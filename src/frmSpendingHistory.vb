@@ -13,6 +13,7 @@ Public Class frmSpendingHistory
         Dim strCategory2 As String
         Dim sinAmountIn, sinAmountOut As Single
         Dim strName, strAcctType, strDescript2 As String
+        If Me.MdiParent Is frmMain Then Exit Sub 'Mono loads the form again once it has its MDI parent
         ' Makes this window a child of the main window.
         MdiParent = frmMain
         'add categories to lists 

@@ -21,6 +21,7 @@ Public Class ReportsTests
         OnUi(Sub()
                  Dim f = OpenReports()
                  f.tabCharts.SelectedTab = f.tabCatSpending
+                 Assert.Equal(4, f.cmbCategory2.Items.Count)
                  f.cmbCategory2.Text = "Food"
                  f.txtKeyword.Text = "walmart"
                  f.datStart2.Value = #3/15/2025#
