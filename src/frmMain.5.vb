@@ -133,6 +133,9 @@ Partial Public Class frmMain
         Dim FontExample1 As New Font("Ariel", 14, FontStyle.Bold)
         Dim FontExample2 As New Font("Ariel", 12, FontStyle.Bold)
         Dim FontExample3 As New Font("Ariel", 10)
+        'Mono draws a printer page's text in points and its shapes in hundredths of an inch: points scaled to hundredths serve both
+        e.Graphics.PageUnit = GraphicsUnit.Point
+        e.Graphics.ScaleTransform(0.72, 0.72)
 
         ' 1 is quick cards, 2 is the budget window snapshot and 3 is the month-end report. Any
         ' other value prints a blank page.

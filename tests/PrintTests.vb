@@ -33,6 +33,7 @@ Public Class PrintTests
                  Assert.Matches("Food +\$ 550\.00", strText)
                  Assert.Matches("Dining +\$ 150\.00 +4\.3 %", strText)
                  Assert.Matches("Savings +\$ 300\.00", strText)
+                 Assert.Matches("Month End (Surplus|Deficit) +\$", strText)
              End Sub)
     End Sub
 
