@@ -922,8 +922,6 @@ Partial Class frmBudget
         '
         Me.chkSimpleView.AutoSize = True
         Me.chkSimpleView.BackColor = System.Drawing.Color.Red
-        Me.chkSimpleView.Checked = True
-        Me.chkSimpleView.CheckState = System.Windows.Forms.CheckState.Checked
         Me.chkSimpleView.Location = New System.Drawing.Point(792, 38)
         Me.chkSimpleView.Name = "chkSimpleView"
         Me.chkSimpleView.Size = New System.Drawing.Size(83, 17)

@@ -187,10 +187,15 @@ Public Class BudgetTests
                  frm.cmdOk.PerformClick()
                  Assert.Equal("""Housing"",""Recreation"",""Pets"",", DataLines("Home_Cat.txt")(0))
                  Assert.Contains("Pets", frm.Category.Items.Cast(Of String))
+                 frm.chkSimpleView.Checked = False
                  Answer("Yes")
                  frm.Close()
                  Pump()
                  Assert.Equal({"""Rent"",1200,#TRUE#,40,""Housing""", """Fun"",300,#FALSE#,10,""Recreation"""}, DataLines("Home_Bud.txt"))
+                 ' The window opened again keeps the full view that was chosen.
+                 Forms.frmMain.toolbuttonBudget.PerformClick()
+                 Pump()
+                 Assert.True(Forms.frmBudget.fxgExpBudget.Columns(3).Visible)
              End Sub)
     End Sub
 
