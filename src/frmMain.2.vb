@@ -16,6 +16,8 @@ Partial Public Class frmMain
     Private Sub frmMain_FormClosing(sender As Object, e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         ' remember the budget currently in use
         My.Settings.BudgetInUse = strRealBudgetInUse
+        ' Mono raises no FormClosing on the owned Notepad, so it is closed here to save its text
+        If frmNotepad.Visible Then frmNotepad.Close()
     End Sub
 
 #End Region

@@ -37,15 +37,17 @@ Public Class frmSavedBudgets
     Private Sub cmdOpen_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmdOpen.Click
         'Open selected budget file
         If lstBudgets.Text <> "" Then
+            ' The budget window is closed before the switch, so its "Save Changes?" saves into
+            ' the budget it shows. Mono closes no child of a disabled main window.
+            frmMain.Enabled = True
+            frmBudget.Close()
 
             My.Settings.BudgetInUse = lstBudgets.Text
             strRealBudgetInUse = My.Settings.BudgetInUse
             UpdateTransactions()
 
-            frmMain.Enabled = True
             Me.Close()
-            ' Closing and then showing frmBudget reloads it with the newly chosen budget.
-            frmBudget.Close()
+            ' Showing frmBudget again loads it with the newly chosen budget.
             frmBudget.Show()
             booBudgetChangesMade = False
 

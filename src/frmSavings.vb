@@ -308,7 +308,8 @@ Public Class frmSavings
                     If System.IO.File.Exists(CommonDirectory & "\SavingsAccounts.txt") Then
 
                         ' The record removed is the one named in lblAccountName, so that label
-                        ' must match the row named in the prompt.
+                        ' is set to the row named in the prompt.
+                        lblAccountName.Text = fxgSavings.Item(0, fxgSavings.CurrentRow.Index).Value
                         DeleteSavingsAccount()
 
                     End If

@@ -62,7 +62,7 @@ Public Class frmSpendingHistory
         'set start date
         datStart.Value = datConvertDate
         'end
-        datConvertDate = datConvertDate.AddMonths(1)
+        datConvertDate = CDate(strCategory2).AddMonths(1)   'datStart's ValueChanged reuses datConvertDate
         ' The first of next month minus one day is the last day of the current month, so a 30-day
         ' month ends on the 30th.
         datConvertDate = datConvertDate.AddDays(-1)

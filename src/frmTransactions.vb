@@ -723,10 +723,12 @@ Public Class frmTransactions
             lblTransFilterTitle.Text = MonthName(intSelectedMonth, False) & " " & intSelectedYear
             lblTotalIncomeLabel.Text = "Total Income - " & Mid(MonthName(intSelectedMonth, False), 1, 3) & " " & intSelectedYear
             lblTotalSpendingLabel.Text = "Total Spending - " & Mid(MonthName(intSelectedMonth, False), 1, 3) & " " & intSelectedYear
+            lblUnspentBudLabel.Text = "Unspent Budget - " & Mid(MonthName(intSelectedMonth, False), 1, 3) & " " & intSelectedYear
         Else
             lblTransFilterTitle.Text = intSelectedYear
             lblTotalIncomeLabel.Text = "Total Income - " & intSelectedYear
             lblTotalSpendingLabel.Text = "Total Spending - " & intSelectedYear
+            lblUnspentBudLabel.Text = "Unspent Budget - " & intSelectedYear
         End If
         UpdateTransactions()
         lblExpendLabel.Text = "Expenditures - All Categories"

@@ -132,9 +132,12 @@ Public Class BillsTests
                  Assert.Equal(2, f.fxgSavingsHistory.RowCount)
                  f.fxgSavings.CurrentCell = f.fxgSavings(0, 1)
                  Handler(f, "fxgSavings_CellClick", f.fxgSavings, New DataGridViewCellEventArgs(0, 1))
+                 Confirm(0, "10")
+                 ' The grid comes back with Vacation current: Delete takes the fund its box names.
                  Answer("OK")
                  Confirm(2, "")
-                 Assert.StartsWith("""Vacation"",", Assert.Single(DataLines("SavingsAccounts.txt")))
+                 Assert.Contains(lstDialogs, Function(s) s.Contains("delete the Vacation Savings"))
+                 Assert.StartsWith("""Car"",", Assert.Single(DataLines("SavingsAccounts.txt")))
              End Sub)
     End Sub
 

@@ -93,6 +93,9 @@ Public Class BudgetTests
                  NewBudget("Work")
                  AddExpense(0, "Rent", "1200", "Housing")
                  Forms.frmBudget.cmdSave.PerformClick()
+                 Edit(Forms.frmBudget.fxgIncome, 0, 0, "Contract")
+                 Edit(Forms.frmBudget.fxgIncome, 1, 0, "2500")
+                 Answer("Yes")
                  For Each strName In {"Home", "Work"}
                      Forms.frmMain.OpenBudgetToolStripMenuItem.PerformClick()
                      Pump()
@@ -102,6 +105,9 @@ Public Class BudgetTests
                      Assert.Equal("Edit Budget - " & strName, Forms.frmBudget.Text)
                      Assert.Equal(strName, Forms.frmMain.ToolStripCmbBudgets.Text)
                  Next
+                 ' Work's unsaved income went into Work's files, not into the budget opened.
+                 Assert.Equal({"""Contract"",2500"}, DataLines("Work_Inc.txt"))
+                 Assert.Empty(DataLines("Home_Inc.txt"))
                  ' Each row is shown once, and the log's Housing row carries its budget.
                  Assert.Equal(2, Forms.frmBudget.fxgExpBudget.RowCount)
                  Assert.Equal("Housing", Forms.frmTransactions.fxgCatTotals(0, 1).Value)

@@ -5,6 +5,7 @@ Public Class ReportsTests
     Public Sub TotalSpendingShowsBudgetAndSpentPerGroupAndFund()
         OnUi(Sub()
                  Dim f = OpenReports()
+                 Assert.Equal(Today.AddDays(1 - Today.Day).AddMonths(1).AddDays(-1), f.datEnd.Value.Date)
                  f.datStart.Value = #3/1/2025#
                  f.datEnd.Value = #3/31/2025#
                  Assert.Equal({"Housing", "300.00", "120.00"}, RowOf(f.fxgTotSpending, 0))

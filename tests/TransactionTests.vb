@@ -77,6 +77,7 @@ Public Class TransactionTests
                      .calMonthPicker.SetDate(Today.AddMonths(-1))
                      Pump()
                      Assert.Equal(2, .fxgExpend.RowCount)
+                     Assert.Equal("Unspent Budget - " & Format(Today.AddMonths(-1), "MMM yyyy"), .lblUnspentBudLabel.Text)
                      Raise(.lblShowByYearButton, "OnClick")
                      Assert.Equal("N/A", .lblUnspentBudget.Text)
                  End With
@@ -314,6 +315,11 @@ Public Class TransactionTests
                  End With
                  Forms.frmMain.NotepadToolStripMenuItem.PerformClick()
                  Assert.Equal("Call the bank" & vbCrLf & "Line two", Forms.frmNotepad.txtNotes.Text)
+                 ' Text left open at File > Exit is saved too.
+                 Forms.frmNotepad.txtNotes.Text = "Left open"
+                 Forms.frmMain.ExitToolStripMenuItem.PerformClick()
+                 Pump()
+                 Assert.Equal({"""Left open"""}, DataLines("Notepad.txt"))
              End Sub)
     End Sub
 End Class
