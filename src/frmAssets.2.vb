@@ -119,9 +119,8 @@ Partial Public Class frmAssets
             Next
 
             ' A zero month count, which happens when the asset was acquired in the current
-            ' calendar month, gives Infinity or NaN here rather than an exception, because the
-            ' division is done in floating point.
-            sinAverage = sinTotalCost / intDateDiff
+            ' calendar month, counts as one month, so the average is never Infinity or NaN.
+            sinAverage = sinTotalCost / Math.Max(intDateDiff, 1)
 
             lblTotalCostSinceAqu.Text = Format(sinTotalCost, "$  ###,###,##0.00")
             lblAvgSinceAqu.Text = Format(sinAverage, "$  ###,###,##0.00")
@@ -169,8 +168,8 @@ Partial Public Class frmAssets
                     End If
                 Next
                 ' This is the running average monthly cost since acquisition as it stood at the
-                ' end of this chart month.
-                sinAvgByDateForecast(intCounter) = sinAvgByDateActual(intCounter) / intDateDiff
+                ' end of this chart month. Months before the acquisition month count as one month.
+                sinAvgByDateForecast(intCounter) = sinAvgByDateActual(intCounter) / Math.Max(intDateDiff, 1)
             Next
             'Clears the graph data of existing values.
             chtAssetChart.Series("Actual Cost").Points.Clear()

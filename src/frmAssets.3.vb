@@ -134,7 +134,7 @@ Partial Public Class frmAssets
     Private Sub cmdSaveInvestment_Click(sender As Object, e As EventArgs) Handles cmdSaveInvestment.Click
 
         Dim bolExists As Boolean = False
-        If lstAssets.Items.Count = 0 Then lblIDNum.Text = "101"
+        If lstAssets.Items.Count = 0 Then lblInvestID.Text = "101i"
         Dim intListIndex As Integer
 
         For intListIndex = 0 To lstAssets.Items.Count - 1
@@ -283,7 +283,7 @@ Partial Public Class frmAssets
 
     Private Sub mnuDeleteInvestPoint_Click(sender As Object, e As EventArgs) Handles mnuDeleteInvestPoint.Click
         Dim intRowIndex As Integer
-        If File.Exists(CommonDirectory & "\Investments - " & lblInvestID.Text & ".txt") Then
+        If Not fxgInvestment.CurrentRow Is Nothing And File.Exists(CommonDirectory & "\Investments - " & lblInvestID.Text & ".txt") Then
 
             FileClose(1)
             FileOpen(1, CommonDirectory & "\Investments - " & lblInvestID.Text & ".txt", OpenMode.Input, OpenAccess.Default)
@@ -292,10 +292,10 @@ Partial Public Class frmAssets
                 Input(1, sinTotalVal)
                 Input(1, strDateOf)
 
-                ' Every record in the same month and year as the row last under the mouse is left
-                ' out of the rewritten file.
-                If CDate(strDateOf).Year = CDate(fxgInvestment.Item(0, intSelRow).Value).Year And
-                CDate(strDateOf).Month = CDate(fxgInvestment.Item(0, intSelRow).Value).Month Then
+                ' Every record in the same month and year as the grid's current row is left out of
+                ' the rewritten file, and that row is the one removed from the grid below.
+                If CDate(strDateOf).Year = CDate(fxgInvestment.Item(0, fxgInvestment.CurrentRow.Index).Value).Year And
+                CDate(strDateOf).Month = CDate(fxgInvestment.Item(0, fxgInvestment.CurrentRow.Index).Value).Month Then
 
                 Else
                     WriteLine(2, sinTotalVal, strDateOf)
@@ -318,8 +318,7 @@ Partial Public Class frmAssets
     End Sub
 
     Private Sub fxgInvestment_CellMouseMove(sender As Object, e As DataGridViewCellMouseEventArgs) Handles fxgInvestment.CellMouseMove
-        ' Remembers the row under the pointer, which the delete menu uses to choose the month to
-        ' remove.
+        ' Remembers the row under the pointer. The delete menu takes the grid's current row.
         intSelRow = e.RowIndex
     End Sub
 

@@ -7,7 +7,7 @@ Imports System.Runtime.InteropServices
 Partial Public Class frmAssets
     Inherits System.Windows.Forms.Form
 
-    Private intSelRow As Integer 'store the selected row for deleting
+    Private intSelRow As Integer 'store the row last under the pointer
 
     Friend WithEvents datDateOfLoan As System.Windows.Forms.DateTimePicker
     Friend WithEvents txtLoanOwing As System.Windows.Forms.TextBox
@@ -40,7 +40,7 @@ Partial Public Class frmAssets
     Private Sub cmdSaveLoan_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdSaveLoan.Click
         Dim blnFound As Boolean = False
         If lstAssets.Items.Count = 0 Then 'no Loans so define IDs
-            lblIDNum.Text = "101"
+            lblLoanID.Text = "101L"
         End If
         For inti As Integer = 0 To lstAssets.Items.Count - 1
             ' A match needs a list entry to start with the ID, as in "104L - Car".
@@ -199,16 +199,16 @@ Partial Public Class frmAssets
     End Sub
 
     Private Sub mnuDeleteLoanPt_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuDeleteLoanPt.Click
-        If File.Exists(CommonDirectory & "\Loans - " & lblLoanID.Text & ".txt") = True Then
+        If Not fxgLoan.CurrentRow Is Nothing And File.Exists(CommonDirectory & "\Loans - " & lblLoanID.Text & ".txt") = True Then
             FileSystem.FileClose(1)
             FileSystem.FileOpen(1, CommonDirectory & "\Loans - " & lblLoanID.Text & ".txt", OpenMode.Input)  'read
             FileSystem.FileOpen(2, CommonDirectory & "\Loans - " & lblLoanID.Text & " - Buf.txt", OpenMode.Append)
             Do Until EOF(1)
                 Input(1, sinTotalVal)
                 Input(1, strDateOf)
-                ' This drops every entry in the same month and year as grid row intSelRow. That
-                ' row is the one last under the mouse, not necessarily the selected one.
-                If CDate(strDateOf).Year = CDate(fxgLoan.Item(0, intSelRow).Value).Year And CDate(strDateOf).Month = CDate(fxgLoan.Item(0, intSelRow).Value).Month Then
+                ' This drops every entry in the same month and year as the grid's current row,
+                ' the row that is removed from the grid below.
+                If CDate(strDateOf).Year = CDate(fxgLoan.Item(0, fxgLoan.CurrentRow.Index).Value).Year And CDate(strDateOf).Month = CDate(fxgLoan.Item(0, fxgLoan.CurrentRow.Index).Value).Month Then
                 Else
                     WriteLine(2, sinTotalVal, strDateOf)
                 End If
@@ -228,8 +228,7 @@ Partial Public Class frmAssets
     End Sub
 
     Private Sub fxgLoan_CellMouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellMouseEventArgs) Handles fxgLoan.CellMouseMove
-        ' Remembers the row under the pointer for the delete menu. A DataGridView reports -1 here
-        ' for the header row.
+        ' Remembers the row under the pointer. A DataGridView reports -1 here for the header row.
         intSelRow = e.RowIndex
     End Sub
 #End Region
