@@ -148,6 +148,8 @@ end1:
         End If
         booBudgetChangesMade = True
         CalcSummary()
+        ' The chart's percentages depend on the income, so it is redrawn too.
+        UpdateChart()
         booEditingCell = False
     End Sub
     Public Sub UpdateChart()
@@ -210,8 +212,8 @@ end1:
             'For each point, add x&y
             For intCatCount = 0 To strCategories.Count - 1
                 ' Mid from position 3 skips the first two characters of the income label. Example:
-                ' a category total of 250 with income 1000 gives 25.0%.
-                sinPercent = Math.Round(sinCatPercent(intCatCount) / Val(RemNonNums(Mid(lblIncome.Text, 3))) * 100, 1) 'Calculating percentage of total income each category makes up
+                ' a category total of 250 with income 1000 gives 25.0%, and any total with no income 0%.
+                sinPercent = If(sinTotIncome = 0, 0, Math.Round(sinCatPercent(intCatCount) / Val(RemNonNums(Mid(lblIncome.Text, 3))) * 100, 1)) 'Calculating percentage of total income each category makes up
                 ' Categories with a zero or negative total get no slice.
                 If sinCatPercent(intCatCount) > 0 Then 'display slice for all fxgExpBudget categories with a total > 0
                     ' The slice value is the amount, not the percentage. Only when a surplus slice
@@ -240,7 +242,8 @@ end1:
             If msg = 2 Then e.Cancel = True
         End If
 
-        'Disable the save budget menu item
+        'Disable the save budget menu item, unless the window stays open
+        If e.Cancel = True Then Exit Sub
         frmMain.SaveBudgetToolStripMenuItem.Enabled = False
         frmMain.SaveBudgetAsToolStripMenuItem.Enabled = False
         frmMain.DeleteBudgetToolStripMenuItem.Enabled = False
@@ -445,7 +448,7 @@ end1:
         Next
 
         'Set category cell colors
-        If fxgExpBudget.RowCount > 2 Then
+        If fxgExpBudget.RowCount > 1 Then
             For intrCnt = 0 To fxgExpBudget.RowCount - 1
                 If fxgExpBudget(4, intrCnt).Value = "SAVINGS" Then
                     fxgExpBudget(4, intrCnt).Style.BackColor = Color.LightGreen

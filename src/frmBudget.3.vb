@@ -32,14 +32,14 @@ Partial Public Class frmBudget
         Next
 
         sinExpIncome = sinTotIncome - sinTotExpFixed
-        ' With zero income these Single divisions give Infinity or NaN rather than raising an
-        ' error; the same holds for the percent and funds-in-use figures below.
+        ' With zero income this Single division gives Infinity or NaN rather than raising an
+        ' error; the percent and funds-in-use figures below are 0 then.
         sinPercentExpIncome = sinExpIncome / sinTotIncome * 100
 
         For H = 0 To fxgExpBudget.RowCount - 2
             If fxgExpBudget(2, H).Value = "< FIXED" Then
                 ' Fixed rows derive their percent from income, e.g. 500 of 2000 gives "25.0".
-                fxgExpBudget(3, H).Value = Format(Val(fxgExpBudget(1, H).Value) / sinTotIncome * 100, "#0.0")
+                fxgExpBudget(3, H).Value = Format(If(sinTotIncome = 0, 0, Val(fxgExpBudget(1, H).Value) / sinTotIncome * 100), "#0.0")
             Else
                 ' Variable rows derive their amount from the percent, e.g. 10 percent of 2000
                 ' gives "200.00". This pass must run before the totals loop, which sums these
@@ -86,7 +86,7 @@ Partial Public Class frmBudget
         End If
 
         ' Example: 1800 budgeted out of 2000 income shows 90.
-        sinFundsInUse = Math.Round(((sinTotBudget / sinTotIncome) * 100), 1)
+        sinFundsInUse = If(sinTotIncome = 0, 0, Math.Round(((sinTotBudget / sinTotIncome) * 100), 1))
         lblFundsInUse.Text = sinFundsInUse & "% of available monthly income budgeted"
 
     End Sub
@@ -315,9 +315,8 @@ L0:
 
                 FileClose(1, 2)
                 FileOpen(1, CommonDirectory & "\" & My.Settings.BudgetInUse & "_Bud.txt", OpenMode.Input)
-                ' Append mode keeps whatever the buffer file already holds; the buffer is deleted
-                ' at the end so the next delete starts from an empty file.
-                FileOpen(2, CommonDirectory & "\" & My.Settings.BudgetInUse & "_Bud - Buf.txt", OpenMode.Append)
+                ' Output mode empties a buffer file that a failed earlier delete left behind.
+                FileOpen(2, CommonDirectory & "\" & My.Settings.BudgetInUse & "_Bud - Buf.txt", OpenMode.Output)
 
                 Do Until EOF(1)
                     ' Each record holds five fields in this order, and the WriteLine below keeps
@@ -353,7 +352,7 @@ L0:
 
                 FileClose(1, 2)
                 FileOpen(1, CommonDirectory & "\" & My.Settings.BudgetInUse & "_Inc.txt", OpenMode.Input)
-                FileOpen(2, CommonDirectory & "\" & My.Settings.BudgetInUse & "_Inc - Buf.txt", OpenMode.Append)
+                FileOpen(2, CommonDirectory & "\" & My.Settings.BudgetInUse & "_Inc - Buf.txt", OpenMode.Output)
 
                 Do Until EOF(1)
                     Input(1, strCategory)
@@ -383,10 +382,11 @@ L0:
 
         booBudgetChangesMade = True ' File needs to be saved on close
 
-' Any error lands here, closes both file numbers and skips setting the changes flag. If the budget
-' file does not exist, nothing is removed from the grid either.
+' Any error lands here, closes both file numbers, tells the user and skips setting the changes flag.
+' If the budget file does not exist, nothing is removed from the grid either.
 L0:
         FileClose(1, 2)
+        If Err.Number <> 0 Then MsgBox("The row could not be deleted from the budget file: " & Err.Description, MsgBoxStyle.Exclamation, "MoneyPlan")
         Exit Sub
     End Sub
 

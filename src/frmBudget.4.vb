@@ -144,7 +144,7 @@ Partial Public Class frmBudget
                 ' Each pass copies every record into the buffer file, then deletes the original
                 ' and renames the buffer. The whole savings list is rewritten once per expense
                 ' row.
-                FileOpen(4, CommonDirectory & "\SavingsAccounts - Buf.txt", OpenMode.Append)
+                FileOpen(4, CommonDirectory & "\SavingsAccounts - Buf.txt", OpenMode.Output)
 
                 While Not EOF(3)
                     Input(3, name)
@@ -154,10 +154,10 @@ Partial Public Class frmBudget
                     Input(3, datestart)
 
                     ' Only a row whose category is SAVINGS and whose expense name matches this
-                    ' fund changes the fund's third field to that row's amount. Val reads only the
-                    ' leading numeric part of the cell text. Every other record is copied through
-                    ' unchanged.
-                    If name = fxgExpBudget(0, intL).Value And fxgExpBudget(4, intL).Value = "SAVINGS" Then rts = Val(fxgExpBudget(1, intL).Value)
+                    ' fund changes the fund's third field to that row's amount, cleaned of currency
+                    ' symbols and separators as the budget file's amount is. Every other record is
+                    ' copied through unchanged.
+                    If name = fxgExpBudget(0, intL).Value And fxgExpBudget(4, intL).Value = "SAVINGS" Then rts = Val(RemNonNums(fxgExpBudget(1, intL).Value))
 
                     WriteLine(4, name, p1, rts, sinStartBal, datestart)
                 End While
@@ -211,8 +211,13 @@ Partial Public Class frmBudget
         Dim p As String
 
         My.Settings.BudgetInUse = strRealBudgetInUse
-        ' An empty answer or Cancel gives "", so nothing is renamed or saved.
+        ' An empty answer or Cancel gives "", so nothing is renamed or saved. A name with a character
+        ' a file name can't hold is refused the same way.
         p = InputBox("New budget name", "Save As", "Budget_" & Format(Today, "dd-MMM-yy"))
+        If p.IndexOfAny("\/:*?""<>|".ToCharArray()) <> -1 Then
+            MessageBox.Show("A budget name can't contain any of these characters: \ / : * ? "" < > |", "MoneyPlan", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            p = ""
+        End If
         If p <> "" Then
             strRealBudgetInUse = p
 

@@ -76,7 +76,7 @@ Public Class frmComment
             FileClose(FileArray)
 
             FileOpen(1, CommonDirectory & "\" & "Comments.txt", OpenMode.Input)
-            FileOpen(2, CommonDirectory & "\" & "Comments - Buf.txt", OpenMode.Append)
+            FileOpen(2, CommonDirectory & "\" & "Comments - Buf.txt", OpenMode.Output)
 
             While Not EOF(1)
                 Input(1, strCellText)
@@ -84,7 +84,8 @@ Public Class frmComment
 
                 ' An empty current cell never matches, so every entry is copied unchanged.
                 If strCellText = strCurrentCellText And strCurrentCellText <> "" Then
-                    strComment = txtComment.Text
+                    ' A double quote would end the quoted field early when Input reads it back.
+                    strComment = Replace(txtComment.Text, """", "''")
                     booEntryFound = True
 
                     ' An emptied comment box removes the cell's entry.
@@ -106,7 +107,7 @@ Public Class frmComment
 
         ' This also creates the file when it does not exist yet.
         If booEntryFound = False And strCurrentCellText <> "" Then
-            strComment = txtComment.Text
+            strComment = Replace(txtComment.Text, """", "''")
             strCellText = strCurrentCellText
 
             ReDim FileArray(0)

@@ -285,6 +285,12 @@ Partial Public Class frmMain
                 Exit Sub
             End If
 
+            'checks for characters a file name can't hold (the name becomes the budget's file names)-----------
+            If strBudgetName.IndexOfAny("\/:*?""<>|".ToCharArray()) <> -1 Then
+                MessageBox.Show("A budget name can't contain any of these characters: \ / : * ? "" < > |", "MoneyPlan", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                Continue While
+            End If
+
             'checks if budget registry exists -----------------------------------------------------------
             If File.Exists(CommonDirectory & "\BudgetFileRegistry.txt") Then
                 FileClose(1)

@@ -42,6 +42,11 @@ Public Class BudgetTests
                  Forms.frmMain.NewBudgetToolStripMenuItem.PerformClick()
                  Pump()
                  Assert.Contains(lstDialogs, Function(s) s.Contains("Name already taken"))
+                 ' A name that a file name can't hold is refused before the registry is written.
+                 Answer("=Car/Boat", "OK", "=")
+                 Forms.frmMain.NewBudgetToolStripMenuItem.PerformClick()
+                 Pump()
+                 Assert.Contains(lstDialogs, Function(s) s.Contains("can't contain"))
                  Assert.Equal("""Home"",""Work"",", DataLines("BudgetFileRegistry.txt")(0))
                  Assert.True(File.Exists(Path.Combine(CommonDirectory, "Work_Bud.txt")) And File.Exists(Path.Combine(CommonDirectory, "Work_Inc.txt")))
                  Assert.Equal("""Housing"",""Utilities"",""Food"",""Transportation"",""Recreation"",""Miscellaneous"",", DataLines("Work_Cat.txt")(0))
@@ -116,6 +121,12 @@ Public Class BudgetTests
                  Pump()
                  With Forms.frmSavedBudgets
                      Assert.Same(.ContextMenuStrip1, .lstBudgets.ContextMenuStrip)
+                     ' Delete with no budget selected deletes nothing.
+                     .lstBudgets.SelectedIndex = -1
+                     Answer("OK")
+                     .DeleteToolStripMenuItem.PerformClick()
+                     Assert.Equal(2, .lstBudgets.Items.Count)
+                     Assert.Equal("""Home"",""Work"",", DataLines("BudgetFileRegistry.txt")(0))
                      .lstBudgets.SelectedItem = "Home"
                      Answer("OK")
                      .DeleteToolStripMenuItem.PerformClick()
@@ -141,6 +152,10 @@ Public Class BudgetTests
                  Dim strHist = "HistoricalBudgets\Historical Budget_" & Today.Month & Today.Year
                  Assert.Equal(DataLines("Home_Bud.txt"), DataLines(strHist & "_Bud.txt"))
                  Assert.Equal(DataLines("Home_Cat.txt"), DataLines(strHist & "_Cat.txt"))
+                 Answer("=Car/Boat", "OK")
+                 Forms.frmBudget.cmdSaveAs.PerformClick()
+                 Assert.Contains(lstDialogs, Function(s) s.Contains("can't contain"))
+                 Assert.Equal("Edit Budget - Home", Forms.frmBudget.Text)
                  Answer("=Copy")
                  Forms.frmBudget.cmdSaveAs.PerformClick()
                  Assert.Equal(DataLines("Home_Bud.txt"), DataLines("Copy_Bud.txt"))
@@ -226,11 +241,17 @@ Public Class BudgetTests
                  frm.CommentToolStripMenuItem.PerformClick()
                  Pump()
                  Assert.Equal("Rent", Forms.frmComment.lblCellName.Text)
-                 Forms.frmComment.txtComment.Text = "Due on the 1st"
+                 Forms.frmComment.txtComment.Text = "Due on the ""1st"""
                  Forms.frmComment.cmdDone.PerformClick()
-                 Assert.Equal({"""Rent"",""Due on the 1st"""}, DataLines("Comments.txt"))
+                 ' A second comment rewrites the file, which must still read back the first one.
+                 frm.fxgExpBudget.CurrentCell = frm.fxgExpBudget(0, 1)
+                 frm.CommentToolStripMenuItem.PerformClick()
+                 Pump()
+                 Forms.frmComment.txtComment.Text = "Monthly"
+                 Forms.frmComment.cmdDone.PerformClick()
+                 Assert.Equal({"""Rent"",""Due on the ''1st''""", """Boat"",""Monthly"""}, DataLines("Comments.txt"))
                  Raise(frm, "fxgExpBudget_CellMouseEnter", frm.fxgExpBudget, New DataGridViewCellEventArgs(0, 0))
-                 Assert.Equal("Due on the 1st", CommentToolTip.GetToolTip(frm.fxgExpBudget))
+                 Assert.Equal("Due on the ''1st''", CommentToolTip.GetToolTip(frm.fxgExpBudget))
              End Sub)
     End Sub
 
