@@ -25,6 +25,7 @@ Partial Public Class frmMain
         Dim strTokens() As String
         Dim strValues() As String
         Dim intTransCntr As Int32 = 0
+        Dim strFailed As String = ""
         DLFTP(False, CommonDirectory & "\MobileTransactions.txt", LCase("MobileTransactions " + My.Settings.strUserPin + " .txt"), "ftpuser", "<FTP_PASSWORD>", "ftp://ftpuser@ftp.sample-host.example/public_html/mobile_transactions/")
         If booNoFile = False Then
             If System.IO.File.Exists(CommonDirectory & "\MobileTransactions.txt") Then
@@ -78,6 +79,8 @@ Partial Public Class frmMain
                         intTransCntr = intTransCntr + 1
                     Catch ex As Exception
                         MsgBox("Error during import - " & ex.Message, MsgBoxStyle.Critical, "Import Error")
+                        'Keep the failed transaction so that it goes back to the server below
+                        strFailed = strFailed & strTokens(i) & "#"
                     End Try
                 Next
 
@@ -86,13 +89,22 @@ Partial Public Class frmMain
 
                 'Although we successfully logged the mobile transactions, we didn't really delete them from the server.  So delete them since they are now in the transaction file.
                 DLFTP(True, CommonDirectory & "\MobileTransactions.txt", LCase("MobileTransactions " + My.Settings.strUserPin + " .txt"), "ftpuser", "<FTP_PASSWORD>", "ftp://ftpuser@ftp.sample-host.example/public_html/mobile_transactions/")
+
+                'Put the ones that failed back on the server so that they are not lost
+                If strFailed <> "" Then
+                    System.IO.File.WriteAllText(CommonDirectory & "\MobileTransactions.txt", strFailed)
+                    My.Computer.Network.UploadFile(CommonDirectory & "\MobileTransactions.txt", "ftp://ftpuser@ftp.sample-host.example/public_html/mobile_transactions/" & LCase("MobileTransactions " + My.Settings.strUserPin + " .txt"), "ftpuser", "<FTP_PASSWORD>", False, 100000)
+                    Kill(CommonDirectory & "\MobileTransactions.txt")
+                End If
             End If
         End If
 
         booMobileSynced = True
         intMobileSyncedCnt = intTransCntr
-        timStatusBlinker.Enabled = False
-        toolStatusMsg.Visible = False
+        BeginInvoke(New Action(Sub()
+                                   timStatusBlinker.Enabled = False
+                                   toolStatusMsg.Visible = False
+                               End Sub))
     End Sub
 #End Region
 
@@ -257,7 +269,7 @@ Partial Public Class frmMain
         Dim intCntr As Int32
 
         'break the email addresses into an array so they can be added to the email
-        strArray = ToAddress.Split(New Char() {" "c})
+        strArray = ToAddress.Split(New Char() {" "c}, StringSplitOptions.RemoveEmptyEntries)
 
         'Declare email objects
         Dim message As New MailMessage()

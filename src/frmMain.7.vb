@@ -104,10 +104,13 @@ Partial Public Class frmMain
         strVersionCur = strVersionCur.Replace(".", "")
 
         DLFTP(False, CommonDirectory & "\VersionNumber.txt", "VersionNumber.txt", "ftpuser", "<ftp-password>", "ftp://ftpuser@ftp.downloads.example/public_html/")
-        FileClose(1)
-        FileOpen(1, CommonDirectory & "\VersionNumber.txt", OpenMode.Input, OpenAccess.Default, OpenShare.Default)
-        Input(1, strLine)
-        FileClose(1)
+        'A failed download has shown its message and left no file to read
+        If File.Exists(CommonDirectory & "\VersionNumber.txt") Then
+            FileClose(1)
+            FileOpen(1, CommonDirectory & "\VersionNumber.txt", OpenMode.Input, OpenAccess.Default, OpenShare.Default)
+            Input(1, strLine)
+            FileClose(1)
+        End If
 
         If Val(strLine) > Val(strVersionCur) Then
             If Invoke(New Func(Of DialogResult)(Function() MessageBox.Show("You have an old version of MoneyPlan, would you like to download the update?", "MoneyPlan", MessageBoxButtons.YesNo, MessageBoxIcon.Question))) = DialogResult.Yes Then
@@ -127,18 +130,23 @@ Partial Public Class frmMain
                 If Invoke(New Func(Of DialogResult)(Function() MessageBox.Show("MoneyPlan needs to close to complete the update.  Continue?", "MoneyPlan", MessageBoxButtons.OKCancel, MessageBoxIcon.Question))) = DialogResult.OK Then
 
                     Shell(strMoneyPlanPath & "\" & "MoneyPlanUpdator.exe", AppWinStyle.MinimizedFocus, False)
-                    Me.Close()
+                    Invoke(New Action(AddressOf Me.Close))
+                    Exit Sub
                 End If
             End If
-        Else
+        ElseIf strLine <> "" Then
             Kill(CommonDirectory & "\VersionNumber.txt")
-            toolStatusMsg.Visible = False
-            timStatusBlinker.Enabled = False
-            Invoke(New Action(Sub() MessageBox.Show("Finished checking for updates... You have the latest version.", "MoneyPlan", MessageBoxButtons.OK, MessageBoxIcon.Information)))
+            Invoke(New Action(Sub()
+                                  toolStatusMsg.Visible = False
+                                  timStatusBlinker.Enabled = False
+                                  MessageBox.Show("Finished checking for updates... You have the latest version.", "MoneyPlan", MessageBoxButtons.OK, MessageBoxIcon.Information)
+                              End Sub))
         End If
 
-        timStatusBlinker.Enabled = False
-        toolStatusMsg.Visible = False
+        BeginInvoke(New Action(Sub()
+                                   timStatusBlinker.Enabled = False
+                                   toolStatusMsg.Visible = False
+                               End Sub))
 
 
     End Sub

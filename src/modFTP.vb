@@ -61,15 +61,15 @@ Module modFTP
     End Sub
 
     ''' <summary>
-    ''' Any error is swallowed by the empty Catch, so callers get no sign of failure.
+    ''' Returns the file's text; any error is shown and Nothing is returned.
     ''' </summary>
-    Public Sub FtpFile(ByVal URL As String, ByVal user_name As String, ByVal password As String)
+    Public Function FtpFile(ByVal URL As String, ByVal user_name As String, ByVal password As String) As String
         Dim response As WebResponse = Nothing
 
         Try
-            Dim reqFTP As FileWebRequest
+            Dim reqFTP As FtpWebRequest
             ' Create the request object from the URL provided
-            reqFTP = DirectCast(FileWebRequest.Create(URL), FileWebRequest)
+            reqFTP = DirectCast(FtpWebRequest.Create(URL), FtpWebRequest)
             ' Specify the command to be executed.
             reqFTP.Method = WebRequestMethods.Ftp.DownloadFile
             ' Provide the WebPermission Credintials
@@ -86,14 +86,17 @@ Module modFTP
 
             While count > 0
                 bytesread += count
+                response_string &= System.Text.Encoding.Default.GetString(buffer, 0, count)
                 count = answerstream.Read(buffer, 0, 1024)
-                response_string &= count
             End While
             ' Reading is done. Close network stream 
             answerstream.Close()
+            Return response_string
 
-        Catch
-
+        Catch ex As Exception
+            MsgBox(ex.Message, MsgBoxStyle.Critical)
+        Finally
+            If response IsNot Nothing Then response.Close()
         End Try
-    End Sub
+    End Function
 End Module

@@ -23,6 +23,13 @@ Public Class NetworkTests
                  Forms.frmMain.DownloadMobileTransactionsToolStripMenuItem.PerformClick()
                  WaitFor(Function() Forms.frmMain.lstNotifications.Items.Contains("Sync complete, no mobile transactions found."))
                  Assert.Equal(2, DataLines("Transactions.txt").Length)
+                 'a line that can't be read stays on the server for a later sync; the others are taken
+                 Ftp(strMobileDir & strFile, WebRequestMethods.Ftp.UploadFile, "3," & strDay & ",Lunch,9.00,Food#4,someday,Snack,2.00,Food#")
+                 Forms.frmMain.DownloadMobileTransactionsToolStripMenuItem.PerformClick()
+                 WaitFor(Function() Forms.frmMain.lstNotifications.Items.Contains("Successfully synced 1 mobile transactions."))
+                 Assert.Contains(lstDialogs, Function(s) s.Contains("Error during import"))
+                 Assert.Equal(3, DataLines("Transactions.txt").Length)
+                 Assert.Equal("4,someday,Snack,2.00,Food#", Ftp(strMobileDir & strFile, WebRequestMethods.Ftp.DownloadFile))
              End Sub)
     End Sub
 
@@ -93,6 +100,15 @@ Public Class NetworkTests
                  Forms.frmMain.CheckForUpdatesToolStripMenuItem.PerformClick()
                  WaitFor(Function() lstDialogs.Any(Function(s) s.Contains("You have the latest version")))
                  Assert.False(File.Exists(Path.Combine(CommonDirectory, "VersionNumber.txt")))
+             End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub FtpFileReturnsTheFilesText()
+        OnUi(Sub()
+                 NewDataFolder()
+                 Dim strUrl = "ftp://ftp.downloads.example/public_html/VersionNumber.txt"
+                 Assert.Equal(Ftp(strUrl, WebRequestMethods.Ftp.DownloadFile), FtpFile(strUrl, "ftpuser", "<ftp-password>"))
              End Sub)
     End Sub
 
