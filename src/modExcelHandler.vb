@@ -37,27 +37,29 @@ Module modExcelHandler
 
             excelObj = Activator.CreateInstance(excelApplicationType)
 
-            ' Open and set a workbook
-            Dim wbs As Excel.Workbooks = excelObj.Workbooks
-            ' The third argument, ReadOnly, is False, so the workbook opens writable and Save
-            ' below writes back to the same file.
-            Dim workbook As Excel.Workbook =
-                wbs.Open(oFile.FullName, , False)
+            Try
+                ' Open and set a workbook
+                Dim wbs As Excel.Workbooks = excelObj.Workbooks
+                ' The third argument, ReadOnly, is False, so the workbook opens writable and Save
+                ' below writes back to the same file.
+                Dim workbook As Excel.Workbook =
+                    wbs.Open(oFile.FullName, , False)
 
-            ' Sheets is 1-based, so this is the first sheet in tab order.
-            Dim worksheet As Excel.Worksheet = workbook.Sheets(1)
+                ' Sheets is 1-based, so this is the first sheet in tab order.
+                Dim worksheet As Excel.Worksheet = workbook.Sheets(1)
 
-            ' Get access to a cell in the first sheet:
-            Dim _excelCell As Object = worksheet("A1")
+                ' Get access to a cell in the first sheet:
+                Dim _excelCell As Object = worksheet.Range("A1")
 
-            ' Replaces whatever A1 held.
-            _excelCell.Value2 = "I did it again!!!"
+                ' Replaces whatever A1 held.
+                _excelCell.Value2 = "I did it again!!!"
 
-            ' Save file
-            workbook.Save()
-
-            ' Quit Excel.
-            excelObj.Quit()
+                ' Save file
+                workbook.Save()
+            Finally
+                ' Quit Excel, also when the workbook fails to open or save.
+                excelObj.Quit()
+            End Try
 
         End If
     End Sub

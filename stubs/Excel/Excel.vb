@@ -1,5 +1,5 @@
 ' Stand-in for the Microsoft.Office.Interop.Excel types that modExcelHandler uses (Application,
-' Workbooks.Open, Workbook.Sheets/Save, the worksheet's cell by address, Range.Value2, Quit).
+' Workbooks.Open, Workbook.Sheets/Save, Worksheet.Range by address, Range.Value2, Quit).
 ' Excel and its COM interop are not to be had on Mono/Linux. Workbooks are kept in memory; there
 ' is no spreadsheet writer here, so Save refuses instead of pretending to have written the file.
 Imports System.Collections.Generic
@@ -71,9 +71,9 @@ Namespace Microsoft.Office.Interop.Excel
         Private ReadOnly mcolCells As New Dictionary(Of String, Range)(StringComparer.OrdinalIgnoreCase)
 
         ''' <summary>The cell at an address such as "A1".</summary>
-        Default Public ReadOnly Property Item(ByVal Cell As Object) As Range
+        Public ReadOnly Property Range(ByVal Cell1 As Object) As Range
             Get
-                Dim strAddress As String = CStr(Cell)
+                Dim strAddress As String = CStr(Cell1)
                 If Not mcolCells.ContainsKey(strAddress) Then mcolCells(strAddress) = New Range()
                 Return mcolCells(strAddress)
             End Get
