@@ -148,7 +148,7 @@ Module Module1
         ' A selected month before today's picks the historical budget snapshot for that month. Its
         ' name joins the month number and the year with no separator or padding.
         ' My.Settings.BudgetInUse is overwritten here.
-        If intYear < Date.Today.Year Or datConvertDate.Month < Date.Today.Month Then
+        If intYear < Date.Today.Year Or (intYear = Date.Today.Year And datConvertDate.Month < Date.Today.Month) Then
             My.Settings.BudgetInUse = "HistoricalBudgets\" & "Historical Budget_" & datConvertDate.Month & datConvertDate.Year
             strFileName = CommonDirectory & "\" & My.Settings.BudgetInUse & "_Bud.txt"
         Else

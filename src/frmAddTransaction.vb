@@ -152,13 +152,14 @@ Public Class frmAddTransaction
                             cmbCategory.Items.Add(strCategory)
                             cmbCategory.Text = strCategory
                         End If
-                        ' If no asset id matches, the loop ends with the last asset selected.
+                        ' If no asset id matches, "Do not associate" is selected again.
                         For I = 0 To cmbAsset.Items.Count - 1
                             cmbAsset.SelectedIndex = I
                             If Val(Mid(cmbAsset.Text, 1, 3)) = intAssetNum Then
                                 Exit For
                             End If
                         Next
+                        If I = cmbAsset.Items.Count Then cmbAsset.SelectedIndex = 0
                     End If
                 Loop
                 FileClose(1)
@@ -169,7 +170,7 @@ Public Class frmAddTransaction
         txtDedName2.Text = My.Settings.strDedName2
         txtDedName3.Text = My.Settings.strDedName3
         txtDedName4.Text = My.Settings.strDedName4
-        If cmbDeductionsCategory.Items.Count > 0 Then
+        If cmbDeductionsCategory.Items.Count > My.Settings.intDedCat Then
             ' The saved index must be below the item count, or setting SelectedIndex throws.
             cmbDeductionsCategory.SelectedIndex = My.Settings.intDedCat
         End If
@@ -187,7 +188,7 @@ Public Class frmAddTransaction
         ' text. The stored amount goes through RemNonNums first.
         If Val(txtAmount.Text) <> 0 And txtDescription.Text <> "" And cmbCategory.Text <> "" Then
             ' This jumps into the Else branch so this case shows the same missing-fields message.
-            If cmbCategory.SelectedIndex = 0 And cmbDeductionsCategory.Text = "" And My.Settings.booAdvancedTrans = True And txtDed1.Text <> "" And txtDed2.Text <> "" And txtDed3.Text <> "" And txtDed4.Text <> "" Then
+            If cmbCategory.SelectedIndex = 0 And cmbDeductionsCategory.Text = "" And My.Settings.booAdvancedTrans = True And (txtDed1.Text <> "" Or txtDed2.Text <> "" Or txtDed3.Text <> "" Or txtDed4.Text <> "") Then
                 GoTo NotEnoughInfo
             End If
 
@@ -214,7 +215,7 @@ Public Class frmAddTransaction
                 End If
                 strDate = Format(datDate.Value, "dd-MMM-yy")
                 strCategory = cmbCategory.Text
-                strDescript = txtDescription.Text
+                strDescript = Replace(txtDescription.Text, Chr(34), "''")     'A double quote would end the field early when the file is read back
                 intAssetNum = Val(Mid(cmbAsset.Text, 1, 3))
                 sinAmount = Val(RemNonNums(txtAmount.Text))
                 FileClose(1)
@@ -258,7 +259,7 @@ Public Class frmAddTransaction
                         If intTransNum = intTransNumEdit Then
                             strDate = Format(datDate.Value, "dd-MMM-yy")
                             strCategory = cmbCategory.Text
-                            strDescript = txtDescription.Text
+                            strDescript = Replace(txtDescription.Text, Chr(34), "''")
                             intAssetNum = Val(Mid(cmbAsset.Text, 1, 3))
                             sinAmount = Val(RemNonNums(txtAmount.Text))
                         End If
@@ -421,7 +422,7 @@ NotEnoughInfo:
                         End If
                         strDate = Format(datDate.Value, "dd-MMM-yy")
                         strCategory = cmbDeductionsCategory.Text
-                        strDescript = tbx.Text & " - " & txtDescription.Text
+                        strDescript = Replace(tbx.Text & " - " & txtDescription.Text, Chr(34), "''")
                         intAssetNum = 0
                         sinAmount = Val(RemNonNums(tbv.Text))
                         FileClose(1)
@@ -459,7 +460,7 @@ NotEnoughInfo:
                 ReDim Preserve intCatSearchCount(I)
             Next I
 
-            strSearchText = txtDescription.Text.ToString.Split(" ")
+            strSearchText = txtDescription.Text.ToString.Split(" ".ToCharArray, StringSplitOptions.RemoveEmptyEntries)
             For I = 0 To strSearchText.Count - 1
                 strSearchText(I) = LCase(strSearchText(I))
             Next I

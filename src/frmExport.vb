@@ -38,40 +38,43 @@ Public Class frmExport
 
                 WriteLine(2, "Date", "Budget Category", "Description", "Amount", "Asset #", "Transaction #")
 
-                'read Transactions file until end
-                While Not EOF(1)
+                Try
+                    'read Transactions file until end
+                    While Not EOF(1)
 
-                    'Input all lines from Transactions.txt and set to variables
-                    Input(1, strDate)
-                    Input(1, strCategory)
-                    Input(1, strDescript)
-                    ' Each record is six fields in this fixed order. The reads must match the
-                    ' Transactions.txt layout, or every later field shifts.
-                    Input(1, sinAmount)
-                    Input(1, intAssetNum)
-                    Input(1, intTransNum)
+                        'Input all lines from Transactions.txt and set to variables
+                        Input(1, strDate)
+                        Input(1, strCategory)
+                        Input(1, strDescript)
+                        ' Each record is six fields in this fixed order. The reads must match the
+                        ' Transactions.txt layout, or every later field shifts.
+                        Input(1, sinAmount)
+                        Input(1, intAssetNum)
+                        Input(1, intTransNum)
 
-                    'Convert date to date-type for month comparison
-                    datConvertDate = CDate(strDate)
+                        'Convert date to date-type for month comparison
+                        datConvertDate = CDate(strDate)
 
-                    'Make money outflows negative (-) if setting checked.
-                    If datConvertDate.Date >= datFrom.Value.Date And datConvertDate.Date <= datTo.Value Then
-                        ' The sign is flipped for every category except "Income", savings accounts
-                        ' included. This happens before the category filter.
-                        If strCategory <> "Income" And chkOutflowNegative.Checked Then
-                            sinAmount = -sinAmount
+                        'Make money outflows negative (-) if setting checked.
+                        If datConvertDate.Date >= datFrom.Value.Date And datConvertDate.Date <= datTo.Value Then
+                            ' The sign is flipped for every category except "Income", savings accounts
+                            ' included. This happens before the category filter.
+                            If strCategory <> "Income" And chkOutflowNegative.Checked Then
+                                sinAmount = -sinAmount
+                            End If
+
+                            'write all transactions in user-defined date range to the csv file.
+                            If strCategory = cmbCategory.Text Or cmbCategory.Text = "All Transactions" Then
+                                WriteLine(2, strDate, strCategory, strDescript, sinAmount, intAssetNum, intTransNum)
+                            End If
+
                         End If
 
-                        'write all transactions in user-defined date range to the csv file.
-                        If strCategory = cmbCategory.Text Or cmbCategory.Text = "All Transactions" Then
-                            WriteLine(2, strDate, strCategory, strDescript, sinAmount, intAssetNum, intTransNum)
-                        End If
+                    End While
 
-                    End If
-
-                End While
-
-                FileClose(1, 2)
+                Finally
+                    FileClose(1, 2)       'Also when a record can't be read, so neither file stays open
+                End Try
 
                 intMessage = MsgBox("Export complete.", MsgBoxStyle.Information, "Export Complete")
                 Me.Close()

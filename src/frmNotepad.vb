@@ -9,16 +9,21 @@ Public Class frmNotepad
         FileClose(1)
         strNote = txtNotes.Text
         FileOpen(1, CommonDirectory & "\Notepad.txt", OpenMode.Output)
-        WriteLine(1, strNote)
+        WriteLine(1, Split(strNote, Chr(34)))     'Each double quote ends one field and starts the next, as Input stops at a quote
         FileClose(1)
     End Sub
 
     Private Sub frmNotepad_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        Dim strPart As String = ""
         Me.Owner = frmMain
         If File.Exists(CommonDirectory & "\Notepad.txt") = True Then
             FileClose(1)
             FileOpen(1, CommonDirectory & "\Notepad.txt", OpenMode.Input)
             Input(1, strNote)
+            Do Until EOF(1)
+                Input(1, strPart)
+                strNote = strNote & Chr(34) & strPart
+            Loop
             FileClose(1)
             txtNotes.Text = strNote
         End If

@@ -624,6 +624,7 @@ Public Class frmSpendingHistory
                         End If
                     End If
                 Loop
+                FileClose(1)
                 fxgBalance.Item(1, i).Value = Format(sinTemp4, "#0.00")
             End If
         Next
@@ -693,6 +694,7 @@ Public Class frmSpendingHistory
                         End If
                     End If
                 Loop
+                FileClose(1)
                 ' Formatted text goes in the grid, and the chart reads its Y values from this same
                 ' text.
                 fxgBalance.Item(1, i).Value = Format(sinTemp4, "#0.00")
@@ -760,6 +762,7 @@ Public Class frmSpendingHistory
                         End If
                     End If
                 Loop
+                FileClose(1)
                 fxgBalance.Item(1, i).Value = Format(sinTemp4, "#0.00")
             End If
         Next

@@ -240,7 +240,7 @@ Public Class frmTransactions
             ' Moving the pointer past this edge toggles between the income and expense grids.
             ' booAlreadySwitched latches after one toggle, so further move events do nothing until
             ' the pointer comes back left of the edge.
-            If e.X > Me.Width + Me.Left - 30 And Not booAlreadySwitched Then
+            If e.X > Me.Width - 30 And Not booAlreadySwitched Then
                 If booSmallModeShowExpenses Then
                     booSmallModeShowExpenses = False
                     fxgIncome.Visible = True
@@ -263,7 +263,7 @@ Public Class frmTransactions
                     lblToggleIncExp.Text = "Show Income"
                 End If
                 booAlreadySwitched = True
-            ElseIf e.X <= Me.Width + Me.Left - 30 Then
+            ElseIf e.X <= Me.Width - 30 Then
                 booAlreadySwitched = False
             End If
         End If
@@ -360,7 +360,7 @@ Public Class frmTransactions
         ' SAVINGS, MONTHLY BUDGET and INACTIVE are summary rows and cannot be used as a filter.
         ' The MouseEnter and MouseLeave handlers must exclude the same three names, or a highlight
         ' would never be cleared.
-        If e.ColumnIndex = 0 And fxgCatTotals(0, e.RowIndex).Value <> "SAVINGS" And fxgCatTotals(0, e.RowIndex).Value <> "MONTHLY BUDGET" And fxgCatTotals(0, e.RowIndex).Value <> "INACTIVE" Then
+        If e.ColumnIndex = 0 AndAlso e.RowIndex >= 0 AndAlso fxgCatTotals(0, e.RowIndex).Value <> "SAVINGS" AndAlso fxgCatTotals(0, e.RowIndex).Value <> "MONTHLY BUDGET" AndAlso fxgCatTotals(0, e.RowIndex).Value <> "INACTIVE" Then
             'Go through fxgExpend and hide all rows whose category (column 3), with or without a leading ">", doesn't equal the clicked cell
 
             For intRow = 0 To fxgExpend.RowCount - 1
@@ -393,7 +393,7 @@ Public Class frmTransactions
         Call LoadCommentsIntoToolTips(fxgCatTotals, 0, e.RowIndex)
 
         'Highlight cell so user knows they can click on it to see associated transactions
-        If e.ColumnIndex = 0 Then
+        If e.ColumnIndex = 0 And e.RowIndex >= 0 Then
             If fxgCatTotals(0, e.RowIndex).Value <> "MONTHLY BUDGET" And fxgCatTotals(0, e.RowIndex).Value <> "SAVINGS" And fxgCatTotals(0, e.RowIndex).Value <> "INACTIVE" Then
                 fxgCatTotals(e.ColumnIndex, e.RowIndex).Style.BackColor = Color.Silver
             End If
@@ -403,7 +403,7 @@ Public Class frmTransactions
 
     Private Sub fxgCatTotals_CellMouseLeave(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles fxgCatTotals.CellMouseLeave
 
-        If e.ColumnIndex = 0 Then
+        If e.ColumnIndex = 0 And e.RowIndex >= 0 Then
             If fxgCatTotals(0, e.RowIndex).Value <> "MONTHLY BUDGET" And fxgCatTotals(0, e.RowIndex).Value <> "SAVINGS" And fxgCatTotals(0, e.RowIndex).Value <> "INACTIVE" Then
                 fxgCatTotals(0, e.RowIndex).Style.BackColor = Color.White
             End If
@@ -719,7 +719,9 @@ Public Class frmTransactions
         ' Only the month and year of the chosen day are used.
         intSelectedYear = calMonthPicker.SelectionStart.Year
         intSelectedMonth = calMonthPicker.SelectionStart.Month
-        If booShowByMonth = True Then
+        If booShowEverything Then
+            'All transactions stay shown, under their own title and labels
+        ElseIf booShowByMonth = True Then
             lblTransFilterTitle.Text = MonthName(intSelectedMonth, False) & " " & intSelectedYear
             lblTotalIncomeLabel.Text = "Total Income - " & Mid(MonthName(intSelectedMonth, False), 1, 3) & " " & intSelectedYear
             lblTotalSpendingLabel.Text = "Total Spending - " & Mid(MonthName(intSelectedMonth, False), 1, 3) & " " & intSelectedYear

@@ -78,6 +78,9 @@ Public Class TransactionTests
                      Pump()
                      Assert.Equal(2, .fxgExpend.RowCount)
                      Assert.Equal("Unspent Budget - " & Format(Today.AddMonths(-1), "MMM yyyy"), .lblUnspentBudLabel.Text)
+                     .calMonthPicker.SetDate(New Date(Today.Year + 1, 1, 15))
+                     Pump()
+                     Assert.Equal("$  1,550.00", .lblBudget.Text) 'a later year shows the live budget
                      Raise(.lblShowByYearButton, "OnClick")
                      Assert.Equal("N/A", .lblUnspentBudget.Text)
                  End With
@@ -175,6 +178,17 @@ Public Class TransactionTests
                  End With
                  Assert.Equal("Hotel", Forms.frmAddTransaction.txtDescription.Text)
                  Forms.frmAddTransaction.cmdCancel.PerformClick()
+                 ' A record tied to an asset no longer in Assets.txt, edited with a double quote in its description
+                 Put("Assets.txt", "1,'Car',5000,0,'" & D(1, 1) & "',''", "2,'House',9000,0,'" & D(1, 1) & "',''")
+                 File.AppendAllLines(Path.Combine(CommonDirectory, "Transactions.txt"), {"""" & D(0, 1) & """,""Transportation"",""Tires"",300,3,8"})
+                 UpdateTransactions()
+                 Forms.frmTransactions.fxgExpend.CurrentCell = Forms.frmTransactions.fxgExpend(1, ExpendRow(8))
+                 Raise(Forms.frmTransactions.fxgExpend, "OnCellDoubleClick", New DataGridViewCellEventArgs(1, ExpendRow(8)))
+                 Assert.Equal("Do not associate", Forms.frmAddTransaction.cmbAsset.Text)
+                 Forms.frmAddTransaction.txtDescription.Text = "Tires 16"""
+                 Forms.frmAddTransaction.cmdPost.PerformClick()
+                 Assert.EndsWith(",""Transportation"",""Tires 16''"",300,0,8", DataLines("Transactions.txt").Last)
+                 Assert.Equal(4, Forms.frmTransactions.fxgExpend.RowCount)
              End Sub)
     End Sub
 
@@ -200,6 +214,7 @@ Public Class TransactionTests
         OnUi(Sub()
                  StartWithData()
                  Settings.booAdvancedTrans = True
+                 Settings.intDedCat = 9     'saved while the budget had more categories
                  Forms.frmMain.AddTransactionToolStripMenuItem.PerformClick()
                  With Forms.frmAddTransaction
                      .cmbCategory.SelectedIndex = 0
@@ -315,6 +330,10 @@ Public Class TransactionTests
                  End With
                  Forms.frmMain.NotepadToolStripMenuItem.PerformClick()
                  Assert.Equal("Call the bank" & vbCrLf & "Line two", Forms.frmNotepad.txtNotes.Text)
+                 Forms.frmNotepad.txtNotes.Text = "Buy 2"" pipe, then call" & vbCrLf & "Line two"
+                 Forms.frmNotepad.cmdDone.PerformClick()
+                 Forms.frmMain.NotepadToolStripMenuItem.PerformClick()
+                 Assert.Equal("Buy 2"" pipe, then call" & vbCrLf & "Line two", Forms.frmNotepad.txtNotes.Text)
                  ' Text left open at File > Exit is saved too.
                  Forms.frmNotepad.txtNotes.Text = "Left open"
                  Forms.frmMain.ExitToolStripMenuItem.PerformClick()
