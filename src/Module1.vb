@@ -731,10 +731,11 @@ Module Module1
 
                 ' Steps forward from the start date until strictly past the last paid due date.
                 ' Example: start on the 15th, last paid due date two months later: the result is
-                ' the 15th three months after the start.
+                ' the 15th three months after the start. Each step counts from the start date, so
+                ' a start on the 31st is not held at the 28th after February.
                 While datDueDate >= datConvertDate
 
-                    datConvertDate = datConvertDate.AddMonths(1)
+                    datConvertDate = CDate(strInitialDate).AddMonths(DateDiff(DateInterval.Month, CDate(strInitialDate), datConvertDate) + 1)
 
                 End While
 
@@ -742,14 +743,14 @@ Module Module1
 
                 While datDueDate >= datConvertDate
 
-                    datConvertDate = datConvertDate.AddMonths(3)
+                    datConvertDate = CDate(strInitialDate).AddMonths(DateDiff(DateInterval.Month, CDate(strInitialDate), datConvertDate) + 3)
 
                 End While
 
             ElseIf strInterval = "Annually" Then
                 While datDueDate >= datConvertDate
 
-                    datConvertDate = datConvertDate.AddYears(1)
+                    datConvertDate = CDate(strInitialDate).AddYears(DateDiff(DateInterval.Year, CDate(strInitialDate), datConvertDate) + 1)
 
                 End While
 
@@ -874,8 +875,9 @@ Module Module1
                 Input(1, strYearIndex)
 
 
-                ' An empty last-deposit date in the savings file makes this conversion fail.
-                datLastDepDate = CDate(strYearIndex)
+                ' With no last deposit date, the start date is used instead, as the deposit
+                ' routine does.
+                If strYearIndex <> "" Then datLastDepDate = CDate(strYearIndex) Else datLastDepDate = CDate(strBlank)
 
                 If File.Exists(CommonDirectory & "\Transactions.txt") Then
                     FileClose(3)
@@ -1113,6 +1115,7 @@ Module Module1
 
                                             End While
                                             FileClose(3)
+                                        End If
 
                                             FileOpen(3, CommonDirectory & "\SavingsAccounts - " & strSavName & ".txt", OpenMode.Append)
                                             ' Per-account history record: deposit date, deposit
@@ -1120,7 +1123,6 @@ Module Module1
                                             WriteLine(3, strYearIndex, sinBlank4, sinBlank3)
                                             FileClose(3)
 
-                                        End If
                                         booDepositsMade = True
 
                                     Else
@@ -1437,6 +1439,8 @@ Module Module1
                 If strMethodPayment = "Automatic Withdrawal" Then
 
                     CalcDueDate()
+                    ' A two-digit year read into the 1900s is moved to the 2000s, as the notices do.
+                    If datConvertDate.Year < 2000 Then datConvertDate = datConvertDate.AddYears(100)
                     ' Bills due today are not paid until tomorrow.
                     If datConvertDate.Date < Date.Today.Date Then
 

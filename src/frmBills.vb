@@ -272,9 +272,9 @@ Public Class frmBills
             If Mid(Microsoft.VisualBasic.Right(fxgBills(2, i).Value, 4), 1, 2) = "19" Then      'Tests whether or not date is 1900s and corrects
                 fxgBills(2, i).Value = CDate(fxgBills(2, i).Value).AddYears(100)                'to a 2000s date
             End If
-            ' Paid bills are always white whatever their date. The fixed 14-day cut means the
-            ' yellow band reaches only as far as the smaller of 14 and My.Settings.intSoonBills.
-            If fxgBills(2, i).Value > Today.AddDays(14) Or fxgBills(4, i).Value = "PAID" Then
+            ' Paid bills are always white whatever their date; the yellow band reaches as far
+            ' as My.Settings.intSoonBills.
+            If fxgBills(2, i).Value > Today.AddDays(My.Settings.intSoonBills) Or fxgBills(4, i).Value = "PAID" Then
                 fxgBills.Rows.Item(i).DefaultCellStyle.BackColor = Color.White                  'If bill is paid then set background to be white
                 fxgBills.Rows.Item(i).DefaultCellStyle.ForeColor = Color.Black                  'and foreground text to be black
                 fxgBills.Rows.Item(i).DefaultCellStyle.SelectionBackColor = Color.White
@@ -387,6 +387,7 @@ Public Class frmBills
         Dim intChk As Integer        'Holds the return value from the msgbox
         strDatePaid = InputBox("Enter the date the bill was paid.", "Date Paid", Format(Today, "dd-MMM-yy"))   'Input gets date paid
         If strDatePaid = "" Then Exit Sub           'If nothing is entered then exit
+        If Not IsDate(strDatePaid) Then MsgBox(strDatePaid & " is not a date.", MsgBoxStyle.Exclamation, "Date Paid") : Exit Sub
         Dim strActualPaid As String
         strActualPaid = InputBox("Enter the actual amount owing on the bill.  ($)", "Actual Amount Owing", Format(Val(txtAmount.Text), "#0.00"))        'Input gets actual paid
         If strActualPaid = "" Then Exit Sub         'If nothing is entered then exit
@@ -400,12 +401,11 @@ Public Class frmBills
         If intChk = MsgBoxResult.No Then                        'Checks what the return value from the date message box is
             strDueDate = InputBox("Enter the date for which this bill was due on", "Date Bill Was Due", strDueDate)
             If strDueDate = "" Then Exit Sub                    'IF nothing is entered then exit
-            ' An unreadable due date raises an exception here; nothing has been saved yet.
+            If Not IsDate(strDueDate) Then MsgBox(strDueDate & " is not a date.", MsgBoxStyle.Exclamation, "Date Bill Was Due") : Exit Sub
             datConvertDate = CDate(strDueDate)
             strDueDate = Format(datConvertDate, "dd-MMM-yy")
         End If
         sinActualPaid = Val(RemNonNums(strActualPaid))          'Converts string to single
-        ' An entry CDate cannot read raises an exception here, before any file has been written.
         datConvertDate = CDate(strDatePaid)                     'Converts the string to a date
         strDatePaid = Format(datConvertDate, "dd-MMM-yy")       'Formats the date
         intChk = MsgBox("Would you like to post this as a transaction?", MsgBoxStyle.Question + MsgBoxStyle.YesNo, "Post as Transaction?")   'Checks whether or not to post a transaction to the transactions list

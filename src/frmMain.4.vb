@@ -128,7 +128,7 @@ Partial Public Class frmMain
                     ReDim Preserve intBillsDueArray(intBillCounter)
                     CalcDueDate()
                     If datConvertDate.Year < 2000 Then
-                        datConvertDate.AddYears(100)
+                        datConvertDate = datConvertDate.AddYears(100)
                     End If
                     datBillDateArray(intBillCounter) = Format(datConvertDate, "dd-MMM-yyyy")
                     strNameOfService(intBillCounter) = strService

@@ -83,7 +83,7 @@ Partial Public Class frmMain
         If Mid(lstNotifications.Text, 1, 4) = "Bill" Then
             frmBills.Show()
             frmBills.BringToFront()
-            frmActiveForm = frmTransactions
+            frmActiveForm = frmBills
         ElseIf Mid(lstNotifications.Text, 1, 18) = "You have gone over" Then
             frmTransactions.Show()
             frmTransactions.BringToFront()
@@ -191,6 +191,7 @@ Partial Public Class frmMain
                 Dim ImageSize As New Drawing.SizeF(100 * bitmap1.Width / bitmap1.HorizontalResolution, 100 * bitmap1.Height / bitmap1.VerticalResolution)
                 Dim p As New Drawing.PointF((e.PageBounds.Width - ImageSize.Width) / 2, (e.PageBounds.Height - ImageSize.Height) / 2)
                 e.Graphics.DrawImage(bitmap1, 30, 30)
+                bitmap1.Dispose()
             End With
             My.Forms.frmBudget.FormBorderStyle = Windows.Forms.FormBorderStyle.Sizable
 
@@ -400,6 +401,9 @@ Partial Public Class frmMain
 
 
         End If
+        FontExample1.Dispose()
+        FontExample2.Dispose()
+        FontExample3.Dispose()
 
     End Sub
 

@@ -366,7 +366,12 @@ Partial Public Class frmMain
                     frmBudget.PrintForm1.PrinterSettings.DefaultPageSettings.Margins = printingMargins
 
                     ':::::::::::::::::::::::::::::::::::::::PRINT
-                    frmBudget.PrintForm1.Print(frmBudget, PowerPacks.Printing.PrintForm.PrintOption.CompatibleModeClientAreaOnly)
+                    'a failed print still sets the form back below
+                    Try
+                        frmBudget.PrintForm1.Print(frmBudget, PowerPacks.Printing.PrintForm.PrintOption.CompatibleModeClientAreaOnly)
+                    Catch ex As Exception
+                        intCntr = MsgBox("Print failed", MsgBoxStyle.Critical, "Error")
+                    End Try
 
                     With frmBudget
                         ':::::::::::::::::::::::::::::::::::::SET FORM BACK TO NORMAL STATE

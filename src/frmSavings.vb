@@ -662,8 +662,9 @@ Public Class frmSavings
                         fxgSavingsHistory.Item(2, fxgRow).Value = Format(sinBalance, "###,##0.00")  'and place this added result in the blank balance row.
 
                     Else    'if blank row is the first row
-                        ' With no earlier row, the balance comes from this row's amount alone.
-                        fxgSavingsHistory.Item(2, fxgRow).Value = Format(-Val(RemNonNums(fxgSavingsHistory.Item(1, fxgRow).Value)), "###,##0.00")
+                        ' With no earlier row, the balance comes from this row's amount alone; the
+                        ' amount already carries the reversed sign.
+                        fxgSavingsHistory.Item(2, fxgRow).Value = Format(Val(RemNonNums(fxgSavingsHistory.Item(1, fxgRow).Value)), "###,##0.00")
 
 
                     End If

@@ -19,6 +19,9 @@ Public Class BillsTests
                  Assert.Equal(Drawing.Color.Yellow, f.fxgBills.Rows(0).DefaultCellStyle.BackColor)
                  Assert.Contains("Bill Due Soon - Rent - $ 850.00", Forms.frmMain.lstNotifications.Items.Cast(Of String))
                  Handler(f, "fxgBills_CellClick", f.fxgBills, New DataGridViewCellEventArgs(1, 0))
+                 Answer("=notadate", "OK")
+                 f.cmdPay.PerformClick()
+                 Assert.Contains(lstDialogs, Function(s) s.Contains("notadate is not a date"))
                  Answer("=" & Format(Today, "dd-MMM-yy"), "=850", "Yes", "Yes")
                  f.cmdPay.PerformClick()
                  Assert.Single(DataLines("PayHistory1.txt"))
@@ -146,13 +149,14 @@ Public Class BillsTests
         OnUi(Sub()
                  NewDataFolder()
                  Dim strLast = """" & Format(Today.AddYears(-1), "dd-MMM-yy") & """"
-                 WriteBudget("1000", """Car"",10,#TRUE#,0,""SAVINGS""", """Trip"",25,#TRUE#,0,""SAVINGS""")
-                 WriteData("SavingsAccounts.txt", """Car"",""01-Jan-20"",10,0," & strLast, """Trip"",""01-Jan-20"",25,0," & strLast)
+                 WriteBudget("1000", """Car"",10,#TRUE#,0,""SAVINGS""", """Trip"",25,#TRUE#,0,""SAVINGS""", """Gift"",5,#TRUE#,0,""SAVINGS""")
+                 ' Gift has had no deposit yet: its last-deposit date is empty
+                 WriteData("SavingsAccounts.txt", """Car"",""01-Jan-20"",10,0," & strLast, """Trip"",""01-Jan-20"",25,0," & strLast, """Gift"",""01-Jan-20"",5,0,""""")
                  WriteData("Transactions.txt", """" & Format(Today, "dd-MMM-yy") & """,""Trip"",""tickets"",5,0,1")
                  StartMain()
                  CheckSavingsDeposits()
                  Dim strToday = """" & Format(Today, "dd-MMM-yy") & """"
-                 Assert.Equal({"""Car"",""01-Jan-20"",10,10," & strToday, """Trip"",""01-Jan-20"",25,25," & strToday}, DataLines("SavingsAccounts.txt"))
+                 Assert.Equal({"""Car"",""01-Jan-20"",10,10," & strToday, """Trip"",""01-Jan-20"",25,25," & strToday, """Gift"",""01-Jan-20"",5,5," & strToday}, DataLines("SavingsAccounts.txt"))
                  Assert.Single(DataLines("SavingsAccounts - Trip.txt"))
              End Sub)
     End Sub

@@ -72,8 +72,13 @@ Public Class MainWindowTests
         OnUi(Sub()
                  NewDataFolder()
                  MakeBills()
+                 MakeBudget("Home", "SAVINGS", 50)
+                 File.WriteAllText(Path.Combine(CommonDirectory, "InitialBalance.txt"), "1000,""01-Jan-20""" & vbCrLf)
+                 File.WriteAllText(Path.Combine(CommonDirectory, "SavingsAccounts.txt"), """Item"",""01-Jan-20"",50,0,""01-Jan-20""" & vbCrLf)
                  StartMain()
-                 Assert.Equal({"Bill Due Soon - Internet - $ 60.00", "Bill Overdue - Phone - $ 45.00"}, Forms.frmMain.lstNotifications.Items.Cast(Of String))
+                 Assert.Equal({"Automatic deposits have been made to your savings accounts.", "Bill Due Soon - Internet - $ 60.00", "Bill Overdue - Phone - $ 45.00"},
+                              Forms.frmMain.lstNotifications.Items.Cast(Of String))
+                 Assert.Single(DataLines("SavingsAccounts - Item.txt"))
                  Forms.frmMain.mnuBillsSoon14Days.PerformClick()
                  Raise(Forms.frmMain.lblRefresh, "OnClick")
                  Assert.Contains("Bill Due Soon - Insurance - $ 120.00", Forms.frmMain.lstNotifications.Items.Cast(Of String))
@@ -169,9 +174,9 @@ Public Class MainWindowTests
         Pump()
     End Sub
 
-    ' Internet due in 3 days, Phone 2 days overdue, Insurance due in 12 days
+    ' Internet due in 3 days, Phone 2 days overdue, Insurance due in 12 days, Licence due in five years (a two-digit year past 29)
     Private Sub MakeBills()
-        Dim strLines = From t In {Tuple.Create(1, "Internet", 60, 3), Tuple.Create(2, "Phone", 45, -2), Tuple.Create(3, "Insurance", 120, 12)}
+        Dim strLines = From t In {Tuple.Create(1, "Internet", 60, 3), Tuple.Create(2, "Phone", 45, -2), Tuple.Create(3, "Insurance", 120, 12), Tuple.Create(4, "Licence", 80, 1830)}
                        Select t.Item1 & ",""" & t.Item2 & """,""Co"",""Monthly""," & t.Item3 & ",""" & Format(Today.AddDays(t.Item4), "dd-MMM-yy") & """,""A"","""",""1"",""Food"",""Cheque"""
         File.WriteAllLines(Path.Combine(CommonDirectory, "BillList.txt"), strLines)
     End Sub
