@@ -158,8 +158,8 @@ Partial Public Class frmAssets
                     ' Only the record whose ID matches the label's first three characters is
                     ' changed. All other records are copied through unchanged.
                     If intIDNum = Val(Mid(lblInvestID.Text, 1, 3)) Then
-                        strAssetName = txtInvestName.Text
-                        strNote = txtInvestNotes.Text
+                        strAssetName = txtInvestName.Text.Replace(Chr(34), "''")
+                        strNote = txtInvestNotes.Text.Replace(Chr(34), "''")
                         intIDNum = Val(Mid(lblInvestID.Text, 1, 3))
                         ' Dates are stored as "dd-MMM-yy", e.g. "05-Mar-24", and read back with
                         ' CDate.
@@ -172,8 +172,8 @@ Partial Public Class frmAssets
                 My.Computer.FileSystem.RenameFile(CommonDirectory & "\Investments - Buf.txt", "Investments.txt")
             End If
         ElseIf bolExists = False Then
-            strAssetName = txtInvestName.Text
-            strNote = txtInvestNotes.Text
+            strAssetName = txtInvestName.Text.Replace(Chr(34), "''")
+            strNote = txtInvestNotes.Text.Replace(Chr(34), "''")
             intIDNum = Val(Mid(lblInvestID.Text, 1, 3))
             strDateAquired = Format(datInvestAquired.Value, "dd-MMM-yy")
 

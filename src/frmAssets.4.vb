@@ -66,8 +66,8 @@ Partial Public Class frmAssets
                     ' Records are compared on the numeric ID only, so 104 matches the label
                     ' "104L".
                     If intIDNum = Val(Mid(lblLoanID.Text, 1, 3)) Then 'overwrite this entry by changing incoming data
-                        strAssetName = txtLoanName.Text
-                        strNote = txtLoanNotes.Text
+                        strAssetName = txtLoanName.Text.Replace(Chr(34), "''")
+                        strNote = txtLoanNotes.Text.Replace(Chr(34), "''")
                         intIDNum = Val(Mid(lblLoanID.Text, 1, 3))
                         strDateAquired = Format(datLoanAquired.Value, "dd-MMM-yy")
                     End If
@@ -79,8 +79,8 @@ Partial Public Class frmAssets
                 My.Computer.FileSystem.RenameFile(CommonDirectory & "\Loans - Buf.txt", "Loans.txt")   'rename it
             End If
         ElseIf blnFound = False Then 'the entry does not exist and must be created
-            strAssetName = txtLoanName.Text
-            strNote = txtLoanNotes.Text
+            strAssetName = txtLoanName.Text.Replace(Chr(34), "''")
+            strNote = txtLoanNotes.Text.Replace(Chr(34), "''")
             intIDNum = Val(Mid(lblLoanID.Text, 1, 3))
             strDateAquired = Format(datLoanAquired.Value, "dd-MMM-yy")
             FileSystem.FileClose(1)

@@ -173,8 +173,8 @@ Partial Public Class frmAssets
                     Input(1, strNote)
                     ' Val stops at the first non-digit, so "105A" compares as 105.
                     If intIDNum = Val(lblIDNum.Text) Then
-                        strAssetName = txtName.Text
-                        strNote = txtNotes.Text
+                        strAssetName = txtName.Text.Replace(Chr(34), "''")
+                        strNote = txtNotes.Text.Replace(Chr(34), "''")
                         'Asset id number needs to be the same.. no change there... and it needs to be only three
                         intIDNum = Val(Mid(lblIDNum.Text, 1, 3))
                         sinEstVal = Val(RemNonNums(txtEstValue.Text))
@@ -195,8 +195,8 @@ Partial Public Class frmAssets
             End If
         ElseIf bolNewOrOld = False Then 'If we do not have it in the listbox already
             'This is a NEW ENTRY, not in the file or ListBox
-            strAssetName = txtName.Text
-            strNote = txtNotes.Text
+            strAssetName = txtName.Text.Replace(Chr(34), "''")
+            strNote = txtNotes.Text.Replace(Chr(34), "''")
             intIDNum = Val(lblIDNum.Text)
             ' Val of an empty string is 0, so a blank value or debt is saved as zero.
             sinEstVal = Val(RemNonNums(txtEstValue.Text))

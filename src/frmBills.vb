@@ -95,16 +95,16 @@ Public Class frmBills
                     Input(1, strCategory)
                     Input(1, strMethodPayment)
                     If intIDNum = Val(lblIDNum.Text) Then   'If the bill with altered data is found then insert new data
-                        strService = txtService.Text        'Insert new data
-                        strCompany = txtCompany.Text
+                        strService = txtService.Text.Replace(Chr(34), "''")        'Insert new data
+                        strCompany = txtCompany.Text.Replace(Chr(34), "''")
                         strInterval = cmbInterval.Text
                         ' RemNonNums strips formatting first so Val reads the full amount.
                         sinAmount = Val(RemNonNums(txtAmount.Text))         'Insert new data clear formatting
                         datConvertDate = datInitialDate.Value
                         strInitialDate = Format(datConvertDate, "dd-MMM-yy")
-                        strAccountNum = txtAccountNum.Text
-                        strWeblink = txtWeblink.Text
-                        strTelephone = txtTelephone.Text
+                        strAccountNum = txtAccountNum.Text.Replace(Chr(34), "''")
+                        strWeblink = txtWeblink.Text.Replace(Chr(34), "''")
+                        strTelephone = txtTelephone.Text.Replace(Chr(34), "''")
                         strCategory = cmbCategory.Text
                         strMethodPayment = cmbPayMethod.Text
                     End If
@@ -119,17 +119,17 @@ Public Class frmBills
                 Kill(CommonDirectory + "\BillList - Buf.txt")                       'Removes buffer file
             End If
         ElseIf booBillPreExisting = False Then                  'If booleon is at its initialized state of FALSE then do the following
-            strService = txtService.Text                        'Creates and reads in the information from the form
-            strCompany = txtCompany.Text
+            strService = txtService.Text.Replace(Chr(34), "''")                        'Creates and reads in the information from the form
+            strCompany = txtCompany.Text.Replace(Chr(34), "''")
             strInterval = cmbInterval.Text
             ' Takes Val of the text directly; txtAmount_LostFocus has normally already reduced it
             ' to "#0.00" digits.
             sinAmount = Val(txtAmount.Text)
             datConvertDate = datInitialDate.Value
             strInitialDate = Format(datConvertDate, "dd-MMM-yy")
-            strAccountNum = txtAccountNum.Text
-            strWeblink = txtWeblink.Text
-            strTelephone = txtTelephone.Text
+            strAccountNum = txtAccountNum.Text.Replace(Chr(34), "''")
+            strWeblink = txtWeblink.Text.Replace(Chr(34), "''")
+            strTelephone = txtTelephone.Text.Replace(Chr(34), "''")
             strCategory = cmbCategory.Text
             strMethodPayment = cmbPayMethod.Text
             FileClose(1)
@@ -430,7 +430,7 @@ Public Class frmBills
             End If
             strDate = strDatePaid                                   'Writes the information into the appropriate areas
             strCategory = cmbCategory.Text
-            strDescript = txtService.Text
+            strDescript = txtService.Text.Replace(Chr(34), "''")
             intAssetNum = 0
             FileClose(1)                                            'Closes file # 1
             FileOpen(1, CommonDirectory + "\Transactions.txt", OpenMode.Append)     'Opens the file # 1 to append

@@ -106,7 +106,7 @@ Partial Public Class frmBudget
         End If
         FileOpen(1, CommonDirectory & "\" & My.Settings.BudgetInUse & "_Bud.txt", OpenMode.Append)
         For intI = 0 To fxgExpBudget.RowCount - 2
-            strCategory = fxgExpBudget(0, intI).Value
+            strCategory = Replace(fxgExpBudget(0, intI).Value, Chr(34), "''")
 
             ' An amount that cannot be converted is saved as 0.
             Try
@@ -174,7 +174,7 @@ Partial Public Class frmBudget
         FileClose(1)
         FileOpen(1, CommonDirectory & "\" & My.Settings.BudgetInUse & "_Inc.txt", OpenMode.Append)
         For intJ = 0 To fxgIncome.RowCount - 2
-            strCategory = fxgIncome(0, intJ).Value
+            strCategory = Replace(fxgIncome(0, intJ).Value, Chr(34), "''")
 
             Try
                 sinAmount = Val(RemNonNums(fxgIncome(1, intJ).Value))
@@ -325,7 +325,7 @@ Partial Public Class frmBudget
         Dim p() As String, q() As String
         Dim intI As Integer, intJ As Integer, intK As Integer
 
-        strCats = txtCategories.Text
+        strCats = txtCategories.Text.Replace(Chr(34), "''")
         ' Splitting on CR leaves the LF at the start of every later piece. The Mid below strips
         ' it, so "FOOD" CR LF "RENT" gives "FOOD" and "RENT".
         p = strCats.Split(Chr(13))

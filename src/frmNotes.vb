@@ -8,7 +8,7 @@ Public Class frmNotes
         FileOpen(1, CommonDirectory & "\Notes.txt", OpenMode.Append)
         ' Field order must match the six Input calls in cmdShowAllNotes, or every later record
         ' reads misaligned.
-        WriteLine(1, txtNote.Text, chkPinToBudget.Checked, chkPinToTranLog.Checked, chkPintoBills.Checked, chkPintoAssets.Checked, datConvertDate)
+        WriteLine(1, txtNote.Text.Replace(Chr(34), "''"), chkPinToBudget.Checked, chkPinToTranLog.Checked, chkPintoBills.Checked, chkPintoAssets.Checked, datConvertDate)
         FileClose(1)
         Me.Close()
     End Sub

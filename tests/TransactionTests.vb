@@ -285,6 +285,11 @@ Public Class TransactionTests
                      .cmdSave.PerformClick()
                  End With
                  Assert.StartsWith("""Pay the rent"",#FALSE#,#TRUE#,#FALSE#,#FALSE#,#" & Format(Today, "yyyy-MM-dd"), DataLines("Notes.txt").Single())
+                 ' A double quote would end the quoted field early when the reminders are read back.
+                 Forms.frmMain.NotesToolStripMenuItem.PerformClick()
+                 Forms.frmNotes.txtNote.Text = "Buy 2"" pipe"
+                 Forms.frmNotes.cmdSave.PerformClick()
+                 Assert.StartsWith("""Buy 2'' pipe"",#FALSE#", DataLines("Notes.txt")(1))
              End Sub)
     End Sub
 
