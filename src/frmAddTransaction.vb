@@ -215,7 +215,7 @@ Public Class frmAddTransaction
                 End If
                 strDate = Format(datDate.Value, "dd-MMM-yy")
                 strCategory = cmbCategory.Text
-                strDescript = Replace(txtDescription.Text, Chr(34), "''")     'A double quote would end the field early when the file is read back
+                strDescript = txtDescription.Text.Replace(Chr(34), "''")     'A double quote would end the field early when the file is read back
                 intAssetNum = Val(Mid(cmbAsset.Text, 1, 3))
                 sinAmount = Val(RemNonNums(txtAmount.Text))
                 FileClose(1)
@@ -259,7 +259,7 @@ Public Class frmAddTransaction
                         If intTransNum = intTransNumEdit Then
                             strDate = Format(datDate.Value, "dd-MMM-yy")
                             strCategory = cmbCategory.Text
-                            strDescript = Replace(txtDescription.Text, Chr(34), "''")
+                            strDescript = txtDescription.Text.Replace(Chr(34), "''")
                             intAssetNum = Val(Mid(cmbAsset.Text, 1, 3))
                             sinAmount = Val(RemNonNums(txtAmount.Text))
                         End If
@@ -422,7 +422,7 @@ NotEnoughInfo:
                         End If
                         strDate = Format(datDate.Value, "dd-MMM-yy")
                         strCategory = cmbDeductionsCategory.Text
-                        strDescript = Replace(tbx.Text & " - " & txtDescription.Text, Chr(34), "''")
+                        strDescript = (tbx.Text & " - " & txtDescription.Text).Replace(Chr(34), "''")
                         intAssetNum = 0
                         sinAmount = Val(RemNonNums(tbv.Text))
                         FileClose(1)

@@ -85,7 +85,7 @@ Public Class frmComment
                 ' An empty current cell never matches, so every entry is copied unchanged.
                 If strCellText = strCurrentCellText And strCurrentCellText <> "" Then
                     ' A double quote would end the quoted field early when Input reads it back.
-                    strComment = Replace(txtComment.Text, """", "''")
+                    strComment = txtComment.Text.Replace(Chr(34), "''")
                     booEntryFound = True
 
                     ' An emptied comment box removes the cell's entry.
@@ -107,7 +107,7 @@ Public Class frmComment
 
         ' This also creates the file when it does not exist yet.
         If booEntryFound = False And strCurrentCellText <> "" Then
-            strComment = Replace(txtComment.Text, """", "''")
+            strComment = txtComment.Text.Replace(Chr(34), "''")
             strCellText = strCurrentCellText
 
             ReDim FileArray(0)
