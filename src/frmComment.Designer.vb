@@ -27,7 +27,7 @@ Partial Class frmComment
         Me.lblCellName = New System.Windows.Forms.Label()
         Me.lblClose = New System.Windows.Forms.Label()
         Me.ShapeContainer1 = New Microsoft.VisualBasic.PowerPacks.ShapeContainer()
-        Me.RectangleShape1 = New Microsoft.VisualBasic.PowerPacks.RectangleShape()
+        Me.shpForm = New Microsoft.VisualBasic.PowerPacks.RectangleShape()
         Me.cmdDone = New System.Windows.Forms.Button()
         Me.SuspendLayout()
         '
@@ -84,16 +84,16 @@ Partial Class frmComment
         Me.ShapeContainer1.Location = New System.Drawing.Point(0, 0)
         Me.ShapeContainer1.Margin = New System.Windows.Forms.Padding(0)
         Me.ShapeContainer1.Name = "ShapeContainer1"
-        Me.ShapeContainer1.Shapes.AddRange(New Microsoft.VisualBasic.PowerPacks.Shape() {Me.RectangleShape1})
+        Me.ShapeContainer1.Shapes.AddRange(New Microsoft.VisualBasic.PowerPacks.Shape() {Me.shpForm})
         Me.ShapeContainer1.Size = New System.Drawing.Size(190, 120)
         Me.ShapeContainer1.TabIndex = 14
         Me.ShapeContainer1.TabStop = False
         '
-        'RectangleShape1
+        'shpForm
         '
-        Me.RectangleShape1.Location = New System.Drawing.Point(0, 0)
-        Me.RectangleShape1.Name = "RectangleShape1"
-        Me.RectangleShape1.Size = New System.Drawing.Size(189, 119)
+        Me.shpForm.Location = New System.Drawing.Point(0, 0)
+        Me.shpForm.Name = "shpForm"
+        Me.shpForm.Size = New System.Drawing.Size(189, 119)
         '
         'cmdDone
         '
@@ -130,6 +130,6 @@ Partial Class frmComment
     Friend WithEvents lblCellName As System.Windows.Forms.Label
     Friend WithEvents lblClose As System.Windows.Forms.Label
     Friend WithEvents ShapeContainer1 As Microsoft.VisualBasic.PowerPacks.ShapeContainer
-    Friend WithEvents RectangleShape1 As Microsoft.VisualBasic.PowerPacks.RectangleShape
+    Friend WithEvents shpForm As Microsoft.VisualBasic.PowerPacks.RectangleShape
     Friend WithEvents cmdDone As System.Windows.Forms.Button
 End Class

@@ -13,7 +13,7 @@ Public Class frmComment
     Private intX As Integer
     Private intY As Integer
 
-    Private Sub frmComment_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles MyBase.MouseMove, RectangleShape1.MouseMove
+    Private Sub frmComment_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles MyBase.MouseMove, shpForm.MouseMove
         If booFormFrame = True Then
             Me.Left = MousePosition.X - intX
             Me.Top = MousePosition.Y - intY
@@ -21,12 +21,12 @@ Public Class frmComment
 
     End Sub
 
-    Private Sub frmComment_MouseUp(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles MyBase.MouseUp, RectangleShape1.MouseUp
+    Private Sub frmComment_MouseUp(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles MyBase.MouseUp, shpForm.MouseUp
         booFormFrame = False
 
     End Sub
 
-    Private Sub frmComment_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles MyBase.MouseDown, RectangleShape1.MouseDown
+    Private Sub frmComment_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles MyBase.MouseDown, shpForm.MouseDown
         booFormFrame = True
         ' e.X and e.Y are measured from the client area, which starts at the form's corner because
         ' there is no border. Keeping this offset holds the grab point under the cursor: a grab at
