@@ -57,8 +57,8 @@ Public Class frmSavedBudgets
     Private Sub DeleteToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DeleteToolStripMenuItem.Click
         Dim intAnswer As Integer = MsgBox("Are you sure you want to delete this budget? (" & lstBudgets.Text & ")  This cannot be undone.", MsgBoxStyle.Question + MsgBoxStyle.OkCancel, "Delete Budget")
 
-        ' MsgBox returns 1 for OK. With no budget selected there is nothing to delete.
-        If intAnswer = 1 And lstBudgets.SelectedIndex <> -1 Then
+        ' With no budget selected there is nothing to delete.
+        If intAnswer = MsgBoxResult.Ok And lstBudgets.SelectedIndex <> -1 Then
             'OK button was pressed.  Delete files.
 
             'Delete all files that exist for the budget in the registry
