@@ -1452,15 +1452,15 @@ Module Module1
                             FileClose(2)
                             FileOpen(2, CommonDirectory & "\Transactions.txt", OpenMode.Input)
 
-                            Dim booTempVar As String = ""
+                            Dim strTempVar As String = ""
                             Dim sinTempVar As Single
 
                             ' Only the last record's transaction number is kept. The new number is
                             ' one more, or 1 when there is no transaction file.
                             While Not EOF(2)
-                                Input(2, booTempVar)
-                                Input(2, booTempVar)
-                                Input(2, booTempVar)
+                                Input(2, strTempVar)
+                                Input(2, strTempVar)
+                                Input(2, strTempVar)
 
                                 Input(2, sinTempVar)
                                 Input(2, sinTempVar)
