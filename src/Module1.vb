@@ -223,7 +223,7 @@ Module Module1
                 intCatRow = intCatRow + 1
                 While Not EOF(1)
 
-                    ' SavingsAccounts.txt record: name, a second text field, deposit amount,
+                    ' SavingsAccounts.txt record: name, start date, deposit amount,
                     ' account balance, last deposit date.
                     Input(1, strAccountName)
                     Input(1, strBlank)
@@ -846,20 +846,20 @@ Module Module1
 
         'Calculates balance available to spend
         'create flag to determine if savings accounts deposit has been made, if not deduct, if it has been deducted already, don't
-        Dim strSavName, strYearIndex, strBlank As String
+        Dim strSavName, strDateLastDeposit, strStartDate As String
 
-        Dim sinBlank5, sinBlank2, sinBlank3 As Single
+        Dim sinDepAmt, sinBlank2, sinSavBalance As Single
         Dim datLastDepDate As Date
 
 
         strSavName = ""
-        strBlank = ""
-        strYearIndex = ""
-        sinBlank5 = 0
+        strStartDate = ""
+        strDateLastDeposit = ""
+        sinDepAmt = 0
         sinBlank2 = 0
 
 
-        sinBlank3 = 0
+        sinSavBalance = 0
         sinAvailBalance = sinBalance
 
         If File.Exists(CommonDirectory & "\SavingsAccounts.txt") Then
@@ -869,15 +869,15 @@ Module Module1
             While Not EOF(1)
 
                 Input(1, strSavName)
-                Input(1, strBlank)
-                Input(1, sinBlank5)
-                Input(1, sinBlank3)
-                Input(1, strYearIndex)
+                Input(1, strStartDate)
+                Input(1, sinDepAmt)
+                Input(1, sinSavBalance)
+                Input(1, strDateLastDeposit)
 
 
                 ' With no last deposit date, the start date is used instead, as the deposit
                 ' routine does.
-                If strYearIndex <> "" Then datLastDepDate = CDate(strYearIndex) Else datLastDepDate = CDate(strBlank)
+                If strDateLastDeposit <> "" Then datLastDepDate = CDate(strDateLastDeposit) Else datLastDepDate = CDate(strStartDate)
 
                 If File.Exists(CommonDirectory & "\Transactions.txt") Then
                     FileClose(3)
@@ -901,13 +901,13 @@ Module Module1
 
                             If strCategory = strSavName And datConvertDate.Month = datLastDepDate.Month And datConvertDate.Year = datLastDepDate.Year Then
 
-                                sinBlank3 = sinBlank3 - sinAmount
+                                sinSavBalance = sinSavBalance - sinAmount
 
                             End If
                         Else
                             If strCategory = strSavName And datConvertDate.Month = DateAndTime.Today.Month And datConvertDate.Year = DateAndTime.Today.Year Then
 
-                                sinBlank3 = sinBlank3 - sinAmount
+                                sinSavBalance = sinSavBalance - sinAmount
 
                             End If
 
@@ -919,7 +919,7 @@ Module Module1
 
                 ' Example: balance 1000.00, an account holding 200.00 with 50.00 withdrawn gives
                 ' 150.00 reserved. A 100.00 budgeted deposit then leaves 750.00 to spend.
-                sinAvailBalance = sinAvailBalance - sinBlank3
+                sinAvailBalance = sinAvailBalance - sinSavBalance
 
             End While
 
@@ -1012,19 +1012,19 @@ Module Module1
         'Purpose: Checks the savings account values based on the current month vs. the last time the 
         'account was visited. If a new month, automatically makes the monthly deposit.
 
-        Dim strSavName, strYearIndex, strBlank5, strTransCategory As String
+        Dim strSavName, strDateLastDeposit, strStartDate, strTransCategory As String
 
-        Dim sinBlank4, sinBlank2, sinBlank3 As Single
+        Dim sinBudgetDep, sinDepAmt, sinSavBalance As Single
         Dim datLastDepDate As Date
 
 
         strSavName = ""
-        strYearIndex = ""
-        sinBlank2 = 0
+        strDateLastDeposit = ""
+        sinDepAmt = 0
 
 
-        sinBlank3 = 0
-        strBlank5 = ""
+        sinSavBalance = 0
+        strStartDate = ""
 
         If File.Exists(CommonDirectory & "\" & strRealBudgetInUse & "_Bud.txt") Then
             FileClose(1)
@@ -1032,7 +1032,7 @@ Module Module1
             While Not EOF(1)
 
                 Input(1, strCategory)
-                Input(1, sinBlank4)
+                Input(1, sinBudgetDep)
                 Input(1, booExpTypeFixed)
                 Input(1, sinExpPercent)
                 Input(1, strGroup)
@@ -1050,10 +1050,10 @@ Module Module1
                         While Not EOF(2)
 
                             Input(2, strSavName)
-                            Input(2, strBlank5)
-                            Input(2, sinBlank2)
-                            Input(2, sinBlank3)
-                            Input(2, strYearIndex)
+                            Input(2, strStartDate)
+                            Input(2, sinDepAmt)
+                            Input(2, sinSavBalance)
+                            Input(2, strDateLastDeposit)
 
                             'when matched, check last accessed date and look at transactions.
                             'if there was a deposit in the current month, don't add
@@ -1062,12 +1062,11 @@ Module Module1
                             'then update savings with buffer
                             If strSavName = strCategory Then
 
-                                ' With no last deposit date, the second text field is used as the
-                                ' date instead.
-                                If strYearIndex <> "" Then
-                                    datLastDepDate = CDate(strYearIndex)
+                                ' With no last deposit date, the start date is used instead.
+                                If strDateLastDeposit <> "" Then
+                                    datLastDepDate = CDate(strDateLastDeposit)
                                 Else
-                                    datLastDepDate = CDate(strBlank5)
+                                    datLastDepDate = CDate(strStartDate)
                                 End If
 
 
@@ -1076,18 +1075,18 @@ Module Module1
 
                                     'compare the savings account balance to the savings amount to be deposited and make a deposit only if there is 
                                     'sufficicent free savings balance 
-                                    If sinAvailBalance >= sinBlank4 Then
+                                    If sinAvailBalance >= sinBudgetDep Then
 
                                         ' The deposit is made only if the free balance covers it.
                                         ' Each deposit lowers sinAvailBalance, so accounts later
                                         ' in the file see less money.
-                                        sinBlank3 = sinBlank3 + sinBlank4
+                                        sinSavBalance = sinSavBalance + sinBudgetDep
 
-                                        sinAvailBalance = sinAvailBalance - sinBlank4
+                                        sinAvailBalance = sinAvailBalance - sinBudgetDep
 
                                         ' Stamping today's date stops a second deposit in the same
                                         ' month.
-                                        strYearIndex = Format(DateAndTime.Today.Date, "dd-MMM-yy")
+                                        strDateLastDeposit = Format(DateAndTime.Today.Date, "dd-MMM-yy")
 
                                         If File.Exists(CommonDirectory & "\Transactions.txt") Then
 
@@ -1109,7 +1108,7 @@ Module Module1
                                                 ' previous deposit are taken off the new balance.
                                                 If datConvertDate.Month = datLastDepDate.Month And datConvertDate.Year = datLastDepDate.Year And strTransCategory = strSavName Then
 
-                                                    sinBlank3 = sinBlank3 - sinAmount
+                                                    sinSavBalance = sinSavBalance - sinAmount
 
                                                 End If
 
@@ -1120,7 +1119,7 @@ Module Module1
                                             FileOpen(3, CommonDirectory & "\SavingsAccounts - " & strSavName & ".txt", OpenMode.Append)
                                             ' Per-account history record: deposit date, deposit
                                             ' amount, resulting balance.
-                                            WriteLine(3, strYearIndex, sinBlank4, sinBlank3)
+                                            WriteLine(3, strDateLastDeposit, sinBudgetDep, sinSavBalance)
                                             FileClose(3)
 
                                         booDepositsMade = True
@@ -1137,7 +1136,7 @@ Module Module1
 
                             ' Every record is copied, changed or not, so none are lost in the
                             ' rewrite.
-                            WriteLine(4, strSavName, strBlank5, sinBlank2, sinBlank3, strYearIndex)
+                            WriteLine(4, strSavName, strStartDate, sinDepAmt, sinSavBalance, strDateLastDeposit)
 
                         End While
 
@@ -1319,9 +1318,9 @@ Module Module1
     ''' </summary>
     Sub UpdateSavingsAccountDepAmts()
 
-        Dim strSavName, strYearIndex, strBlank11 As String
+        Dim strSavName, strDateLastDeposit, strStartDate As String
 
-        Dim sinBlank2, sinBlank3 As Single
+        Dim sinDepAmt, sinSavBalance As Single
 
         'Purpose: To change deposit amounts using budget.txt because savingsaccounts.txt shouldn't hold this data
         If File.Exists(CommonDirectory & "\SavingsAccounts - Buf.txt") And Not File.Exists(CommonDirectory & "\SavingsAccounts.txt") Then
@@ -1329,12 +1328,12 @@ Module Module1
         End If
 
         strSavName = ""
-        strBlank11 = ""
-        strYearIndex = ""
-        sinBlank2 = 0
+        strStartDate = ""
+        strDateLastDeposit = ""
+        sinDepAmt = 0
 
 
-        sinBlank3 = 0
+        sinSavBalance = 0
 
         If File.Exists(CommonDirectory & "\" & "SavingsAccounts.txt") Then
             FileClose(3, 4)
@@ -1346,10 +1345,10 @@ Module Module1
             While Not EOF(3)
 
                 Input(3, strSavName)
-                Input(3, strBlank11)
-                Input(3, sinBlank2)
-                Input(3, sinBlank3)
-                Input(3, strYearIndex)
+                Input(3, strStartDate)
+                Input(3, sinDepAmt)
+                Input(3, sinSavBalance)
+                Input(3, strDateLastDeposit)
 
                 booIsMatch = False
 
@@ -1366,7 +1365,7 @@ Module Module1
 
                         If strCategory = strSavName And strGroup = "SAVINGS" Then
 
-                            sinBlank2 = sinAmount
+                            sinDepAmt = sinAmount
                             booIsMatch = True
                             Exit While
 
@@ -1377,11 +1376,11 @@ Module Module1
                 End If
 
                 If Not booIsMatch Then
-                    sinBlank2 = 0
+                    sinDepAmt = 0
                 End If
 
 
-                WriteLine(4, strSavName, strBlank11, sinBlank2, sinBlank3, strYearIndex)
+                WriteLine(4, strSavName, strStartDate, sinDepAmt, sinSavBalance, strDateLastDeposit)
 
 
             End While
