@@ -8,8 +8,7 @@ Imports System.IO
 Module Module1
 
     ''' <summary>
-    ''' Trial limit on how many transaction records are read. CheckFontsFit also uses it as the
-    ''' largest font size it tries, so changing it changes that bound too.
+    ''' Trial limit on how many transaction records are read.
     ''' </summary>
     Public Const MaxTransactions As Integer = 100
     Public Const BudgetExpensesQuickHelp As String = "Record all your monthly expenses here, and assign them to a category by selecting from the dropdown list in the far right column." & ControlChars.CrLf & ControlChars.CrLf & "For example, you might have a Mortgage/Rent to pay, as well as a Condo Fee.  Enter each of these on a seperate line, and then assign both of them to the 'Housing' categories." & ControlChars.CrLf & ControlChars.CrLf & "Repeat this process for everything you spend money on each month.  Don't forget to record expenses for utilities, food, transporation, clothing, recreational spending, and other miscellaneous costs that you have." & ControlChars.CrLf & ControlChars.CrLf & "Your goal is to account for everything you might spend money on throughout the month." & ControlChars.CrLf & ControlChars.CrLf & "Hopefully after you've entered all of your expenses, you have money left over for savings.  Its good to save for specific things, like emergency spending, vacation, a new car, furniture, etc.  Anything that you might spend money on that doesn't occur on a consistent monthly basis." & ControlChars.CrLf & ControlChars.CrLf & "To create a 'Savings Account' for each specific item, type the name of that item into the 'Expense' column, and then from the Category drop down list choose 'SAVINGS'.  Now whatever amount you have set for this Savings Account, that is the amount that will be banked every month, at the end of the month."
@@ -1513,7 +1512,7 @@ Module Module1
 
         Dim strText As String = LabelControl.Text
         If strText.Length > 0 Then
-            Dim intFont As Integer = MaxTransactions
+            Dim intFont As Integer = 100
 
             'MeasureString method to calculate the size of the string when displayed
             ' at different font sizes. Find the largest font that is smaller than 
@@ -1534,7 +1533,7 @@ Module Module1
                     If (stringSize.Width > drawingWidth) Or (stringSize.Height > drawingHeight) Then
 
                         ' The default cntrlFont is too large. Make a smaller cntrlFont.
-                        For intSize As Integer = 5 To MaxTransactions
+                        For intSize As Integer = 5 To 100
                             Using nextFont As New Font(LabelControl.Font.FontFamily, intSize, LabelControl.Font.Style)
                                 ' Measure the string.
                                 stringSize = grFont.MeasureString(LabelControl.Text, nextFont, drawingWidth)
@@ -1550,7 +1549,7 @@ Module Module1
 
 
                         ' If size 5 already overflows, intFont is 4. If no size up to
-                        ' MaxTransactions overflows, it stays MaxTransactions.
+                        ' 100 overflows, it stays 100.
                         LabelControl.Font = New Font(CurrentForm.Font.FontFamily, intFont, LabelControl.Font.Style)
                     End If
                 End Using
