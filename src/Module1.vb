@@ -567,8 +567,6 @@ Module Module1
             sinBudgetAmt = Val(frmTransactions.fxgCatTotals(1, i).Value)
             sinSpentAmt = Val(frmTransactions.fxgCatTotals(2, i).Value)
 
-            ' Spent above budget turns red. Example: budget 200.00 with spent 215.50 is red, and
-            ' spent 200.00 is black.
             If sinSpentAmt > sinBudgetAmt Then
                 frmTransactions.fxgCatTotals(2, i).Style.ForeColor = Color.Red
             Else
@@ -970,7 +968,6 @@ Module Module1
             strDate = Format(DateAndTime.Today, "dd-MMM-yy")
             FileClose(1)
             FileOpen(1, CommonDirectory & "\InitialBalance.txt", OpenMode.Append)
-            ' Write puts quotes around the date text, matching how Input reads it back.
             Write(1, sinInitialBalance, strDate)
             FileClose(1)
 

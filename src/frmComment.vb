@@ -28,9 +28,6 @@ Public Class frmComment
 
     Private Sub frmComment_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles MyBase.MouseDown, shpForm.MouseDown
         booFormFrame = True
-        ' e.X and e.Y are measured from the client area, which starts at the form's corner because
-        ' there is no border. Keeping this offset holds the grab point under the cursor: a grab at
-        ' (20,10) with the cursor at (500,300) puts the form at (480,290).
         intX = e.X
         intY = e.Y
 
@@ -71,8 +68,6 @@ Public Class frmComment
 
             FileArray(0) = 1
             FileArray(1) = 2
-            ' FileOpen fails on a file number that is already open, so numbers 1 and 2 are closed
-            ' first.
             FileClose(FileArray)
 
             FileOpen(1, CommonDirectory & "\" & "Comments.txt", OpenMode.Input)

@@ -3,7 +3,6 @@ Public Class frmNotes
     Private Sub cmdSave_Click(sender As System.Object, e As System.EventArgs) Handles cmdSave.Click
         datConvertDate = datDontShowTill.Value
 
-        ' Frees file number 1 if still open.
         FileClose(1)
         FileOpen(1, CommonDirectory & "\Notes.txt", OpenMode.Append)
         ' Field order must match the six Input calls in cmdShowAllNotes, or every later record

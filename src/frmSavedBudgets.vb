@@ -7,7 +7,6 @@ Public Class frmSavedBudgets
     End Sub
 
     Private Sub frmSavedBudgets_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
-        ' This runs on every close path, including the title-bar button.
         frmMain.Enabled = True
         UpdateBudgetList()
     End Sub
@@ -15,7 +14,6 @@ Public Class frmSavedBudgets
     Private Sub frmSavedBudgets_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         If System.IO.File.Exists(CommonDirectory & "\BudgetFileRegistry.txt") Then
-            ' FileOpen raises an error if file number 1 is already open, so it is closed first.
             FileClose(1)
             FileOpen(1, CommonDirectory & "\BudgetFileRegistry.txt", OpenMode.Input)
 
@@ -87,8 +85,6 @@ Public Class frmSavedBudgets
                     End If
                 Loop
                 FileClose(1, 2)
-                ' RenameFile fails if the target already exists, so the old registry must be
-                ' deleted first. RenameFile takes only a new name, not a path.
                 Kill(CommonDirectory & "\BudgetFileRegistry.txt")
                 My.Computer.FileSystem.RenameFile(CommonDirectory & "\BudgetFileRegistry - Buf.txt", "BudgetFileRegistry.txt")
             End If

@@ -24,12 +24,9 @@ Module modExcelHandler
 
             ' Instantiate Excel 
             Dim excelObj As Excel.Application
-            ' The Excel application type is looked up at run time from its CLSID and created
-            ' late-bound.
             Dim excelApplicationType As Type =
                 Type.GetTypeFromCLSID(New Guid(excelApplicationClsidString))
 
-            ' Stops before any workbook is opened.
             If excelApplicationType Is Nothing Then
                 System.Windows.MessageBox.Show("Could not load Excel.exe")
                 Return
@@ -45,13 +42,11 @@ Module modExcelHandler
                 Dim workbook As Excel.Workbook =
                     wbs.Open(oFile.FullName, , False)
 
-                ' Sheets is 1-based, so this is the first sheet in tab order.
                 Dim worksheet As Excel.Worksheet = workbook.Sheets(1)
 
                 ' Get access to a cell in the first sheet:
                 Dim _excelCell As Object = worksheet.Range("A1")
 
-                ' Replaces whatever A1 held.
                 _excelCell.Value2 = "I did it again!!!"
 
                 ' Save file

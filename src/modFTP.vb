@@ -16,9 +16,7 @@ Module modFTP
         ' must start with one.
         Dim wrGETRequest As FtpWebRequest = FtpWebRequest.Create(RequestURI)
         wrGETRequest.Credentials = New NetworkCredential(username, password)
-        ' Closes the control connection after this single request.
         wrGETRequest.KeepAlive = False
-        ' Binary mode copies the bytes unchanged, with no line-ending conversion.
         wrGETRequest.UseBinary = True
 
         If booDelete = False Then
@@ -33,8 +31,6 @@ Module modFTP
                         Using fs As New FileStream(localFile, FileMode.Create)
                             Dim bytBuffer(2047) As Byte
                             Dim intReadCount As Integer = 0
-                            ' Ends when Read returns 0, at end of stream. That final zero-length
-                            ' write adds nothing.
                             Do
                                 intReadCount = responseStream.Read(bytBuffer, 0, bytBuffer.Length)
                                 fs.Write(bytBuffer, 0, intReadCount)
