@@ -30,7 +30,7 @@ Partial Class frmMain
         Me.ToolStripMenuItem6 = New System.Windows.Forms.ToolStripSeparator()
         Me.ExitToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.Financi = New System.Windows.Forms.ToolStripMenuItem()
-        Me.ToolStripMenuItem2 = New System.Windows.Forms.ToolStripMenuItem()
+        Me.BudgetToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.SavingsAccountsToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.ToolStripMenuItem3 = New System.Windows.Forms.ToolStripSeparator()
         Me.TransactionLogToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
@@ -253,18 +253,18 @@ Partial Class frmMain
         '
         'Financi
         '
-        Me.Financi.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.ToolStripMenuItem2, Me.SavingsAccountsToolStripMenuItem, Me.ToolStripMenuItem3, Me.TransactionLogToolStripMenuItem, Me.AddTransactionToolStripMenuItem, Me.ToolStripMenuItem1, Me.BillTrackingToolStripMenuItem, Me.AssetManagementToolStripMenuItem})
+        Me.Financi.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.BudgetToolStripMenuItem, Me.SavingsAccountsToolStripMenuItem, Me.ToolStripMenuItem3, Me.TransactionLogToolStripMenuItem, Me.AddTransactionToolStripMenuItem, Me.ToolStripMenuItem1, Me.BillTrackingToolStripMenuItem, Me.AssetManagementToolStripMenuItem})
         Me.Financi.Name = "Financi"
         Me.Financi.Size = New System.Drawing.Size(61, 20)
         Me.Financi.Text = "Records"
         '
-        'ToolStripMenuItem2
+        'BudgetToolStripMenuItem
         '
-        Me.ToolStripMenuItem2.Image = CType(resources.GetObject("ToolStripMenuItem2.Image"), System.Drawing.Image)
-        Me.ToolStripMenuItem2.Name = "ToolStripMenuItem2"
-        Me.ToolStripMenuItem2.ShortcutKeys = CType((System.Windows.Forms.Keys.Alt Or System.Windows.Forms.Keys.B), System.Windows.Forms.Keys)
-        Me.ToolStripMenuItem2.Size = New System.Drawing.Size(254, 22)
-        Me.ToolStripMenuItem2.Text = "Budget..."
+        Me.BudgetToolStripMenuItem.Image = CType(resources.GetObject("BudgetToolStripMenuItem.Image"), System.Drawing.Image)
+        Me.BudgetToolStripMenuItem.Name = "BudgetToolStripMenuItem"
+        Me.BudgetToolStripMenuItem.ShortcutKeys = CType((System.Windows.Forms.Keys.Alt Or System.Windows.Forms.Keys.B), System.Windows.Forms.Keys)
+        Me.BudgetToolStripMenuItem.Size = New System.Drawing.Size(254, 22)
+        Me.BudgetToolStripMenuItem.Text = "Budget..."
         '
         'SavingsAccountsToolStripMenuItem
         '

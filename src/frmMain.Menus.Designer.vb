@@ -20,7 +20,7 @@ Partial Class frmMain
     Friend WithEvents ToolStripMenuItem6 As System.Windows.Forms.ToolStripSeparator
     Friend WithEvents ExitToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents Financi As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents ToolStripMenuItem2 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents BudgetToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents SavingsAccountsToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents ToolStripMenuItem3 As System.Windows.Forms.ToolStripSeparator
     Friend WithEvents TransactionLogToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
