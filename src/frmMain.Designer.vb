@@ -29,7 +29,7 @@ Partial Class frmMain
         Me.PrintBudgetToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.ToolStripMenuItem6 = New System.Windows.Forms.ToolStripSeparator()
         Me.ExitToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
-        Me.Financi = New System.Windows.Forms.ToolStripMenuItem()
+        Me.RecordsToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.BudgetToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.SavingsAccountsToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.ToolStripMenuItem3 = New System.Windows.Forms.ToolStripSeparator()
@@ -119,7 +119,7 @@ Partial Class frmMain
         'MenuStrip1
         '
         Me.MenuStrip1.AllowMerge = False
-        Me.MenuStrip1.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.FileToolStripMenuItem, Me.Financi, Me.ToolsToolStripMenuItem, Me.OptionsStripMenuItem, Me.HelpToolStripMenuItem1})
+        Me.MenuStrip1.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.FileToolStripMenuItem, Me.RecordsToolStripMenuItem, Me.ToolsToolStripMenuItem, Me.OptionsStripMenuItem, Me.HelpToolStripMenuItem1})
         Me.MenuStrip1.Location = New System.Drawing.Point(0, 0)
         Me.MenuStrip1.Name = "MenuStrip1"
         Me.MenuStrip1.Size = New System.Drawing.Size(998, 24)
@@ -251,12 +251,12 @@ Partial Class frmMain
         Me.ExitToolStripMenuItem.Size = New System.Drawing.Size(223, 22)
         Me.ExitToolStripMenuItem.Text = "Exit"
         '
-        'Financi
+        'RecordsToolStripMenuItem
         '
-        Me.Financi.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.BudgetToolStripMenuItem, Me.SavingsAccountsToolStripMenuItem, Me.ToolStripMenuItem3, Me.TransactionLogToolStripMenuItem, Me.AddTransactionToolStripMenuItem, Me.ToolStripMenuItem1, Me.BillTrackingToolStripMenuItem, Me.AssetManagementToolStripMenuItem})
-        Me.Financi.Name = "Financi"
-        Me.Financi.Size = New System.Drawing.Size(61, 20)
-        Me.Financi.Text = "Records"
+        Me.RecordsToolStripMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.BudgetToolStripMenuItem, Me.SavingsAccountsToolStripMenuItem, Me.ToolStripMenuItem3, Me.TransactionLogToolStripMenuItem, Me.AddTransactionToolStripMenuItem, Me.ToolStripMenuItem1, Me.BillTrackingToolStripMenuItem, Me.AssetManagementToolStripMenuItem})
+        Me.RecordsToolStripMenuItem.Name = "RecordsToolStripMenuItem"
+        Me.RecordsToolStripMenuItem.Size = New System.Drawing.Size(61, 20)
+        Me.RecordsToolStripMenuItem.Text = "Records"
         '
         'BudgetToolStripMenuItem
         '

@@ -19,7 +19,7 @@ Partial Class frmMain
     Friend WithEvents PrintBudgetToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents ToolStripMenuItem6 As System.Windows.Forms.ToolStripSeparator
     Friend WithEvents ExitToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents Financi As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents RecordsToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents BudgetToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents SavingsAccountsToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents ToolStripMenuItem3 As System.Windows.Forms.ToolStripSeparator
