@@ -5,7 +5,7 @@ Partial Public Class frmMain
     'BUDGET NOTIFICATION CODE
     Public Sub CompileNotifications()
         Dim intCounter As Integer = 0
-        Dim intMonthlyBudgetArray As String() = New String(0) {}
+        Dim strMonthlyBudgetArray As String() = New String(0) {}
         Dim sinBudget As Single() = New Single(0) {}
         Dim sinUsed As Single() = New Single(0) {}
         Dim intBudgetCounter As Integer
@@ -16,7 +16,7 @@ Partial Public Class frmMain
         Dim sinBillAmount As Single() = New Single(0) {}
         Dim booAlreadyWroteItem As Boolean
         Dim intMonthListCount As Integer
-        Dim sinTransGroup As Integer
+        Dim intCatsOverBudget As Integer
         Dim sinBillAmt As Single
         Dim intWriteCount As Integer, intWritingCount As Integer
         Dim booWriteAlertAlready As Boolean
@@ -38,17 +38,17 @@ Partial Public Class frmMain
             Do While Not EOF(1)
                 Input(1, strCategory)
 
-                ReDim Preserve intMonthlyBudgetArray(intCounter)
+                ReDim Preserve strMonthlyBudgetArray(intCounter)
                 ReDim Preserve sinBudget(intCounter)
                 ReDim Preserve sinUsed(intCounter)
-                intMonthlyBudgetArray(intCounter) = strCategory
+                strMonthlyBudgetArray(intCounter) = strCategory
                 intCounter += 1
             Loop
             FileClose(1)
         End If
 
         If System.IO.File.Exists(CommonDirectory & "\" & strRealBudgetInUse & "_Bud.txt") Then
-            For intBudgetCounter = 0 To intMonthlyBudgetArray.Count - 1
+            For intBudgetCounter = 0 To strMonthlyBudgetArray.Count - 1
                 FileClose(1)
                 FileOpen(1, CommonDirectory & "\" & strRealBudgetInUse & "_Bud.txt", OpenMode.Input)
                 Do While Not EOF(1)
@@ -57,7 +57,7 @@ Partial Public Class frmMain
                     Input(1, booExpTypeFixed)
                     Input(1, sinExpPercent)
                     Input(1, strGroup)
-                    If strGroup = intMonthlyBudgetArray(intBudgetCounter) Then
+                    If strGroup = strMonthlyBudgetArray(intBudgetCounter) Then
                         sinBudget(intBudgetCounter) = sinBudget(intBudgetCounter) + sinAmount
                     End If
                 Loop
@@ -78,8 +78,8 @@ Partial Public Class frmMain
                 Input(1, intAssetNum)
                 Input(1, intTransNum)
                 datConvertDate = strDate
-                For intMonthListCount = 0 To intMonthlyBudgetArray.Count - 1
-                    If strCategory = intMonthlyBudgetArray(intMonthListCount) And Today.Month = datConvertDate.Month _
+                For intMonthListCount = 0 To strMonthlyBudgetArray.Count - 1
+                    If strCategory = strMonthlyBudgetArray(intMonthListCount) And Today.Month = datConvertDate.Month _
                        And Today.Year = datConvertDate.Year Then
                         sinUsed(intMonthListCount) = sinUsed(intMonthListCount) + sinAmount
                         Exit For
@@ -88,14 +88,14 @@ Partial Public Class frmMain
             Loop
             FileClose(1)
             'begin tabulating all over/under budget categories
-            sinTransGroup = 0
+            intCatsOverBudget = 0
             For intWriteCount = 0 To sinBudget.Count - 1
                 If sinBudget(intWriteCount) < sinUsed(intWriteCount) Then
-                    sinTransGroup = sinTransGroup + 1
+                    intCatsOverBudget = intCatsOverBudget + 1
                 End If
             Next
-            If sinTransGroup > 0 Then
-                lstNotifications.Items.Add("You have gone over your monthly budget in " & sinTransGroup & " categories.")
+            If intCatsOverBudget > 0 Then
+                lstNotifications.Items.Add("You have gone over your monthly budget in " & intCatsOverBudget & " categories.")
             End If
         End If
 
