@@ -244,7 +244,7 @@ Partial Public Class frmMain
 
 
             REM Draw pie chart showing expenses
-            Dim intChartWidth As Single = My.Forms.frmBudget.chtPie.Width
+            Dim sinChartWidth As Single = My.Forms.frmBudget.chtPie.Width
 
             With My.Forms.frmBudget
                 ' The chart is narrowed to the 280-wide income column, with the legend moved below
@@ -265,7 +265,7 @@ Partial Public Class frmMain
             e.Graphics.DrawImage(bitmap1, 50, intHeight + 30)
 
             REM Reset chart to former state
-            My.Forms.frmBudget.chtPie.Width = intChartWidth
+            My.Forms.frmBudget.chtPie.Width = sinChartWidth
 
             With My.Forms.frmBudget
                 .chtPie.BorderSkin.PageColor = Color.FromArgb(255, 255, 225)
@@ -315,7 +315,7 @@ Partial Public Class frmMain
                 For loopcount = 0 To strCats.Count - 1
 
                     Dim sinGroupAmount As Single = 0
-                    Dim intGroupY As Single = intHeight
+                    Dim sinGroupY As Single = intHeight
 
                     REM Print each group eg fun
                     e.Graphics.DrawString(strCats(loopcount), FontExample2, Brushes.Black, 385, intHeight)
@@ -347,7 +347,7 @@ Partial Public Class frmMain
                         Loop
 
                         REM Print total for group
-                        e.Graphics.DrawString(Format(sinGroupAmount, "$ ###,##0.00"), FontExample2, Brushes.Black, 580, intGroupY)
+                        e.Graphics.DrawString(Format(sinGroupAmount, "$ ###,##0.00"), FontExample2, Brushes.Black, 580, sinGroupY)
 
 
 
@@ -362,7 +362,7 @@ Partial Public Class frmMain
 
             If File.Exists(CommonDirectory & "\" & strRealBudgetInUse & "_Bud.txt") = True Then
                 Dim sngSaving As Single = 0
-                Dim intSaving As Single = intHeight
+                Dim sinSavingY As Single = intHeight
                 FileClose(1) 'closes the file
 
                 FileOpen(1, CommonDirectory & "\" & strRealBudgetInUse & "_Bud.txt", OpenMode.Input, , OpenShare.Default)
@@ -379,7 +379,7 @@ Partial Public Class frmMain
                         ' The "Savings" heading is drawn only once, before the first SAVINGS
                         ' record. Its total is drawn later on that same row.
                         If boolSavingsStarted = False Then
-                            e.Graphics.DrawString("Savings", FontExample2, Brushes.Black, 385, intSaving)
+                            e.Graphics.DrawString("Savings", FontExample2, Brushes.Black, 385, sinSavingY)
                             boolSavingsStarted = True
                             intHeight = intHeight + intCatHeight
                         End If
@@ -391,7 +391,7 @@ Partial Public Class frmMain
                         sngSaving = sngSaving + sinAmount
                     End If
                 Loop
-                e.Graphics.DrawString(Format(sngSaving, "$ ###,##0.00"), FontExample2, Brushes.Black, 580, intSaving)
+                e.Graphics.DrawString(Format(sngSaving, "$ ###,##0.00"), FontExample2, Brushes.Black, 580, sinSavingY)
                 FileClose(1) 'closes the file
             End If
 
