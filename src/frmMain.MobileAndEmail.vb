@@ -115,7 +115,7 @@ Partial Public Class frmMain
 
     Private Sub EmailBudgetQuickCardToolStripMenuItem_Click(sender As System.Object, e As System.EventArgs) Handles EmailBudgetQuickCardToolStripMenuItem.Click
         Dim strAmntLeft As String, strSpaceAddr As String = " ", strURL As String, strLink As String, strIDPin As String, strTrans As String
-        Dim strCatArray() As String, sinBudCatTotals() As Single, sinActualCatTotals() As Single
+        Dim strCatArray() As String, sinActualCatTotals() As Single, sinBudCatTotals() As Single
         Dim strInstitution As String, strAcctNum As String, sinAcctAmount As Single, sinRate As Single
         Dim intCntr As Int32, intArrayCntr As Int32, intSpaceAddr As Int32
 
@@ -125,8 +125,8 @@ Partial Public Class frmMain
 
         'Initialize Arrays
         ReDim strCatArray(0)
-        ReDim sinActualCatTotals(0)
         ReDim sinBudCatTotals(0)
+        ReDim sinActualCatTotals(0)
 
         'Open and read Budget File_Cat.txt
         FileClose(1)
@@ -134,8 +134,8 @@ Partial Public Class frmMain
             FileOpen(1, CommonDirectory & "\" & strRealBudgetInUse & "_Cat.txt", OpenMode.Input)
             Do While Not EOF(1)
                 ReDim Preserve strCatArray(strCatArray.Length)
-                ReDim Preserve sinBudCatTotals(strCatArray.Length)
                 ReDim Preserve sinActualCatTotals(strCatArray.Length)
+                ReDim Preserve sinBudCatTotals(strCatArray.Length)
                 Input(1, strCatArray(strCatArray.Length - 1))
 
             Loop
@@ -155,7 +155,7 @@ Partial Public Class frmMain
                 'Find the group in the array
                 For intCntr = 0 To strCatArray.Length - 1
                     If strGroup = strCatArray(intCntr) Then
-                        sinActualCatTotals(intCntr) = sinActualCatTotals(intCntr) + sinAmount
+                        sinBudCatTotals(intCntr) = sinBudCatTotals(intCntr) + sinAmount
                     End If
                 Next
             Loop
@@ -178,7 +178,7 @@ Partial Public Class frmMain
                     'Find this transaction and add it to the actual total array
                     For intArrayCntr = 0 To strCatArray.Length - 1
                         If strCatArray(intArrayCntr) = strCategory Then
-                            sinBudCatTotals(intArrayCntr) = sinBudCatTotals(intArrayCntr) + sinAmount
+                            sinActualCatTotals(intArrayCntr) = sinActualCatTotals(intArrayCntr) + sinAmount
                         End If
                     Next
                 End If
@@ -187,13 +187,13 @@ Partial Public Class frmMain
         End If
 
         For intCntr = 0 To strCatArray.Length - 1
-            sinActualCatTotals(intCntr) = sinActualCatTotals(intCntr) - sinBudCatTotals(intCntr)
+            sinBudCatTotals(intCntr) = sinBudCatTotals(intCntr) - sinActualCatTotals(intCntr)
         Next
 
         For intCntr = 1 To strCatArray.Length - 1
             If strCatArray(intCntr) <> "SAVINGS" Then
                 strCategory = strCatArray(intCntr)
-                strAmntLeft = Format(sinActualCatTotals(intCntr), "0.00")
+                strAmntLeft = Format(sinBudCatTotals(intCntr), "0.00")
 
                 'pad the string to 8 characters
                 For intSpaceAddr = 0 To (7 - strAmntLeft.Length)
