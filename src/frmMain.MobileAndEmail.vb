@@ -114,9 +114,9 @@ Partial Public Class frmMain
     'represent the total body of the email
 
     Private Sub EmailBudgetQuickCardToolStripMenuItem_Click(sender As System.Object, e As System.EventArgs) Handles EmailBudgetQuickCardToolStripMenuItem.Click
-        Dim strAmntLeft As String, strSpaceAddr As String = " ", strURL As String, strLink As String, strIDPin As String, strTrans As String
+        Dim strAmntLeft As String, strSpaceAddr As String = " ", strURL As String, strLink As String, strIDPin As String, strLastDeposit As String
         Dim strCatArray() As String, sinActualCatTotals() As Single, sinBudCatTotals() As Single
-        Dim strInstitution As String, strAcctNum As String, sinAcctAmount As Single, sinRate As Single
+        Dim strInstitution As String, strStartDate As String, sinDepAmt As Single, sinSavBalance As Single
         Dim intCntr As Int32, intArrayCntr As Int32, intSpaceAddr As Int32
 
         strBody = "<h4>Budget Quick Reference - " & Today & "</h4>" & vbCrLf
@@ -216,18 +216,18 @@ Partial Public Class frmMain
         Next
 
         strInstitution = ""
-        strAcctNum = ""
-        strTrans = ""
+        strStartDate = ""
+        strLastDeposit = ""
 
         If System.IO.File.Exists(CommonDirectory & "\SavingsAccounts.txt") = True Then
             FileClose(1)
             FileOpen(1, CommonDirectory & "\SavingsAccounts.txt", OpenMode.Input)
             Do While Not EOF(1)
                 Input(1, strInstitution)
-                Input(1, strAcctNum)
-                Input(1, sinAcctAmount)
-                Input(1, sinRate)
-                Input(1, strTrans)
+                Input(1, strStartDate)
+                Input(1, sinDepAmt)
+                Input(1, sinSavBalance)
+                Input(1, strLastDeposit)
                 strURL = strURL & "," & strInstitution.Replace(" ", "_")
             Loop
             FileClose(1)

@@ -23,10 +23,10 @@ Partial Public Class frmMain
         Dim strCats(0) As String
         Dim strCat As String
         Dim strAcc As String = ""
-        Dim strSubCat As String = ""
+        Dim strStartDate As String = ""
         Dim strURL As String
         Dim strPin As String
-        Dim sngWdl As Single, sngDep As Single
+        Dim sngDepAmt As Single, sngSavBalance As Single
         Dim strOut As String
 
         FileClose(1)
@@ -54,16 +54,16 @@ Partial Public Class frmMain
 
         'Add savings accounts
         If System.IO.File.Exists(CommonDirectory & "\" & "SavingsAccounts.txt") = True Then
-            Dim strAccMb As String = ""
+            Dim strLastDeposit As String = ""
 
             FileClose(1)
             FileOpen(1, CommonDirectory & "\" & "SavingsAccounts.txt", OpenMode.Input, OpenAccess.Default, OpenShare.Default)
             While Not EOF(1)
                 Input(1, strAcc)
-                Input(1, strSubCat)
-                Input(1, sngWdl)
-                Input(1, sngDep)
-                Input(1, strAccMb)
+                Input(1, strStartDate)
+                Input(1, sngDepAmt)
+                Input(1, sngSavBalance)
+                Input(1, strLastDeposit)
 
                 strCat = strCat & "," & strAcc.Replace(" ", "_")
             End While
