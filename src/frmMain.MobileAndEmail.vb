@@ -418,7 +418,7 @@ Partial Public Class frmMain
         Dim intResult As Int32, strReadStr As String = ""
 
         intResult = MsgBox("Are you sure you want to delete this budget? (" & ToolStripCmbBudgets.Text & ")  This cannot be undone.", MsgBoxStyle.Question + MsgBoxStyle.OkCancel, "Delete Budget")
-        If intResult = 1 Then
+        If intResult = MsgBoxResult.Ok Then
             'delete the budget but have to wait to update the budget until the user has closed the current screen
             booBudgetChangesMade = False
             If System.IO.File.Exists(CommonDirectory & "\" & ToolStripCmbBudgets.Text & "_Bud.txt") Then Kill(CommonDirectory & "\" & ToolStripCmbBudgets.Text & "_Bud.txt")
