@@ -311,7 +311,6 @@ Partial Public Class frmMain
     Private Sub PrintBudgetToolStripMenuItem_Click(sender As System.Object, e As System.EventArgs) Handles PrintBudgetToolStripMenuItem.Click
         Dim sinOldFxgExpBudHt As Single, sinOldFxgIncBudHt As Single
         Dim returnValue As System.Windows.Forms.DialogResult
-        Dim intCntr As Integer
 
         If My.Settings.intInternalPrinterSetting = 0 Then
             'Open dialog to give user option of printer
@@ -382,7 +381,7 @@ Partial Public Class frmMain
                     Try
                         frmBudget.PrintForm1.Print(frmBudget, PowerPacks.Printing.PrintForm.PrintOption.CompatibleModeClientAreaOnly)
                     Catch ex As Exception
-                        intCntr = MsgBox("Print failed", MsgBoxStyle.Critical, "Error")
+                        MsgBox("Print failed", MsgBoxStyle.Critical, "Error")
                     End Try
 
                     With frmBudget
@@ -405,7 +404,7 @@ Partial Public Class frmMain
                     End With
                 End If
             Catch ex As Exception
-                intCntr = MsgBox("Print failed", MsgBoxStyle.Critical, "Error")
+                MsgBox("Print failed", MsgBoxStyle.Critical, "Error")
             End Try
         End If
     End Sub
