@@ -9,15 +9,7 @@ Partial Public Class frmMain
 
     Friend WithEvents HelpToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents AboutToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
-    ''' <summary>
-    ''' PrintPage is raised once per page, and printing continues only while the handler sets
-    ''' e.HasMorePages to True.
-    ''' </summary>
     Friend WithEvents PrintDocument As System.Drawing.Printing.PrintDocument
-    ''' <summary>
-    ''' Windows Forms timers raise Tick on the UI thread through the message loop. Handlers may
-    ''' touch controls directly, but a long handler freezes the window and delays the next tick.
-    ''' </summary>
     Friend WithEvents timCheckSavingsDeposits As System.Windows.Forms.Timer
     Friend WithEvents timAnimateNotifications As System.Windows.Forms.Timer
     Friend WithEvents statBottomBar As System.Windows.Forms.StatusStrip
@@ -54,10 +46,6 @@ Partial Public Class frmMain
     Friend WithEvents CheckForUpdatesToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents toolStatusMsg As System.Windows.Forms.ToolStripStatusLabel
     Friend WithEvents timStatusBlinker As System.Windows.Forms.Timer
-    ''' <summary>
-    ''' DoWork runs on a thread-pool thread, so it must not touch any control. ProgressChanged and
-    ''' RunWorkerCompleted come back on the UI thread when the worker is started from it.
-    ''' </summary>
     Friend WithEvents BackgroundWorker As System.ComponentModel.BackgroundWorker
     Friend WithEvents lblCloseNotif As System.Windows.Forms.Label
     Friend WithEvents MakeASuggestionReportABugToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
@@ -66,10 +54,6 @@ Partial Public Class frmMain
 
     'Declarations for Web link variables and other data used by this form
     Dim strService As String
-    ''' <summary>
-    ''' These strings are Nothing until assigned, so calling members such as Length on them before
-    ''' they are filled throws NullReferenceException.
-    ''' </summary>
     Dim strCompany As String
     Dim strAccountNum As String
     Dim strWeblink As String
@@ -79,10 +63,6 @@ Partial Public Class frmMain
 
     ' Declarations for Animating the Notifications
     Dim intAnimateCnt As Integer
-    ''' <summary>
-    ''' Until its first assignment this holds Date.MinValue, so an elapsed-time check made before
-    ''' the first tick sees a very large interval.
-    ''' </summary>
     Dim datDateTimeLastTimerFire As Date
     Dim booBlink As Boolean = False
 
@@ -102,18 +82,8 @@ Partial Public Class frmMain
     'Thread declaration for FTP
     Dim FTPThread As System.Threading.Thread
 
-    ''' <summary>
-    ''' Work on this thread and on the other Thread fields runs off the UI thread. Any control
-    ''' update from it has to go through Invoke or BeginInvoke, and the form can close while such a
-    ''' thread is still running.
-    ''' </summary>
     Dim FTPRegisterThread As System.Threading.Thread
 
-    ''' <summary>
-    ''' All the WithEvents fields below stay Nothing until InitializeComponent assigns them. Any
-    ''' code that touches a control has to run after this call, and the Handles clauses only attach
-    ''' to an instance once it has been assigned.
-    ''' </summary>
     Public Sub New()
         InitializeComponent()
     End Sub
@@ -121,18 +91,11 @@ Partial Public Class frmMain
     'Form overrides dispose to clean up the component list.
     <System.Diagnostics.DebuggerNonUserCode()> _
     Protected Overrides Sub Dispose(ByVal disposing As Boolean)
-        ' The Finally block makes sure the base Form is disposed, and its window handle released,
-        ' even if disposing the components throws.
         Try
-            ' When disposing is False the call comes from the finalizer, and other managed objects
-            ' may already be finalized, so the container is only touched on an explicit Dispose.
-            ' The container can also be Nothing when no component was ever added to it.
             If disposing AndAlso components IsNot Nothing Then
                 components.Dispose()
             End If
         Finally
-            ' This must run last and in every case, after this form's own components have been
-            ' released.
             MyBase.Dispose(disposing)
         End Try
     End Sub
