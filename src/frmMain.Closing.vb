@@ -8,11 +8,6 @@ Partial Public Class frmMain
 
 #Region "Window Events"
 
-    ''' <summary>
-    ''' Runs on every close, whatever e.CloseReason is, since the handler does not check it. The
-    ''' assignment changes only the in-memory settings; it reaches the user's settings file only
-    ''' when My.Settings is saved.
-    ''' </summary>
     Private Sub frmMain_FormClosing(sender As Object, e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         ' remember the budget currently in use
         My.Settings.BudgetInUse = strRealBudgetInUse

@@ -110,8 +110,6 @@ Partial Public Class frmMain
             If ReturnVal = DialogResult.OK Then
                 PrintDocument.PrinterSettings.PrinterName = PrintDialog.PrinterSettings.PrinterName
                 PrintDocument.PrinterSettings.Copies = PrintDialog.PrinterSettings.Copies
-                ' Only the printer name and copy count are taken from the dialog, and landscape is
-                ' always forced.
                 PrintDocument.DefaultPageSettings.Landscape = True
                 PrintDocument.DocumentName = "Budget Summary Sheet - " & Today
                 ' This must be set before Print, because PrintPage reads it to choose what to
@@ -270,8 +268,6 @@ Partial Public Class frmMain
             With My.Forms.frmBudget
                 .chtPie.BorderSkin.PageColor = Color.FromArgb(255, 255, 225)
                 .chtPie.Legends(0).Docking = System.Windows.Forms.DataVisualization.Charting.Docking.Right
-                ' Height is restored by dividing by the same 1.5. For example, 200 becomes 300 and
-                ' then 200 again.
                 .chtPie.Height = My.Forms.frmBudget.chtPie.Height / 1.5
                 .chtPie.Legends(0).Font = New System.Drawing.Font("Microsoft Sans Serif", 7)
                 .chtPie.Series(0).CustomProperties = ""
@@ -301,7 +297,6 @@ Partial Public Class frmMain
                 Dim count As Integer = 0
                 Do Until EOF(1)
                     Input(1, strCategory)
-                    ' The array grows by one element for each category name read.
                     ReDim Preserve strCats(count)
                     strCats(count) = strCategory
                     count = count + 1

@@ -41,8 +41,6 @@ Partial Public Class frmMain
             toolStatusMsg.Text = "Checking for updates..."
             toolStatusMsg.Visible = True
             timStatusBlinker.Enabled = True
-            ' This Try covers only creating and starting the threads. An exception thrown inside
-            ' either thread is not caught here.
             Try
                 FTPThread = New System.Threading.Thread(AddressOf Me.CheckForUpdatesThread)
 
@@ -108,8 +106,6 @@ Partial Public Class frmMain
         ' The selected month and year are set to today before the balance calls below use them.
         intSelectedMonth = Today.Month
         intSelectedYear = Today.Year
-        ' After this line the global name and the saved setting always agree, whichever branch ran
-        ' above.
         strRealBudgetInUse = My.Settings.BudgetInUse
 
         Dim itmItem As ToolStripMenuItem
@@ -190,8 +186,6 @@ Partial Public Class frmMain
         If My.Settings.booEnableNotif = True Then
             toolStatNotifications.Visible = True
             intAnimateCnt = 0
-            ' The panel opens only when CompileNotifications has left at least one item in the
-            ' list.
             If lstNotifications.Items.Count > 0 Then
                 conNotifications.Visible = True
                 timAnimateNotifications.Enabled = True
@@ -212,8 +206,6 @@ Partial Public Class frmMain
         End If
 
 
-        ' CreateDirectory does nothing when the folder already exists, so this runs on every
-        ' startup.
         My.Computer.FileSystem.CreateDirectory(CommonDirectory & "\HistoricalBudgets")
         'copy files for  backup ----------------------------------------------------------------------------------------------------------
 
@@ -274,8 +266,6 @@ Partial Public Class frmMain
         Dim BudgetExists As Boolean
         Dim strRegisteredName As String
         While True
-            ' The offered name is "Budget_" followed by a two-digit day, abbreviated month and
-            ' two-digit year.
             strBudgetName = InputBox("New budget name", "New Budget", "Budget_" & Format(Today(), "dd-MMM-yy"))
             'checks for blank name-------------------------------------------------------
             If strBudgetName = "" Then
@@ -326,15 +316,12 @@ Partial Public Class frmMain
 
         'enters new budget name into registry: ------------------------------------------------------------------------------------------------------------------
         FileClose(1)
-        ' Append creates the registry when it is missing. Write stores the name as a quoted field,
-        ' which is the form Input reads back.
         FileOpen(1, CommonDirectory & "\BudgetFileRegistry.txt", OpenMode.Append)
         Write(1, strBudgetName)
         FileClose(1)
 
         'creates fresh budget data files --------------------------------------------------------------------------------------------------------------------
         FileClose(1, 2, 3)
-        ' Append creates empty files and keeps any content already in a file of that name.
         FileOpen(1, CommonDirectory & "\" & My.Settings.BudgetInUse & "_Bud.txt", OpenMode.Append)
         FileOpen(2, CommonDirectory & "\" & My.Settings.BudgetInUse & "_Inc.txt", OpenMode.Append)
         FileClose(1, 2)
@@ -356,7 +343,6 @@ Partial Public Class frmMain
         frmBudget.Category.Items.Clear()
 
         For i = 0 To strCategoryList.Count - 1
-            ' Blank and single-space entries are skipped.
             If strCategoryList(i) <> " " And strCategoryList(i) <> "" Then
                 frmBudget.Category.Items.Add(strCategoryList(i))
             End If
@@ -377,7 +363,6 @@ Partial Public Class frmMain
     End Sub
 
     Private Sub mnuCloseTransWindow_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuCloseTransWindow.Click
-        ' The menu check and the saved setting are flipped together so they stay in step.
         If mnuCloseTransWindow.Checked = True Then
             mnuCloseTransWindow.Checked = False
             My.Settings.booCloseTransWindow = False
@@ -389,7 +374,6 @@ Partial Public Class frmMain
     End Sub
 
     Private Sub statBottomBar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles statBottomBar.Click
-        ' Clicks on the status bar do nothing while notifications are disabled.
         If My.Settings.booEnableNotif = True Then
             If conNotifications.Visible = False Then
                 ' The last animation moved Top up by 150, so it is put back near the bottom edge
