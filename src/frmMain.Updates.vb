@@ -27,7 +27,6 @@ Partial Public Class frmMain
         Dim strURL As String
         Dim strPin As String
         Dim sngDepAmt As Single, sngSavBalance As Single
-        Dim strOut As String
 
         FileClose(1)
 
@@ -78,7 +77,7 @@ Partial Public Class frmMain
 
         'Copy unique link to clipboard so it can be pasted
         Clipboard.SetText(strURL)
-        strOut = InputBox("This link has been copied to your clipboard.  Save it to your smartphone's favourites.  This is your unique link to the Mobile Transacter Logger containing a list of your current budget's categories.", "Mobile Logger Unique URL", strURL)
+        InputBox("This link has been copied to your clipboard.  Save it to your smartphone's favourites.  This is your unique link to the Mobile Transacter Logger containing a list of your current budget's categories.", "Mobile Logger Unique URL", strURL)
 
     End Sub
     Private Sub lblRefresh_MouseEnter(ByVal sender As Object, ByVal e As System.EventArgs) Handles lblRefresh.MouseEnter
