@@ -475,7 +475,7 @@ Partial Public Class frmMain
     End Sub
 #End Region
 
-    Private Sub WhatsMyPinToolStripMenuItem_Click_1(sender As System.Object, e As System.EventArgs) Handles WhatsMyPinToolStripMenuItem.Click
+    Private Sub WhatsMyPinToolStripMenuItem_Click(sender As System.Object, e As System.EventArgs) Handles WhatsMyPinToolStripMenuItem.Click
         Dim result As MsgBoxResult
         Dim strNewPin As String
         result = MsgBox("Your current PIN is: " & vbCrLf & vbCrLf & My.Settings.strUserPin _
