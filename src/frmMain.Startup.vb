@@ -394,7 +394,7 @@ Partial Public Class frmMain
     Private Sub timAnimateNotifications_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles timAnimateNotifications.Tick
         intAnimateCnt = intAnimateCnt + 1
         ' Each tick grows the panel 30 pixels upward, and the tick that reaches 5 still grows it.
-        ' A full run is therefore 5 steps of 150 pixels, taking the collapsed height of 10 to 160.
+        ' A full run is therefore 5 steps of 30 pixels, taking the collapsed height of 10 to 160.
         ' The counter goes back to 0 so the next opening starts fresh.
         If intAnimateCnt = 5 Then
             timAnimateNotifications.Enabled = False
