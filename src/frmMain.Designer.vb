@@ -29,8 +29,8 @@ Partial Class frmMain
         Me.PrintBudgetToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.ToolStripMenuItem6 = New System.Windows.Forms.ToolStripSeparator()
         Me.ExitToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
-        Me.Financi = New System.Windows.Forms.ToolStripMenuItem()
-        Me.ToolStripMenuItem2 = New System.Windows.Forms.ToolStripMenuItem()
+        Me.RecordsToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
+        Me.BudgetToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.SavingsAccountsToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.ToolStripMenuItem3 = New System.Windows.Forms.ToolStripSeparator()
         Me.TransactionLogToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
@@ -119,7 +119,7 @@ Partial Class frmMain
         'MenuStrip1
         '
         Me.MenuStrip1.AllowMerge = False
-        Me.MenuStrip1.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.FileToolStripMenuItem, Me.Financi, Me.ToolsToolStripMenuItem, Me.OptionsStripMenuItem, Me.HelpToolStripMenuItem1})
+        Me.MenuStrip1.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.FileToolStripMenuItem, Me.RecordsToolStripMenuItem, Me.ToolsToolStripMenuItem, Me.OptionsStripMenuItem, Me.HelpToolStripMenuItem1})
         Me.MenuStrip1.Location = New System.Drawing.Point(0, 0)
         Me.MenuStrip1.Name = "MenuStrip1"
         Me.MenuStrip1.Size = New System.Drawing.Size(998, 24)
@@ -251,20 +251,20 @@ Partial Class frmMain
         Me.ExitToolStripMenuItem.Size = New System.Drawing.Size(223, 22)
         Me.ExitToolStripMenuItem.Text = "Exit"
         '
-        'Financi
+        'RecordsToolStripMenuItem
         '
-        Me.Financi.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.ToolStripMenuItem2, Me.SavingsAccountsToolStripMenuItem, Me.ToolStripMenuItem3, Me.TransactionLogToolStripMenuItem, Me.AddTransactionToolStripMenuItem, Me.ToolStripMenuItem1, Me.BillTrackingToolStripMenuItem, Me.AssetManagementToolStripMenuItem})
-        Me.Financi.Name = "Financi"
-        Me.Financi.Size = New System.Drawing.Size(61, 20)
-        Me.Financi.Text = "Records"
+        Me.RecordsToolStripMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.BudgetToolStripMenuItem, Me.SavingsAccountsToolStripMenuItem, Me.ToolStripMenuItem3, Me.TransactionLogToolStripMenuItem, Me.AddTransactionToolStripMenuItem, Me.ToolStripMenuItem1, Me.BillTrackingToolStripMenuItem, Me.AssetManagementToolStripMenuItem})
+        Me.RecordsToolStripMenuItem.Name = "RecordsToolStripMenuItem"
+        Me.RecordsToolStripMenuItem.Size = New System.Drawing.Size(61, 20)
+        Me.RecordsToolStripMenuItem.Text = "Records"
         '
-        'ToolStripMenuItem2
+        'BudgetToolStripMenuItem
         '
-        Me.ToolStripMenuItem2.Image = CType(resources.GetObject("ToolStripMenuItem2.Image"), System.Drawing.Image)
-        Me.ToolStripMenuItem2.Name = "ToolStripMenuItem2"
-        Me.ToolStripMenuItem2.ShortcutKeys = CType((System.Windows.Forms.Keys.Alt Or System.Windows.Forms.Keys.B), System.Windows.Forms.Keys)
-        Me.ToolStripMenuItem2.Size = New System.Drawing.Size(254, 22)
-        Me.ToolStripMenuItem2.Text = "Budget..."
+        Me.BudgetToolStripMenuItem.Image = CType(resources.GetObject("BudgetToolStripMenuItem.Image"), System.Drawing.Image)
+        Me.BudgetToolStripMenuItem.Name = "BudgetToolStripMenuItem"
+        Me.BudgetToolStripMenuItem.ShortcutKeys = CType((System.Windows.Forms.Keys.Alt Or System.Windows.Forms.Keys.B), System.Windows.Forms.Keys)
+        Me.BudgetToolStripMenuItem.Size = New System.Drawing.Size(254, 22)
+        Me.BudgetToolStripMenuItem.Text = "Budget..."
         '
         'SavingsAccountsToolStripMenuItem
         '

@@ -114,9 +114,9 @@ Partial Public Class frmMain
     'represent the total body of the email
 
     Private Sub EmailBudgetQuickCardToolStripMenuItem_Click(sender As System.Object, e As System.EventArgs) Handles EmailBudgetQuickCardToolStripMenuItem.Click
-        Dim strAmntLeft As String, strSpaceAddr As String = " ", strURL As String, strLink As String, strIDPin As String, strTrans As String
-        Dim strCatArray() As String, sinBudCatTotals() As Single, sinActualCatTotals() As Single
-        Dim strInstitution As String, strAcctNum As String, sinAcctAmount As Single, sinRate As Single
+        Dim strAmntLeft As String, strSpaceAddr As String = " ", strURL As String, strLink As String, strIDPin As String, strLastDeposit As String
+        Dim strCatArray() As String, sinActualCatTotals() As Single, sinBudCatTotals() As Single
+        Dim strInstitution As String, strStartDate As String, sinDepAmt As Single, sinSavBalance As Single
         Dim intCntr As Int32, intArrayCntr As Int32, intSpaceAddr As Int32
 
         strBody = "<h4>Budget Quick Reference - " & Today & "</h4>" & vbCrLf
@@ -125,8 +125,8 @@ Partial Public Class frmMain
 
         'Initialize Arrays
         ReDim strCatArray(0)
-        ReDim sinActualCatTotals(0)
         ReDim sinBudCatTotals(0)
+        ReDim sinActualCatTotals(0)
 
         'Open and read Budget File_Cat.txt
         FileClose(1)
@@ -134,8 +134,8 @@ Partial Public Class frmMain
             FileOpen(1, CommonDirectory & "\" & strRealBudgetInUse & "_Cat.txt", OpenMode.Input)
             Do While Not EOF(1)
                 ReDim Preserve strCatArray(strCatArray.Length)
-                ReDim Preserve sinBudCatTotals(strCatArray.Length)
                 ReDim Preserve sinActualCatTotals(strCatArray.Length)
+                ReDim Preserve sinBudCatTotals(strCatArray.Length)
                 Input(1, strCatArray(strCatArray.Length - 1))
 
             Loop
@@ -155,7 +155,7 @@ Partial Public Class frmMain
                 'Find the group in the array
                 For intCntr = 0 To strCatArray.Length - 1
                     If strGroup = strCatArray(intCntr) Then
-                        sinActualCatTotals(intCntr) = sinActualCatTotals(intCntr) + sinAmount
+                        sinBudCatTotals(intCntr) = sinBudCatTotals(intCntr) + sinAmount
                     End If
                 Next
             Loop
@@ -178,7 +178,7 @@ Partial Public Class frmMain
                     'Find this transaction and add it to the actual total array
                     For intArrayCntr = 0 To strCatArray.Length - 1
                         If strCatArray(intArrayCntr) = strCategory Then
-                            sinBudCatTotals(intArrayCntr) = sinBudCatTotals(intArrayCntr) + sinAmount
+                            sinActualCatTotals(intArrayCntr) = sinActualCatTotals(intArrayCntr) + sinAmount
                         End If
                     Next
                 End If
@@ -187,13 +187,13 @@ Partial Public Class frmMain
         End If
 
         For intCntr = 0 To strCatArray.Length - 1
-            sinActualCatTotals(intCntr) = sinActualCatTotals(intCntr) - sinBudCatTotals(intCntr)
+            sinBudCatTotals(intCntr) = sinBudCatTotals(intCntr) - sinActualCatTotals(intCntr)
         Next
 
         For intCntr = 1 To strCatArray.Length - 1
             If strCatArray(intCntr) <> "SAVINGS" Then
                 strCategory = strCatArray(intCntr)
-                strAmntLeft = Format(sinActualCatTotals(intCntr), "0.00")
+                strAmntLeft = Format(sinBudCatTotals(intCntr), "0.00")
 
                 'pad the string to 8 characters
                 For intSpaceAddr = 0 To (7 - strAmntLeft.Length)
@@ -216,18 +216,18 @@ Partial Public Class frmMain
         Next
 
         strInstitution = ""
-        strAcctNum = ""
-        strTrans = ""
+        strStartDate = ""
+        strLastDeposit = ""
 
         If System.IO.File.Exists(CommonDirectory & "\SavingsAccounts.txt") = True Then
             FileClose(1)
             FileOpen(1, CommonDirectory & "\SavingsAccounts.txt", OpenMode.Input)
             Do While Not EOF(1)
                 Input(1, strInstitution)
-                Input(1, strAcctNum)
-                Input(1, sinAcctAmount)
-                Input(1, sinRate)
-                Input(1, strTrans)
+                Input(1, strStartDate)
+                Input(1, sinDepAmt)
+                Input(1, sinSavBalance)
+                Input(1, strLastDeposit)
                 strURL = strURL & "," & strInstitution.Replace(" ", "_")
             Loop
             FileClose(1)
@@ -311,7 +311,6 @@ Partial Public Class frmMain
     Private Sub PrintBudgetToolStripMenuItem_Click(sender As System.Object, e As System.EventArgs) Handles PrintBudgetToolStripMenuItem.Click
         Dim sinOldFxgExpBudHt As Single, sinOldFxgIncBudHt As Single
         Dim returnValue As System.Windows.Forms.DialogResult
-        Dim intCntr As Integer
 
         If My.Settings.intInternalPrinterSetting = 0 Then
             'Open dialog to give user option of printer
@@ -382,7 +381,7 @@ Partial Public Class frmMain
                     Try
                         frmBudget.PrintForm1.Print(frmBudget, PowerPacks.Printing.PrintForm.PrintOption.CompatibleModeClientAreaOnly)
                     Catch ex As Exception
-                        intCntr = MsgBox("Print failed", MsgBoxStyle.Critical, "Error")
+                        MsgBox("Print failed", MsgBoxStyle.Critical, "Error")
                     End Try
 
                     With frmBudget
@@ -405,7 +404,7 @@ Partial Public Class frmMain
                     End With
                 End If
             Catch ex As Exception
-                intCntr = MsgBox("Print failed", MsgBoxStyle.Critical, "Error")
+                MsgBox("Print failed", MsgBoxStyle.Critical, "Error")
             End Try
         End If
     End Sub
@@ -418,7 +417,7 @@ Partial Public Class frmMain
         Dim intResult As Int32, strReadStr As String = ""
 
         intResult = MsgBox("Are you sure you want to delete this budget? (" & ToolStripCmbBudgets.Text & ")  This cannot be undone.", MsgBoxStyle.Question + MsgBoxStyle.OkCancel, "Delete Budget")
-        If intResult = 1 Then
+        If intResult = MsgBoxResult.Ok Then
             'delete the budget but have to wait to update the budget until the user has closed the current screen
             booBudgetChangesMade = False
             If System.IO.File.Exists(CommonDirectory & "\" & ToolStripCmbBudgets.Text & "_Bud.txt") Then Kill(CommonDirectory & "\" & ToolStripCmbBudgets.Text & "_Bud.txt")
@@ -476,7 +475,7 @@ Partial Public Class frmMain
     End Sub
 #End Region
 
-    Private Sub WhatsMyPinToolStripMenuItem_Click_1(sender As System.Object, e As System.EventArgs) Handles WhatsMyPinToolStripMenuItem.Click
+    Private Sub WhatsMyPinToolStripMenuItem_Click(sender As System.Object, e As System.EventArgs) Handles WhatsMyPinToolStripMenuItem.Click
         Dim result As MsgBoxResult
         Dim strNewPin As String
         result = MsgBox("Your current PIN is: " & vbCrLf & vbCrLf & My.Settings.strUserPin _

@@ -110,8 +110,6 @@ Partial Public Class frmMain
             If ReturnVal = DialogResult.OK Then
                 PrintDocument.PrinterSettings.PrinterName = PrintDialog.PrinterSettings.PrinterName
                 PrintDocument.PrinterSettings.Copies = PrintDialog.PrinterSettings.Copies
-                ' Only the printer name and copy count are taken from the dialog, and landscape is
-                ' always forced.
                 PrintDocument.DefaultPageSettings.Landscape = True
                 PrintDocument.DocumentName = "Budget Summary Sheet - " & Today
                 ' This must be set before Print, because PrintPage reads it to choose what to
@@ -244,7 +242,7 @@ Partial Public Class frmMain
 
 
             REM Draw pie chart showing expenses
-            Dim intChartWidth As Single = My.Forms.frmBudget.chtPie.Width
+            Dim sinChartWidth As Single = My.Forms.frmBudget.chtPie.Width
 
             With My.Forms.frmBudget
                 ' The chart is narrowed to the 280-wide income column, with the legend moved below
@@ -265,13 +263,11 @@ Partial Public Class frmMain
             e.Graphics.DrawImage(bitmap1, 50, intHeight + 30)
 
             REM Reset chart to former state
-            My.Forms.frmBudget.chtPie.Width = intChartWidth
+            My.Forms.frmBudget.chtPie.Width = sinChartWidth
 
             With My.Forms.frmBudget
                 .chtPie.BorderSkin.PageColor = Color.FromArgb(255, 255, 225)
                 .chtPie.Legends(0).Docking = System.Windows.Forms.DataVisualization.Charting.Docking.Right
-                ' Height is restored by dividing by the same 1.5. For example, 200 becomes 300 and
-                ' then 200 again.
                 .chtPie.Height = My.Forms.frmBudget.chtPie.Height / 1.5
                 .chtPie.Legends(0).Font = New System.Drawing.Font("Microsoft Sans Serif", 7)
                 .chtPie.Series(0).CustomProperties = ""
@@ -301,7 +297,6 @@ Partial Public Class frmMain
                 Dim count As Integer = 0
                 Do Until EOF(1)
                     Input(1, strCategory)
-                    ' The array grows by one element for each category name read.
                     ReDim Preserve strCats(count)
                     strCats(count) = strCategory
                     count = count + 1
@@ -315,7 +310,7 @@ Partial Public Class frmMain
                 For loopcount = 0 To strCats.Count - 1
 
                     Dim sinGroupAmount As Single = 0
-                    Dim intGroupY As Single = intHeight
+                    Dim sinGroupY As Single = intHeight
 
                     REM Print each group eg fun
                     e.Graphics.DrawString(strCats(loopcount), FontExample2, Brushes.Black, 385, intHeight)
@@ -347,7 +342,7 @@ Partial Public Class frmMain
                         Loop
 
                         REM Print total for group
-                        e.Graphics.DrawString(Format(sinGroupAmount, "$ ###,##0.00"), FontExample2, Brushes.Black, 580, intGroupY)
+                        e.Graphics.DrawString(Format(sinGroupAmount, "$ ###,##0.00"), FontExample2, Brushes.Black, 580, sinGroupY)
 
 
 
@@ -362,7 +357,7 @@ Partial Public Class frmMain
 
             If File.Exists(CommonDirectory & "\" & strRealBudgetInUse & "_Bud.txt") = True Then
                 Dim sngSaving As Single = 0
-                Dim intSaving As Single = intHeight
+                Dim sinSavingY As Single = intHeight
                 FileClose(1) 'closes the file
 
                 FileOpen(1, CommonDirectory & "\" & strRealBudgetInUse & "_Bud.txt", OpenMode.Input, , OpenShare.Default)
@@ -379,7 +374,7 @@ Partial Public Class frmMain
                         ' The "Savings" heading is drawn only once, before the first SAVINGS
                         ' record. Its total is drawn later on that same row.
                         If boolSavingsStarted = False Then
-                            e.Graphics.DrawString("Savings", FontExample2, Brushes.Black, 385, intSaving)
+                            e.Graphics.DrawString("Savings", FontExample2, Brushes.Black, 385, sinSavingY)
                             boolSavingsStarted = True
                             intHeight = intHeight + intCatHeight
                         End If
@@ -391,7 +386,7 @@ Partial Public Class frmMain
                         sngSaving = sngSaving + sinAmount
                     End If
                 Loop
-                e.Graphics.DrawString(Format(sngSaving, "$ ###,##0.00"), FontExample2, Brushes.Black, 580, intSaving)
+                e.Graphics.DrawString(Format(sngSaving, "$ ###,##0.00"), FontExample2, Brushes.Black, 580, sinSavingY)
                 FileClose(1) 'closes the file
             End If
 
