@@ -170,9 +170,9 @@ L1:
 
             If intLastRow <> e.RowIndex Then
                 strBufCategory = fxgExpBudget(0, e.RowIndex).Value
-                ' strBufAmount is a Single, so a non-numeric amount raises an error here, before
+                ' sinBufAmount is a Single, so a non-numeric amount raises an error here, before
                 ' any cell is written, and the handler skips the swap.
-                strBufAmount = fxgExpBudget(1, e.RowIndex).Value
+                sinBufAmount = fxgExpBudget(1, e.RowIndex).Value
                 strBufExpType = fxgExpBudget(2, e.RowIndex).Value
                 strBufExpPercent = fxgExpBudget(3, e.RowIndex).Value
                 strBufGroup = fxgExpBudget(4, e.RowIndex).Value
@@ -189,7 +189,7 @@ L1:
                 Next
 
                 fxgExpBudget(0, intLastRow).Value = strBufCategory
-                fxgExpBudget(1, intLastRow).Value = strBufAmount
+                fxgExpBudget(1, intLastRow).Value = sinBufAmount
                 fxgExpBudget(2, intLastRow).Value = strBufExpType
                 fxgExpBudget(3, intLastRow).Value = strBufExpPercent
                 fxgExpBudget(4, intLastRow).Value = strBufGroup
@@ -283,7 +283,7 @@ L1:
             ' This is the same swap as in the expense grid, with only category and amount moving.
             If intLastRow <> e.RowIndex Then
                 strBufCategory = fxgIncome(0, e.RowIndex).Value
-                strBufAmount = fxgIncome(1, e.RowIndex).Value
+                sinBufAmount = fxgIncome(1, e.RowIndex).Value
 
                 fxgIncome(0, e.RowIndex).Value = strCategory
                 fxgIncome(1, e.RowIndex).Value = sinAmount
@@ -291,7 +291,7 @@ L1:
                 fxgIncome(0, e.RowIndex).Selected = True
 
                 fxgIncome(0, intLastRow).Value = strBufCategory
-                fxgIncome(1, intLastRow).Value = strBufAmount
+                fxgIncome(1, intLastRow).Value = sinBufAmount
 
                 intLastRow = e.RowIndex
             End If

@@ -28,10 +28,7 @@ Partial Public Class frmBudget
     ''' </summary>
     Private booPieBig As Boolean = False
     Private strBufCategory As String
-    ''' <summary>
-    ''' Declared Single, unlike the String buffers beside it, so it holds the amount as a number.
-    ''' </summary>
-    Private strBufAmount As Single
+    Private sinBufAmount As Single
     Private strBufExpType As String
     Private strBufExpPercent As String
     Private strBufGroup As String
