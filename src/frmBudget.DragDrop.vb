@@ -151,11 +151,11 @@ Partial Public Class frmBudget
 
     'Saving Accounts drop down list
     Private Sub mnuMainContext_Opening(ByVal sender As System.Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles mnuMainContext.Opening
-        Dim strTypOfAccnt As String = ""
-        Dim strGroup As String = ""
-        Dim strPercent As String = ""
-        Dim sinSavedAmount As Single
-        Dim sinPercent As Single
+        Dim strSavName As String = ""
+        Dim strStartDate As String = ""
+        Dim strDateLastDeposit As String = ""
+        Dim sinDepAmt As Single
+        Dim sinSavBalance As Single
 
         ' Clearing first stops repeated openings from adding the accounts twice.
         mnuSavingsAccounts.DropDownItems.Clear()
@@ -165,14 +165,14 @@ Partial Public Class frmBudget
             FileOpen(1, CommonDirectory & "\SavingsAccounts.txt", OpenMode.Input)
             'Open the SavingsAccounts.txt file and read it into a menu
             Do While Not EOF(1)
-                ' Each record holds five fields in this order. Only the account type is shown in
+                ' Each record holds five fields in this order. Only the account name is shown in
                 ' the menu.
-                Input(1, strTypOfAccnt)
-                Input(1, strGroup)
-                Input(1, sinSavedAmount)
-                Input(1, sinPercent)
-                Input(1, strPercent)
-                mnuSavingsAccounts.DropDownItems.Add(strTypOfAccnt, Nothing, AddressOf SavingsAccountMenuItem_Click)
+                Input(1, strSavName)
+                Input(1, strStartDate)
+                Input(1, sinDepAmt)
+                Input(1, sinSavBalance)
+                Input(1, strDateLastDeposit)
+                mnuSavingsAccounts.DropDownItems.Add(strSavName, Nothing, AddressOf SavingsAccountMenuItem_Click)
             Loop
             FileClose(1)
         End If

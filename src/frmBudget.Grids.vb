@@ -61,9 +61,9 @@ end1:
                 If IO.File.Exists(CommonDirectory & "\SavingsAccounts.txt") Then
                     Dim strSavingsName As String = ""
                     Dim strDate As String = ""
-                    Dim sinSavingsAmount As Single = 0
-                    Dim sinContributionAmount As Single
-                    Dim strContributionPeriod As String = ""
+                    Dim sinDepAmt As Single = 0
+                    Dim sinSavBalance As Single
+                    Dim strDateLastDeposit As String = ""
                     Dim QuitLoop As Boolean = False 'true = SavingsAccounts.txt has the savings fund's name, false = doesnt
 
                     ' File number 1 is shared by every file read on this form. Opening a number
@@ -75,9 +75,9 @@ end1:
                         ' appends below. Reading fewer fields would misalign every later record.
                         Input(1, strSavingsName) 'name
                         Input(1, strDate) 'date
-                        Input(1, sinSavingsAmount) 'sinking amount
-                        Input(1, sinContributionAmount) 'contribution amount
-                        Input(1, strContributionPeriod) 'period
+                        Input(1, sinDepAmt) 'deposit amount
+                        Input(1, sinSavBalance) 'balance
+                        Input(1, strDateLastDeposit) 'last deposit date
                         ' The match is on the exact expense name in column 0. Only the first
                         ' matching record is needed.
                         If strSavingsName = fxgExpBudget(0, e.RowIndex).Value Then
@@ -95,15 +95,15 @@ end1:
                             'define initial values for the savings fund to be created
                             strSavingsName = fxgExpBudget(0, e.RowIndex).Value
                             strDate = Format(Today, "dd-MMM-yy")
-                            sinSavingsAmount = 0
-                            sinContributionAmount = 0
+                            sinDepAmt = 0
+                            sinSavBalance = 0
                             ' The fifth field starts as today's date, like the second.
-                            strContributionPeriod = Format(Today, "dd-MMM-yy")
+                            strDateLastDeposit = Format(Today, "dd-MMM-yy")
 
                             'insert new savings account into SavingsAccounts.txt
                             FileClose(1)
                             FileOpen(1, CommonDirectory & "\SavingsAccounts.txt", OpenMode.Append)
-                            WriteLine(1, strSavingsName, strDate, sinSavingsAmount, sinContributionAmount, strContributionPeriod)
+                            WriteLine(1, strSavingsName, strDate, sinDepAmt, sinSavBalance, strDateLastDeposit)
                             FileClose(1)
 
                             'create notes file
@@ -250,14 +250,14 @@ end1:
     End Sub
 
     Private Sub frmBudget_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        Dim sinBudTotAmount As Single
-        Dim sinBudTotPercent As Single
+        Dim sinDepAmt As Single
+        Dim sinSavBalance As Single
 
         Dim i As Integer
         Dim strTempCategory As String
-        Dim strTempGroup As String
-        Dim strTempIncome As String
-        Dim strTempDate As String
+        Dim strDateLastDeposit As String
+        Dim strSavName As String
+        Dim strStartDate As String
         Dim booExists As Boolean
         Dim strTemp As String
         Dim booGroupListed As Boolean
@@ -348,22 +348,22 @@ end1:
             Category.Items.Add("SAVINGS")
         End If
         'add saving accts to dropdown (lookup savingsaccts.txt for accts names)
-        strTempIncome = ""
-        strTempDate = ""
-        strTempGroup = ""
+        strSavName = ""
+        strStartDate = ""
+        strDateLastDeposit = ""
         mnuSavingsAccounts.DropDownItems.Clear()
         If IO.File.Exists(CommonDirectory & "\SavingsAccounts.txt") Then
             FileClose(1)
             FileOpen(1, CommonDirectory & "\SavingsAccounts.txt", OpenMode.Input)
             While Not EOF(1)
-                Input(1, strTempIncome)
-                Input(1, strTempDate)
+                Input(1, strSavName)
+                Input(1, strStartDate)
                 ' These variables only consume the date and amount fields so the next name lines
                 ' up. Only the name is used.
-                Input(1, sinBudTotAmount)
-                Input(1, sinBudTotPercent)
-                Input(1, strTempGroup)
-                mnuSavingsAccounts.DropDownItems.Add(strTempIncome, Nothing, AddressOf Me.SavingsAccountMenuItem_Click)
+                Input(1, sinDepAmt)
+                Input(1, sinSavBalance)
+                Input(1, strDateLastDeposit)
+                mnuSavingsAccounts.DropDownItems.Add(strSavName, Nothing, AddressOf Me.SavingsAccountMenuItem_Click)
             End While
             FileClose(1)
         End If

@@ -11,24 +11,24 @@ Partial Public Class frmBudget
         If fxgExpBudget(4, intSelectedRow).Value = "SAVINGS" Then
             FileClose(1) : FileOpen(1, CommonDirectory & "\SavingsAccounts.txt", OpenMode.Append) : FileClose(1)
             If IO.File.Exists(CommonDirectory & "\SavingsAccounts.txt") Then
-                Dim name, p1, datestart As String, rts As Single
-                Dim sinStartBal As Single, intI As Integer
+                Dim name, strStartDate, strDateLastDeposit As String, sinDepAmt As Single
+                Dim sinSavBalance As Single, intI As Integer
                 Dim booIsSavings As Boolean
 
                 name = ""
-                p1 = ""
-                rts = 0
-                datestart = ""
+                strStartDate = ""
+                sinDepAmt = 0
+                strDateLastDeposit = ""
                 booIsSavings = False
-                ' Each record has five fields: name, p1, rts, start balance, date. The reads must
-                ' keep this order, and the loop stops at the first name match.
+                ' Each record has five fields: name, start date, deposit amount, balance, last deposit
+                ' date. The reads must keep this order, and the loop stops at the first name match.
                 FileClose(1) : FileOpen(1, CommonDirectory & "\SavingsAccounts.txt", OpenMode.Input)
                 While Not EOF(1)
                     Input(1, name)
-                    Input(1, p1)
-                    Input(1, rts)
-                    Input(1, sinStartBal)
-                    Input(1, datestart)
+                    Input(1, strStartDate)
+                    Input(1, sinDepAmt)
+                    Input(1, sinSavBalance)
+                    Input(1, strDateLastDeposit)
 
                     If name = fxgExpBudget(0, intSelectedRow).Value Then
                         booIsSavings = True
@@ -43,17 +43,17 @@ Partial Public Class frmBudget
                     If intI = vbYes Then
                         'user clicked on yes
                         name = fxgExpBudget(0, intSelectedRow).Value
-                        ' Both dates get today's date. The rate and the starting balance start at
+                        ' Both dates get today's date. The deposit amount and the balance start at
                         ' zero.
-                        p1 = Format(Today, "dd-MMM-yy")
-                        rts = 0
-                        sinStartBal = 0
-                        datestart = Format(Today, "dd-MMM-yy")
+                        strStartDate = Format(Today, "dd-MMM-yy")
+                        sinDepAmt = 0
+                        sinSavBalance = 0
+                        strDateLastDeposit = Format(Today, "dd-MMM-yy")
 
                         FileClose(1) : FileOpen(1, CommonDirectory & "\SavingsAccounts.txt", OpenMode.Append)
                         ' The fields are written in the same five-field order the Input loop
                         ' reads.
-                        WriteLine(1, name, p1, rts, sinStartBal, datestart)
+                        WriteLine(1, name, strStartDate, sinDepAmt, sinSavBalance, strDateLastDeposit)
                         FileClose(1)
 
                         ' Opening for Output and closing at once leaves an empty file for the new
@@ -78,8 +78,8 @@ Partial Public Class frmBudget
     Public Sub SaveBudget()
         'save current budget for this date
         Dim intI, intJ, intK, intL As Integer
-        Dim rts, sinStartBal As Single
-        Dim name, p1, datestart As String
+        Dim sinDepAmt, sinSavBalance As Single
+        Dim name, strStartDate, strDateLastDeposit As String
         Dim booMissingGroups As Boolean = False
 
         'check all expenses assigned to a category
@@ -135,9 +135,9 @@ Partial Public Class frmBudget
         'now save savings accounts assigned with expenses
         For intL = 0 To fxgExpBudget.RowCount - 2
             name = ""
-            p1 = ""
-            rts = 0
-            datestart = ""
+            strStartDate = ""
+            sinDepAmt = 0
+            strDateLastDeposit = ""
             If IO.File.Exists(CommonDirectory & "\" & "SavingsAccounts.txt") Then
                 FileClose(3, 4)
                 FileOpen(3, CommonDirectory & "\SavingsAccounts.txt", OpenMode.Input)
@@ -148,18 +148,18 @@ Partial Public Class frmBudget
 
                 While Not EOF(3)
                     Input(3, name)
-                    Input(3, p1)
-                    Input(3, rts)
-                    Input(3, sinStartBal)
-                    Input(3, datestart)
+                    Input(3, strStartDate)
+                    Input(3, sinDepAmt)
+                    Input(3, sinSavBalance)
+                    Input(3, strDateLastDeposit)
 
                     ' Only a row whose category is SAVINGS and whose expense name matches this
                     ' fund changes the fund's third field to that row's amount, cleaned of currency
                     ' symbols and separators as the budget file's amount is. Every other record is
                     ' copied through unchanged.
-                    If name = fxgExpBudget(0, intL).Value And fxgExpBudget(4, intL).Value = "SAVINGS" Then rts = Val(RemNonNums(fxgExpBudget(1, intL).Value))
+                    If name = fxgExpBudget(0, intL).Value And fxgExpBudget(4, intL).Value = "SAVINGS" Then sinDepAmt = Val(RemNonNums(fxgExpBudget(1, intL).Value))
 
-                    WriteLine(4, name, p1, rts, sinStartBal, datestart)
+                    WriteLine(4, name, strStartDate, sinDepAmt, sinSavBalance, strDateLastDeposit)
                 End While
                 FileClose(3, 4)
                 Kill(CommonDirectory & "\" & "SavingsAccounts.txt")
