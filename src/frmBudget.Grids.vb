@@ -90,8 +90,7 @@ end1:
                     If QuitLoop = False Then
                         'If savings fund does NOT exist
                         Resp = (MsgBox("The savings fund you have defined (" & fxgExpBudget(0, e.RowIndex).Value & ") does not exist as a savings fund.  Would you like to create a savings fund under this name?", MsgBoxStyle.YesNo + MsgBoxStyle.Question, "MoneyPlan"))
-                        ' 6 is the Yes result of MsgBox.
-                        If Resp = 6 Then
+                        If Resp = vbYes Then
                             'define initial values for the savings fund to be created
                             strSavingsName = fxgExpBudget(0, e.RowIndex).Value
                             strDate = Format(Today, "dd-MMM-yy")
@@ -237,9 +236,9 @@ end1:
         If booBudgetChangesMade = True Then
             Dim msg As Integer
             msg = MsgBox("Would you like to save your changes to your current budget?", MsgBoxStyle.YesNoCancel + MsgBoxStyle.Question, "Save Changes?")
-            ' 6 is Yes and 2 is Cancel. No closes without saving.
-            If msg = 6 Then SaveBudget()
-            If msg = 2 Then e.Cancel = True
+            ' No closes without saving.
+            If msg = vbYes Then SaveBudget()
+            If msg = vbCancel Then e.Cancel = True
         End If
 
         'Disable the save budget menu item, unless the window stays open
