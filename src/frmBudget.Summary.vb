@@ -183,9 +183,9 @@ L1:
                 fxgExpBudget(3, e.RowIndex).Value = sinExpPercent
                 fxgExpBudget(4, e.RowIndex).Value = strGroup
 
-                Dim fxgCol As Integer
-                For fxgCol = 0 To 4
-                    fxgExpBudget(fxgCol, e.RowIndex).Selected = True
+                Dim intCol As Integer
+                For intCol = 0 To 4
+                    fxgExpBudget(intCol, e.RowIndex).Selected = True
                 Next
 
                 fxgExpBudget(0, intLastRow).Value = strBufCategory
