@@ -40,19 +40,17 @@ end1:
         If e.ColumnIndex = 1 Then 'trying to remove non-numeric characters
             Dim strTemp As String
             strTemp = CStr(fxgExpBudget(e.ColumnIndex, e.RowIndex).Value)
-            Dim objTemp As Object = RemNonNums(strTemp)
             fxgExpBudget(e.ColumnIndex, e.RowIndex).Value = strTemp
             ' This overwrites the value set just above. The stored text is Val of the cleaned
             ' input formatted to two decimals, e.g. 12.5 becomes "12.50". Val stops at the first
             ' character it cannot read and gives 0 for empty input.
-            fxgExpBudget(e.ColumnIndex, e.RowIndex).Value = Format(Val(objTemp), "#0.00")
+            fxgExpBudget(e.ColumnIndex, e.RowIndex).Value = Format(Val(RemNonNums(strTemp)), "#0.00")
         ElseIf e.ColumnIndex = 3 Then
             Dim strTemp As String
             strTemp = CStr(fxgExpBudget(e.ColumnIndex, e.RowIndex).Value)
-            Dim objTemp As Object = RemNonNums(strTemp)
             fxgExpBudget(e.ColumnIndex, e.RowIndex).Value = strTemp
             ' Percent keeps one decimal, e.g. 7 becomes "7.0".
-            fxgExpBudget(e.ColumnIndex, e.RowIndex).Value = Format(Val(objTemp), "#0.0")
+            fxgExpBudget(e.ColumnIndex, e.RowIndex).Value = Format(Val(RemNonNums(strTemp)), "#0.0")
         ElseIf e.ColumnIndex = 4 Then
             'If savings is selected, check if the savings fund exists [if not, prompt asks if user wants to create one]
             If fxgExpBudget(4, e.RowIndex).Value = "SAVINGS" Then
@@ -140,10 +138,8 @@ end1:
         If e.ColumnIndex = 1 Then 'remove non-numeric characters
             Dim strTemp As String
             strTemp = CStr(fxgIncome(e.ColumnIndex, e.RowIndex).Value)
-            Dim obj As Object
-            obj = RemNonNums(strTemp)
             fxgIncome(e.ColumnIndex, e.RowIndex).Value = strTemp
-            fxgIncome(e.ColumnIndex, e.RowIndex).Value = Format(Val(obj), "#0.00")
+            fxgIncome(e.ColumnIndex, e.RowIndex).Value = Format(Val(RemNonNums(strTemp)), "#0.00")
         End If
         booBudgetChangesMade = True
         CalcSummary()
