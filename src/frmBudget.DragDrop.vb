@@ -190,20 +190,10 @@ Partial Public Class frmBudget
 
     Private Sub fxgExpBudget_MouseEnter(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles fxgExpBudget.MouseEnter
         'Assign the appropriate message to the Quick Help
-        If lblQuickHelp.Text <> "Record all your monthly expenses here, and assign them to a category by selecting from the dropdown list in the far right column." & vbNewLine & vbNewLine & _
-        "For example, you might have a Mortgage/Rent to pay, as well as a Condo Fee.  Enter each of these on a seperate line, and then assign both of them to the 'Housing' categories." & vbNewLine & vbNewLine & _
-       "Repeat this process for everything you spend money on each month.  Don't forget to record expenses for utilities, food, transporation, clothing, recreational spending, and other miscellaneous costs that you have." & vbNewLine & vbNewLine & _
-       "Your goal is to account for everything you might spend money on throughout the month." & vbNewLine & vbNewLine & _
-       "Hopefully after you've entered all of your expenses, you have money left over for savings.  Its good to save for specific things, like emergency spending, vacation, a new car, furniture, etc.  Anything that you might spend money on that doesn't occur on a consistent monthly basis." & vbNewLine & vbNewLine & _
-       "To create a 'Savings Account' for each specific item, type the name of that item into the 'Expense' column, and then from the Category drop down list choose 'SAVINGS'.  Now whatever amount you have set for this Savings Account, that is the amount that will be banked every month, at the end of the month." Then
+        If lblQuickHelp.Text <> BudgetExpensesQuickHelp Then
             ' The text is set and the animation restarted only when the help differs from what is
             ' shown.
-            lblQuickHelp.Text = "Record all your monthly expenses here, and assign them to a category by selecting from the dropdown list in the far right column." & vbNewLine & vbNewLine & _
-            "For example, you might have a Mortgage/Rent to pay, as well as a Condo Fee.  Enter each of these on a seperate line, and then assign both of them to the 'Housing' categories." & vbNewLine & vbNewLine & _
-           "Repeat this process for everything you spend money on each month.  Don't forget to record expenses for utilities, food, transporation, clothing, recreational spending, and other miscellaneous costs that you have." & vbNewLine & vbNewLine & _
-           "Your goal is to account for everything you might spend money on throughout the month." & vbNewLine & vbNewLine & _
-           "Hopefully after you've entered all of your expenses, you have money left over for savings.  Its good to save for specific things, like emergency spending, vacation, a new car, furniture, etc.  Anything that you might spend money on that doesn't occur on a consistent monthly basis." & vbNewLine & vbNewLine & _
-           "To create a 'Savings Account' for each specific item, type the name of that item into the 'Expense' column, and then from the Category drop down list choose 'SAVINGS'.  Now whatever amount you have set for this Savings Account, that is the amount that will be banked every month, at the end of the month."
+            lblQuickHelp.Text = BudgetExpensesQuickHelp
             lblQuickHelp.Height = 0
             timAnimateQuickHelp.Enabled = True
         End If
