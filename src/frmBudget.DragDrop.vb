@@ -2,11 +2,6 @@ Imports System.IO
 Partial Public Class frmBudget
     Inherits System.Windows.Forms.Form
 
-    'Catergory related declarations
-    'Drag and Drop related declarations
-    'Menu related declarations
-    'Drag and Drop related declarations
-
     Private Sub CategoryCheckBox_CheckChanged(ByVal sender As Object, ByVal e As EventArgs)
         Dim booFound As Boolean
         Dim chkTmpCheckBox As CheckBox = TryCast(sender, CheckBox)
@@ -79,7 +74,6 @@ Partial Public Class frmBudget
         If fxgIncome.Focused Then
             'Get Info for Drag and Drop
             strCategory = FocusedDataGridView.Item(0, FocusedDataGridView.CurrentCell.RowIndex).Value
-            ' Val turns text that isn't numeric into 0.
             sinAmount = Val(FocusedDataGridView.Item(1, FocusedDataGridView.CurrentCell.RowIndex).Value)
         Else
             'Get Info for Drag and Drop
