@@ -2,11 +2,6 @@ Imports System.IO
 Partial Public Class frmBudget
     Inherits System.Windows.Forms.Form
 
-    'Catergory related declarations
-    'Drag and Drop related declarations
-    'Menu related declarations
-    'Drag and Drop related declarations
-
     Private Sub CategoryCheckBox_CheckChanged(ByVal sender As Object, ByVal e As EventArgs)
         Dim booFound As Boolean
         Dim chkTmpCheckBox As CheckBox = TryCast(sender, CheckBox)
@@ -79,7 +74,6 @@ Partial Public Class frmBudget
         If fxgIncome.Focused Then
             'Get Info for Drag and Drop
             strCategory = FocusedDataGridView.Item(0, FocusedDataGridView.CurrentCell.RowIndex).Value
-            ' Val turns text that isn't numeric into 0.
             sinAmount = Val(FocusedDataGridView.Item(1, FocusedDataGridView.CurrentCell.RowIndex).Value)
         Else
             'Get Info for Drag and Drop
@@ -151,11 +145,11 @@ Partial Public Class frmBudget
 
     'Saving Accounts drop down list
     Private Sub mnuMainContext_Opening(ByVal sender As System.Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles mnuMainContext.Opening
-        Dim strTypOfAccnt As String = ""
-        Dim strGroup As String = ""
-        Dim strPercent As String = ""
-        Dim sinSavedAmount As Single
-        Dim sinPercent As Single
+        Dim strSavName As String = ""
+        Dim strStartDate As String = ""
+        Dim strDateLastDeposit As String = ""
+        Dim sinDepAmt As Single
+        Dim sinSavBalance As Single
 
         ' Clearing first stops repeated openings from adding the accounts twice.
         mnuSavingsAccounts.DropDownItems.Clear()
@@ -165,14 +159,14 @@ Partial Public Class frmBudget
             FileOpen(1, CommonDirectory & "\SavingsAccounts.txt", OpenMode.Input)
             'Open the SavingsAccounts.txt file and read it into a menu
             Do While Not EOF(1)
-                ' Each record holds five fields in this order. Only the account type is shown in
+                ' Each record holds five fields in this order. Only the account name is shown in
                 ' the menu.
-                Input(1, strTypOfAccnt)
-                Input(1, strGroup)
-                Input(1, sinSavedAmount)
-                Input(1, sinPercent)
-                Input(1, strPercent)
-                mnuSavingsAccounts.DropDownItems.Add(strTypOfAccnt, Nothing, AddressOf SavingsAccountMenuItem_Click)
+                Input(1, strSavName)
+                Input(1, strStartDate)
+                Input(1, sinDepAmt)
+                Input(1, sinSavBalance)
+                Input(1, strDateLastDeposit)
+                mnuSavingsAccounts.DropDownItems.Add(strSavName, Nothing, AddressOf SavingsAccountMenuItem_Click)
             Loop
             FileClose(1)
         End If
@@ -190,20 +184,10 @@ Partial Public Class frmBudget
 
     Private Sub fxgExpBudget_MouseEnter(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles fxgExpBudget.MouseEnter
         'Assign the appropriate message to the Quick Help
-        If lblQuickHelp.Text <> "Record all your monthly expenses here, and assign them to a category by selecting from the dropdown list in the far right column." & vbNewLine & vbNewLine & _
-        "For example, you might have a Mortgage/Rent to pay, as well as a Condo Fee.  Enter each of these on a seperate line, and then assign both of them to the 'Housing' categories." & vbNewLine & vbNewLine & _
-       "Repeat this process for everything you spend money on each month.  Don't forget to record expenses for utilities, food, transporation, clothing, recreational spending, and other miscellaneous costs that you have." & vbNewLine & vbNewLine & _
-       "Your goal is to account for everything you might spend money on throughout the month." & vbNewLine & vbNewLine & _
-       "Hopefully after you've entered all of your expenses, you have money left over for savings.  Its good to save for specific things, like emergency spending, vacation, a new car, furniture, etc.  Anything that you might spend money on that doesn't occur on a consistent monthly basis." & vbNewLine & vbNewLine & _
-       "To create a 'Savings Account' for each specific item, type the name of that item into the 'Expense' column, and then from the Category drop down list choose 'SAVINGS'.  Now whatever amount you have set for this Savings Account, that is the amount that will be banked every month, at the end of the month." Then
+        If lblQuickHelp.Text <> BudgetExpensesQuickHelp Then
             ' The text is set and the animation restarted only when the help differs from what is
             ' shown.
-            lblQuickHelp.Text = "Record all your monthly expenses here, and assign them to a category by selecting from the dropdown list in the far right column." & vbNewLine & vbNewLine & _
-            "For example, you might have a Mortgage/Rent to pay, as well as a Condo Fee.  Enter each of these on a seperate line, and then assign both of them to the 'Housing' categories." & vbNewLine & vbNewLine & _
-           "Repeat this process for everything you spend money on each month.  Don't forget to record expenses for utilities, food, transporation, clothing, recreational spending, and other miscellaneous costs that you have." & vbNewLine & vbNewLine & _
-           "Your goal is to account for everything you might spend money on throughout the month." & vbNewLine & vbNewLine & _
-           "Hopefully after you've entered all of your expenses, you have money left over for savings.  Its good to save for specific things, like emergency spending, vacation, a new car, furniture, etc.  Anything that you might spend money on that doesn't occur on a consistent monthly basis." & vbNewLine & vbNewLine & _
-           "To create a 'Savings Account' for each specific item, type the name of that item into the 'Expense' column, and then from the Category drop down list choose 'SAVINGS'.  Now whatever amount you have set for this Savings Account, that is the amount that will be banked every month, at the end of the month."
+            lblQuickHelp.Text = BudgetExpensesQuickHelp
             lblQuickHelp.Height = 0
             timAnimateQuickHelp.Enabled = True
         End If

@@ -40,19 +40,17 @@ end1:
         If e.ColumnIndex = 1 Then 'trying to remove non-numeric characters
             Dim strTemp As String
             strTemp = CStr(fxgExpBudget(e.ColumnIndex, e.RowIndex).Value)
-            Dim objTemp As Object = RemNonNums(strTemp)
             fxgExpBudget(e.ColumnIndex, e.RowIndex).Value = strTemp
             ' This overwrites the value set just above. The stored text is Val of the cleaned
             ' input formatted to two decimals, e.g. 12.5 becomes "12.50". Val stops at the first
             ' character it cannot read and gives 0 for empty input.
-            fxgExpBudget(e.ColumnIndex, e.RowIndex).Value = Format(Val(objTemp), "#0.00")
+            fxgExpBudget(e.ColumnIndex, e.RowIndex).Value = Format(Val(RemNonNums(strTemp)), "#0.00")
         ElseIf e.ColumnIndex = 3 Then
             Dim strTemp As String
             strTemp = CStr(fxgExpBudget(e.ColumnIndex, e.RowIndex).Value)
-            Dim objTemp As Object = RemNonNums(strTemp)
             fxgExpBudget(e.ColumnIndex, e.RowIndex).Value = strTemp
             ' Percent keeps one decimal, e.g. 7 becomes "7.0".
-            fxgExpBudget(e.ColumnIndex, e.RowIndex).Value = Format(Val(objTemp), "#0.0")
+            fxgExpBudget(e.ColumnIndex, e.RowIndex).Value = Format(Val(RemNonNums(strTemp)), "#0.0")
         ElseIf e.ColumnIndex = 4 Then
             'If savings is selected, check if the savings fund exists [if not, prompt asks if user wants to create one]
             If fxgExpBudget(4, e.RowIndex).Value = "SAVINGS" Then
@@ -61,9 +59,9 @@ end1:
                 If IO.File.Exists(CommonDirectory & "\SavingsAccounts.txt") Then
                     Dim strSavingsName As String = ""
                     Dim strDate As String = ""
-                    Dim sinSavingsAmount As Single = 0
-                    Dim sinContributionAmount As Single
-                    Dim strContributionPeriod As String = ""
+                    Dim sinDepAmt As Single = 0
+                    Dim sinSavBalance As Single
+                    Dim strDateLastDeposit As String = ""
                     Dim QuitLoop As Boolean = False 'true = SavingsAccounts.txt has the savings fund's name, false = doesnt
 
                     ' File number 1 is shared by every file read on this form. Opening a number
@@ -75,9 +73,9 @@ end1:
                         ' appends below. Reading fewer fields would misalign every later record.
                         Input(1, strSavingsName) 'name
                         Input(1, strDate) 'date
-                        Input(1, sinSavingsAmount) 'sinking amount
-                        Input(1, sinContributionAmount) 'contribution amount
-                        Input(1, strContributionPeriod) 'period
+                        Input(1, sinDepAmt) 'deposit amount
+                        Input(1, sinSavBalance) 'balance
+                        Input(1, strDateLastDeposit) 'last deposit date
                         ' The match is on the exact expense name in column 0. Only the first
                         ' matching record is needed.
                         If strSavingsName = fxgExpBudget(0, e.RowIndex).Value Then
@@ -90,20 +88,19 @@ end1:
                     If QuitLoop = False Then
                         'If savings fund does NOT exist
                         Resp = (MsgBox("The savings fund you have defined (" & fxgExpBudget(0, e.RowIndex).Value & ") does not exist as a savings fund.  Would you like to create a savings fund under this name?", MsgBoxStyle.YesNo + MsgBoxStyle.Question, "MoneyPlan"))
-                        ' 6 is the Yes result of MsgBox.
-                        If Resp = 6 Then
+                        If Resp = vbYes Then
                             'define initial values for the savings fund to be created
                             strSavingsName = fxgExpBudget(0, e.RowIndex).Value
                             strDate = Format(Today, "dd-MMM-yy")
-                            sinSavingsAmount = 0
-                            sinContributionAmount = 0
+                            sinDepAmt = 0
+                            sinSavBalance = 0
                             ' The fifth field starts as today's date, like the second.
-                            strContributionPeriod = Format(Today, "dd-MMM-yy")
+                            strDateLastDeposit = Format(Today, "dd-MMM-yy")
 
                             'insert new savings account into SavingsAccounts.txt
                             FileClose(1)
                             FileOpen(1, CommonDirectory & "\SavingsAccounts.txt", OpenMode.Append)
-                            WriteLine(1, strSavingsName, strDate, sinSavingsAmount, sinContributionAmount, strContributionPeriod)
+                            WriteLine(1, strSavingsName, strDate, sinDepAmt, sinSavBalance, strDateLastDeposit)
                             FileClose(1)
 
                             'create notes file
@@ -141,10 +138,8 @@ end1:
         If e.ColumnIndex = 1 Then 'remove non-numeric characters
             Dim strTemp As String
             strTemp = CStr(fxgIncome(e.ColumnIndex, e.RowIndex).Value)
-            Dim obj As Object
-            obj = RemNonNums(strTemp)
             fxgIncome(e.ColumnIndex, e.RowIndex).Value = strTemp
-            fxgIncome(e.ColumnIndex, e.RowIndex).Value = Format(Val(obj), "#0.00")
+            fxgIncome(e.ColumnIndex, e.RowIndex).Value = Format(Val(RemNonNums(strTemp)), "#0.00")
         End If
         booBudgetChangesMade = True
         CalcSummary()
@@ -237,9 +232,9 @@ end1:
         If booBudgetChangesMade = True Then
             Dim msg As Integer
             msg = MsgBox("Would you like to save your changes to your current budget?", MsgBoxStyle.YesNoCancel + MsgBoxStyle.Question, "Save Changes?")
-            ' 6 is Yes and 2 is Cancel. No closes without saving.
-            If msg = 6 Then SaveBudget()
-            If msg = 2 Then e.Cancel = True
+            ' No closes without saving.
+            If msg = vbYes Then SaveBudget()
+            If msg = vbCancel Then e.Cancel = True
         End If
 
         'Disable the save budget menu item, unless the window stays open
@@ -250,14 +245,14 @@ end1:
     End Sub
 
     Private Sub frmBudget_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        Dim sinBudTotAmount As Single
-        Dim sinBudTotPercent As Single
+        Dim sinDepAmt As Single
+        Dim sinSavBalance As Single
 
         Dim i As Integer
         Dim strTempCategory As String
-        Dim strTempGroup As String
-        Dim strTempIncome As String
-        Dim strTempDate As String
+        Dim strDateLastDeposit As String
+        Dim strSavName As String
+        Dim strStartDate As String
         Dim booExists As Boolean
         Dim strTemp As String
         Dim booGroupListed As Boolean
@@ -348,22 +343,22 @@ end1:
             Category.Items.Add("SAVINGS")
         End If
         'add saving accts to dropdown (lookup savingsaccts.txt for accts names)
-        strTempIncome = ""
-        strTempDate = ""
-        strTempGroup = ""
+        strSavName = ""
+        strStartDate = ""
+        strDateLastDeposit = ""
         mnuSavingsAccounts.DropDownItems.Clear()
         If IO.File.Exists(CommonDirectory & "\SavingsAccounts.txt") Then
             FileClose(1)
             FileOpen(1, CommonDirectory & "\SavingsAccounts.txt", OpenMode.Input)
             While Not EOF(1)
-                Input(1, strTempIncome)
-                Input(1, strTempDate)
+                Input(1, strSavName)
+                Input(1, strStartDate)
                 ' These variables only consume the date and amount fields so the next name lines
                 ' up. Only the name is used.
-                Input(1, sinBudTotAmount)
-                Input(1, sinBudTotPercent)
-                Input(1, strTempGroup)
-                mnuSavingsAccounts.DropDownItems.Add(strTempIncome, Nothing, AddressOf Me.SavingsAccountMenuItem_Click)
+                Input(1, sinDepAmt)
+                Input(1, sinSavBalance)
+                Input(1, strDateLastDeposit)
+                mnuSavingsAccounts.DropDownItems.Add(strSavName, Nothing, AddressOf Me.SavingsAccountMenuItem_Click)
             End While
             FileClose(1)
         End If
