@@ -316,8 +316,7 @@ Partial Public Class frmAssets
         Dim intMsgBoxResult As Integer
 
         intMsgBoxResult = MsgBox("Are you sure you want to delete this Asset?  This cannot be undone.", MsgBoxStyle.OkCancel + MsgBoxStyle.Question, "Delete Asset")
-        ' MsgBox returns 1 when OK is chosen. Any other result leaves both files untouched.
-        If intMsgBoxResult = 1 Then
+        If intMsgBoxResult = MsgBoxResult.Ok Then
             'This removes the selected asset from the Asset file.
             If System.IO.File.Exists(CommonDirectory & "\Assets.txt") Then
                 FileClose(1, 2)

@@ -351,8 +351,7 @@ Partial Public Class frmAssets
         If lblInvestID.Text.Length > 0 Then
 
             intResponse = MsgBox("Are you sure you want to delete this Investment?  This cannot be undone.", MsgBoxStyle.OkCancel + MsgBoxStyle.Question, "Delete Investment")
-            ' A reply of 1 means OK was pressed. Cancel leaves the files unchanged.
-            If intResponse = 1 Then
+            If intResponse = MsgBoxResult.Ok Then
                 If File.Exists(CommonDirectory & "\Investments.txt") Then
                     FileClose(1, 2)
                     FileOpen(1, CommonDirectory & "\Investments.txt", OpenMode.Input, OpenAccess.Default)

@@ -96,8 +96,7 @@ Partial Public Class frmAssets
         If lblLoanID.Text.Length > 0 Then  'Only allow deleting of asset if there is information in the lblIDBox
             Dim intAns As Integer
             intAns = (MsgBox("Are you sure you want to delete this Loan?  This cannot be undone.", vbOKCancel + vbQuestion, "Delete Loan"))
-            ' MsgBox returns 1 for OK. Cancel returns 2 and leaves everything untouched.
-            If intAns = 1 Then
+            If intAns = MsgBoxResult.Ok Then
                 If File.Exists(CommonDirectory & "\Loans.txt") = True Then 'file exists
                     FileSystem.FileClose(1, 2)
                     FileSystem.FileOpen(1, CommonDirectory & "\Loans.txt", OpenMode.Input)  'read
