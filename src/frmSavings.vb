@@ -648,14 +648,12 @@ Public Class frmSavings
 
                     If fxgRow > 0 Then
                         Dim strTemp As String = fxgSavingsHistory.Item(2, fxgRow - 1).Value          'take each previous
-                        Dim sinTemp As Object = RemNonNums(strTemp)
                         fxgSavingsHistory.Item(2, fxgRow - 1).Value = strTemp
-                        sinDepRow = Val(sinTemp)
+                        sinDepRow = Val(RemNonNums(strTemp))
 
                         strTemp = fxgSavingsHistory.Item(1, fxgRow).Value 'dep/with amount...
-                        sinTemp = RemNonNums(strTemp)
                         fxgSavingsHistory.Item(1, fxgRow).Value = strTemp
-                        sinWithRow = Val(sinTemp)                         'and add the two together for each record
+                        sinWithRow = Val(RemNonNums(strTemp))                         'and add the two together for each record
 
                         sinBalance = sinDepRow + sinWithRow
 
