@@ -46,11 +46,11 @@ Public Class frmSavings
         Dim sinTotSavBalance As Single = 0
 
         'Calculate the totals and add them to the labels
-        For fxgRow As Integer = 0 To fxgSavings.RowCount - 1
+        For intSavRow As Integer = 0 To fxgSavings.RowCount - 1
             ' Val stops at the first comma, so these cells must not hold thousands separators;
             ' "1,250.00" would add only 1. LoadAccounts writes them as "0.00" and "#0.00".
-            sinTotMonAmt = sinTotMonAmt + Val(fxgSavings(1, fxgRow).Value)
-            sinTotSavBalance = sinTotSavBalance + Val(fxgSavings(3, fxgRow).Value)
+            sinTotMonAmt = sinTotMonAmt + Val(fxgSavings(1, intSavRow).Value)
+            sinTotSavBalance = sinTotSavBalance + Val(fxgSavings(3, intSavRow).Value)
         Next
 
         lblTotBalance.Text = Format(sinTotSavBalance, "$ ###,##0.00")
@@ -386,9 +386,9 @@ Public Class frmSavings
         Dim sinTotSavBalance As Single = 0
 
         'Calculate the totals and add them to the labels
-        For fxgRow As Integer = 0 To fxgSavings.RowCount - 1
-            sinTotMonAmt = sinTotMonAmt + Val(fxgSavings(1, fxgRow).Value)
-            sinTotSavBalance = sinTotSavBalance + Val(fxgSavings(3, fxgRow).Value)
+        For intSavRow As Integer = 0 To fxgSavings.RowCount - 1
+            sinTotMonAmt = sinTotMonAmt + Val(fxgSavings(1, intSavRow).Value)
+            sinTotSavBalance = sinTotSavBalance + Val(fxgSavings(3, intSavRow).Value)
         Next
 
         lblTotBalance.Text = Format(sinTotSavBalance, "$ ###,##0.00")
@@ -459,9 +459,9 @@ Public Class frmSavings
                 Dim sinTotSavBalance As Single = 0
 
                 'Calculate the totals and add them to the labels
-                For fxgRow As Integer = 0 To fxgSavings.RowCount - 1
-                    sinTotMonAmt = sinTotMonAmt + Val(fxgSavings(1, fxgRow).Value)
-                    sinTotSavBalance = sinTotSavBalance + Val(fxgSavings(3, fxgRow).Value)
+                For intSavRow As Integer = 0 To fxgSavings.RowCount - 1
+                    sinTotMonAmt = sinTotMonAmt + Val(fxgSavings(1, intSavRow).Value)
+                    sinTotSavBalance = sinTotSavBalance + Val(fxgSavings(3, intSavRow).Value)
                 Next
 
                 lblTotBalance.Text = Format(sinTotSavBalance, "$ ###,##0.00")
@@ -638,31 +638,31 @@ Public Class frmSavings
             Dim sinWithRow As Single = 0
             Dim sinBalance As Single = 0
 
-            For fxgRow As Integer = 0 To fxgSavingsHistory.RowCount - 1
+            For intHistRow As Integer = 0 To fxgSavingsHistory.RowCount - 1
 
-                fxgSavingsHistory.Item(0, fxgRow).Value = Format(CDate(fxgSavingsHistory.Item(0, fxgRow).Value), "dd-MMM-yy")      'converts dates to dd-MMM-yy format
+                fxgSavingsHistory.Item(0, intHistRow).Value = Format(CDate(fxgSavingsHistory.Item(0, intHistRow).Value), "dd-MMM-yy")      'converts dates to dd-MMM-yy format
 
                 ' Rows are walked top-down, so a run of blank rows chains: each takes the previous
                 ' row's balance plus its own amount, e.g. 350.00 and -40.00 gives 310.00.
-                If fxgSavingsHistory.Item(2, fxgRow).Value = Nothing Then       'Find the blank row
+                If fxgSavingsHistory.Item(2, intHistRow).Value = Nothing Then       'Find the blank row
 
-                    If fxgRow > 0 Then
-                        Dim strTemp As String = fxgSavingsHistory.Item(2, fxgRow - 1).Value          'take each previous
-                        fxgSavingsHistory.Item(2, fxgRow - 1).Value = strTemp
+                    If intHistRow > 0 Then
+                        Dim strTemp As String = fxgSavingsHistory.Item(2, intHistRow - 1).Value          'take each previous
+                        fxgSavingsHistory.Item(2, intHistRow - 1).Value = strTemp
                         sinDepRow = Val(RemNonNums(strTemp))
 
-                        strTemp = fxgSavingsHistory.Item(1, fxgRow).Value 'dep/with amount...
-                        fxgSavingsHistory.Item(1, fxgRow).Value = strTemp
+                        strTemp = fxgSavingsHistory.Item(1, intHistRow).Value 'dep/with amount...
+                        fxgSavingsHistory.Item(1, intHistRow).Value = strTemp
                         sinWithRow = Val(RemNonNums(strTemp))                         'and add the two together for each record
 
                         sinBalance = sinDepRow + sinWithRow
 
-                        fxgSavingsHistory.Item(2, fxgRow).Value = Format(sinBalance, "###,##0.00")  'and place this added result in the blank balance row.
+                        fxgSavingsHistory.Item(2, intHistRow).Value = Format(sinBalance, "###,##0.00")  'and place this added result in the blank balance row.
 
                     Else    'if blank row is the first row
                         ' With no earlier row, the balance comes from this row's amount alone; the
                         ' amount already carries the reversed sign.
-                        fxgSavingsHistory.Item(2, fxgRow).Value = Format(Val(RemNonNums(fxgSavingsHistory.Item(1, fxgRow).Value)), "###,##0.00")
+                        fxgSavingsHistory.Item(2, intHistRow).Value = Format(Val(RemNonNums(fxgSavingsHistory.Item(1, intHistRow).Value)), "###,##0.00")
 
 
                     End If
