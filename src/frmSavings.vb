@@ -299,11 +299,11 @@ Public Class frmSavings
             ' action without a message.
             Try
 
-                Dim DialogResult As Integer
+                Dim intResult As Integer
 
-                DialogResult = MsgBox("Are sure you want to delete the " & fxgSavings.Item(0, fxgSavings.CurrentRow.Index).Value & " Savings account?", MsgBoxStyle.Question Or MsgBoxStyle.OkCancel, "Delete Savings Account?")
+                intResult = MsgBox("Are sure you want to delete the " & fxgSavings.Item(0, fxgSavings.CurrentRow.Index).Value & " Savings account?", MsgBoxStyle.Question Or MsgBoxStyle.OkCancel, "Delete Savings Account?")
 
-                If DialogResult = MsgBoxResult.Ok Then
+                If intResult = MsgBoxResult.Ok Then
 
                     If System.IO.File.Exists(CommonDirectory & "\SavingsAccounts.txt") Then
 
@@ -439,11 +439,11 @@ Public Class frmSavings
     ''' </summary>
     Private Sub DeleteToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DeleteToolStripMenuItem.Click
 
-        Dim DialogResult As Integer
+        Dim intResult As Integer
 
-        DialogResult = MsgBox("Are sure you want to delete the " & fxgSavings.Item(0, fxgSavings.CurrentRow.Index).Value & " Savings account?", MsgBoxStyle.Question Or MsgBoxStyle.OkCancel, "Delete Savings Account?")
+        intResult = MsgBox("Are sure you want to delete the " & fxgSavings.Item(0, fxgSavings.CurrentRow.Index).Value & " Savings account?", MsgBoxStyle.Question Or MsgBoxStyle.OkCancel, "Delete Savings Account?")
 
-        If DialogResult = MsgBoxResult.Ok Then
+        If intResult = MsgBoxResult.Ok Then
 
             If System.IO.File.Exists(CommonDirectory & "\SavingsAccounts.txt") Then
 
@@ -636,7 +636,7 @@ Public Class frmSavings
 
             Dim sinDepRow As Single = 0
             Dim sinWithRow As Single = 0
-            Dim sinBalance As Single = 0
+            Dim sinRowBalance As Single = 0
 
             For intHistRow As Integer = 0 To fxgSavingsHistory.RowCount - 1
 
@@ -655,9 +655,9 @@ Public Class frmSavings
                         fxgSavingsHistory.Item(1, intHistRow).Value = strTemp
                         sinWithRow = Val(RemNonNums(strTemp))                         'and add the two together for each record
 
-                        sinBalance = sinDepRow + sinWithRow
+                        sinRowBalance = sinDepRow + sinWithRow
 
-                        fxgSavingsHistory.Item(2, intHistRow).Value = Format(sinBalance, "###,##0.00")  'and place this added result in the blank balance row.
+                        fxgSavingsHistory.Item(2, intHistRow).Value = Format(sinRowBalance, "###,##0.00")  'and place this added result in the blank balance row.
 
                     Else    'if blank row is the first row
                         ' With no earlier row, the balance comes from this row's amount alone; the
