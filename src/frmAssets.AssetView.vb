@@ -29,7 +29,7 @@ Partial Public Class frmAssets
         Dim sinAvgByDateForecast() As Single
         Dim strMonths() As String
         Dim intInvestmentCounter As Integer
-        Dim intInvestmentCounter2 As Integer
+        Dim intLoanCounter As Integer
         Dim intDateDiff As Integer
 
         ' Each list entry carries a three-digit ID in characters 1 to 3 and a type letter in
@@ -294,8 +294,8 @@ Partial Public Class frmAssets
                 'Clears the graph data of existing values.
                 chtLoanChart.Series("Amount Owing").Points.Clear()
                 'Adds the new points.
-                For intInvestmentCounter2 = 0 To fxgLoan.RowCount - 1
-                    chtLoanChart.Series("Amount Owing").Points.AddXY(fxgLoan.Item(0, intInvestmentCounter2).Value, fxgLoan.Item(1, intInvestmentCounter2).Value)
+                For intLoanCounter = 0 To fxgLoan.RowCount - 1
+                    chtLoanChart.Series("Amount Owing").Points.AddXY(fxgLoan.Item(0, intLoanCounter).Value, fxgLoan.Item(1, intLoanCounter).Value)
                 Next
             Else
                 ' This clears the grid and chart so that the previous loan's history is not shown

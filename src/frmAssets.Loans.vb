@@ -130,7 +130,7 @@ Partial Public Class frmAssets
 
     Private Sub cmdUpdateLoan_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdUpdateLoan.Click
         Dim blnProperDate As Boolean = False
-        Dim sngTotal As String = ""
+        Dim strTotal As String = ""
         Dim strDateFirst As String = ""
         If File.Exists(CommonDirectory & "\Loans - " & lblLoanID.Text & ".txt") = True Then
             fxgLoan.Rows.Clear()

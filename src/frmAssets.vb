@@ -146,17 +146,17 @@ Partial Public Class frmAssets
         txtName.Focus()
     End Sub
     Private Sub cmdSave_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdSave.Click
-        Dim bolNewOrOld As Boolean = False
+        Dim bolExists As Boolean = False
         If lstAssets.Items.Count = 0 Then lblIDNum.Text = "101A"
         For intCounter3 As Integer = 0 To lstAssets.Items.Count - 1
             ' A record counts as existing if a list entry starts with the ID label (with its "A"),
             ' so an edited name updates the record.
             If lstAssets.Items(intCounter3).ToString.StartsWith(lblIDNum.Text & " - ") Then
-                bolNewOrOld = True
+                bolExists = True
                 Exit For
             End If
         Next
-        If bolNewOrOld = True Then 'If we have it in the ListBox Already
+        If bolExists = True Then 'If we have it in the ListBox Already
             ' This is an addition to a existing record so we need to update the file
             'Before attempting to read information from a save file, check to see if it exists.
             If IO.File.Exists(CommonDirectory & "\Assets.txt") = True Then
@@ -193,7 +193,7 @@ Partial Public Class frmAssets
                 Kill(CommonDirectory & "\Assets.txt")
                 My.Computer.FileSystem.RenameFile(CommonDirectory & "\Assets - Buf.txt", "Assets.txt")
             End If
-        ElseIf bolNewOrOld = False Then 'If we do not have it in the listbox already
+        ElseIf bolExists = False Then 'If we do not have it in the listbox already
             'This is a NEW ENTRY, not in the file or ListBox
             strAssetName = txtName.Text.Replace(Chr(34), "''")
             strNote = txtNotes.Text.Replace(Chr(34), "''")
