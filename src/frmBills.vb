@@ -588,8 +588,8 @@ Public Class frmBills
         Dim firstCell As Boolean = True
         ' Sums column 3 of each selected row; SumSelectedCells also handles this event and writes
         ' the same status text, so whichever runs last sets it.
-        For Each cell As DataGridViewRow In grid.SelectedRows
-            NumCellSum += Val(cell.Cells(3).Value)
+        For Each row As DataGridViewRow In grid.SelectedRows
+            NumCellSum += Val(row.Cells(3).Value)
         Next
         frmMain.toolSum.Text = "Sum of Selected Cells " + Format(NumCellSum, "#0.00") : frmMain.toolSum.Visible = grid.SelectedRows.Count > 1
     End Sub
