@@ -38,8 +38,6 @@ Partial Public Class frmAssets
         If Mid(lstAssets.Text, 4, 1) = "A" Then
 
             If System.IO.File.Exists(CommonDirectory & "\Assets.txt") Then
-                ' File number 1 is closed first because FileOpen raises an error if that number is
-                ' still open.
                 FileClose(1)
                 FileOpen(1, (CommonDirectory & "\Assets.txt"), OpenMode.Input)
                 'Reads the file to check for matching ID.
@@ -106,8 +104,6 @@ Partial Public Class frmAssets
             sinAverage = 0
             sinTotalCostLastYr = 0
 
-            ' DateDiff counts calendar month boundaries crossed, not elapsed days, so 31 January
-            ' to 1 February counts as 1.
             intDateDiff = DateDiff(DateInterval.Month, datAquired.Value, Today)
 
             For intCounter = 0 To (fxgEventRecord.Rows.Count - 1)
@@ -130,8 +126,6 @@ Partial Public Class frmAssets
             sinTotalCostLastYr = sinTotalCostLastYr / 12
             lblAvgCostLastYr.Text = Format(sinTotalCostLastYr, "$  ###,###,##0.00")
 
-            ' ReDim gives 12 zeroed elements (0 to 11) on every selection. This is required
-            ' because the loops below add into them.
             ReDim sinAvgForecast(11)
             ReDim sinAvgByDateForecast(11)
             ReDim strMonths(11)
@@ -227,8 +221,6 @@ Partial Public Class frmAssets
                     Input(1, sinTotalVal)
                     Input(1, strDateOf)
                     fxgInvestment.Rows.Add()
-                    ' Month.ToString is the month number, not a name, so March gives "3-" followed
-                    ' by the year.
                     fxgInvestment.Item(0, fxgInvestment.RowCount - 1).Value = Mid(CDate(strDateOf).Month.ToString, 1, 3) & "-" & CDate(strDateOf).Year
                     fxgInvestment.Item(1, fxgInvestment.RowCount - 1).Value = Format(sinTotalVal, "###,##0.00")
                 Loop
@@ -336,11 +328,7 @@ Partial Public Class frmAssets
                         WriteLine(2, intIDNum, strAssetName, sinEstVal, sinDebt, strDate, strNote)
                     End If
                 Loop
-                ' Both files must be closed before Kill and FileCopy, since an open file cannot be
-                ' deleted or replaced.
                 FileClose(1, 2)
-                ' Between this Kill and the copy, Assets.txt does not exist. The buffer file is
-                ' the only copy until the copy completes.
                 Kill(CommonDirectory & "\Assets.txt")
                 FileCopy(CommonDirectory & "\Assets - Buf.txt", CommonDirectory & "\Assets.txt")
                 Kill(CommonDirectory & "\Assets - Buf.txt")
@@ -368,8 +356,6 @@ Partial Public Class frmAssets
                     Loop
                     FileClose(1, 2)
                     Kill(CommonDirectory & "\Transactions.txt")
-                    ' RenameFile takes only the new file name, not a path, and keeps the file in
-                    ' the same directory.
                     My.Computer.FileSystem.RenameFile(CommonDirectory & "\Transactions - Buf.txt", "Transactions.txt")
 
                 End If

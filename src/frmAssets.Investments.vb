@@ -15,8 +15,6 @@ Partial Public Class frmAssets
         sinTotInvestmentVal = 0
         sinTotLoanDebt = 0
 
-        ' File number 1 is reused for each list file, so it is closed before every open. Otherwise
-        ' FileOpen fails on a number that is still in use.
         FileClose(1)
         FileOpen(1, CommonDirectory & "\Assets.txt", OpenMode.Input, OpenAccess.Default)
         While Not EOF(1)
@@ -232,9 +230,6 @@ Partial Public Class frmAssets
             End If
 
             FileClose(1, 2)
-            ' The buffer file replaces the original only after both handles are closed, because a
-            ' file that is still open cannot be deleted or renamed. The same close, delete and
-            ' rename order is used for every rewrite in this form.
             Kill(CommonDirectory & "\Investments - " & lblInvestID.Text & ".txt")
             My.Computer.FileSystem.RenameFile(CommonDirectory & "\Investments - " & lblInvestID.Text & " - Buf.txt", "Investments - " & lblInvestID.Text & ".txt")
         Else

@@ -51,8 +51,6 @@ Partial Public Class frmAssets
         Next inti
         If blnFound = True Then  'the entry already exists and must be replaced
             If File.Exists(CommonDirectory & "\Loans.txt") = True Then 'file exists
-                ' Both file numbers are closed first, because FileOpen fails on a number that is
-                ' still open.
                 FileSystem.FileClose(1, 2)
                 FileSystem.FileOpen(1, CommonDirectory & "\Loans.txt", OpenMode.Input)  'read
                 FileSystem.FileOpen(2, CommonDirectory & "\Loans - Buf.txt", OpenMode.Append)
@@ -73,7 +71,6 @@ Partial Public Class frmAssets
                     End If
                     WriteLine(2, intIDNum, strAssetName, strDateAquired, strNote) 'write the data
                 Loop
-                ' Both files must be closed before Kill and RenameFile can touch them.
                 FileSystem.FileClose(1, 2)
                 Kill(CommonDirectory & "\Loans.txt")   'kill old file
                 My.Computer.FileSystem.RenameFile(CommonDirectory & "\Loans - Buf.txt", "Loans.txt")   'rename it
@@ -151,10 +148,7 @@ Partial Public Class frmAssets
                 End If
                 WriteLine(2, sinTotalVal, strDateOf)
                 fxgLoan.Rows.Add() 'add a new blank row
-                ' Month.ToString gives the month number, so month 11 shows as "11-" followed by
-                ' the four-digit year.
                 fxgLoan.Item(0, fxgLoan.RowCount - 1).Value = (Mid(CDate(strDateOf).Month.ToString, 1, 3) & "-" & CDate(strDateOf).Year) 'populate date of loan with the month and year
-                ' 12345.6 is shown as "12,345.60".
                 fxgLoan.Item(1, fxgLoan.RowCount - 1).Value = Format(sinTotalVal, "###,##0.00")
                 SortFlexGrid(fxgLoan, 0) 'sort list by date
             Loop
@@ -169,7 +163,6 @@ Partial Public Class frmAssets
             End If
             FileSystem.FileClose(1, 2)
             Kill(CommonDirectory & "\Loans - " & lblLoanID.Text & ".txt") 'kill old file
-            ' RenameFile takes only the new file name, not a path.
             My.Computer.FileSystem.RenameFile(CommonDirectory & "\Loans - " & lblLoanID.Text & " - Buf.txt", "Loans - " & lblLoanID.Text & ".txt")
             'if the file doesn't exist
         Else

@@ -188,8 +188,6 @@ Partial Public Class frmAssets
                     WriteLine(2, intIDNum, strAssetName, sinEstVal, sinDebt, strDate, strNote)
                 Loop
                 FileClose(1, 2) 'Once we are done with the file, close it out
-                ' Both files must be closed before the original is deleted and the buffer takes
-                ' its name.
                 Kill(CommonDirectory & "\Assets.txt")
                 My.Computer.FileSystem.RenameFile(CommonDirectory & "\Assets - Buf.txt", "Assets.txt")
             End If

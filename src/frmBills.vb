@@ -16,8 +16,6 @@ Public Class frmBills
     End Sub
     Private Sub frmBills_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         If IO.File.Exists(CommonDirectory + "\" + strRealBudgetInUse + "_Cat.txt") = True Then      'Checks if the file exists
-            ' File numbers are shared across the program; closing first clears any handle left
-            ' open on that number.
             FileClose(1)                                                                                                'Closes file # 1
             FileOpen(1, CommonDirectory + "\" + strRealBudgetInUse + "_Cat.txt", OpenMode.Input)                        'Opens file #1, inputs
             Do Until EOF(1)                                                                                         'Loops until end of file #1
@@ -192,7 +190,6 @@ Public Class frmBills
                     For i = 0 To cmbPayMethod.Items.Count - 1
                         cmbPayMethod.SelectedIndex = i
                         If strMethodPayment = cmbPayMethod.Text Then
-                            ' Leaves the whole file loop directly, the same as the Exit Do below.
                             Exit Do
                         End If
                     Next
@@ -566,7 +563,6 @@ Public Class frmBills
         shpDetailsBack.Height = cmdPay.Top - shpDetailsBack.Top - 10
     End Sub
     Private Sub txtAmount_LostFocus(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtAmount.LostFocus   'Reformats the textbox
-        ' Example: "12.5" becomes "12.50".
         txtAmount.Text = Format(Val(RemNonNums(txtAmount.Text)), "#0.00")
     End Sub
     Private Sub fxgBills_MouseClick(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles fxgBills.MouseClick   'Right click menu items for the bill list
@@ -614,7 +610,6 @@ Public Class frmBills
         Dim grid = CType(sender, DataGridView)
         Dim firstCell As Boolean = True
         For Each cell As DataGridViewCell In grid.SelectedCells        'Sums all selected cells in the grid
-            ' Val reads the leading number of each cell's text, or 0 when there is none.
             NumCellSum += Val(cell.Value)
         Next
         frmMain.toolSum.Text = "Sum of Selected Cells " + Format(NumCellSum, "#0.00") : frmMain.toolSum.Visible = grid.SelectedCells.Count > 1

@@ -70,8 +70,6 @@ Public Class frmSavings
 
         'Saving account details
         If System.IO.File.Exists(CommonDirectory & "\SavingsAccounts.txt") Then
-            ' File numbers are shared with the rest of the program; closing first keeps a number
-            ' left open elsewhere from making FileOpen fail.
             FileClose(1)
             FileOpen(1, CommonDirectory & "\SavingsAccounts.txt", OpenMode.Input)
             Do While Not EOF(1)
@@ -285,8 +283,6 @@ Public Class frmSavings
 
                 FileClose(1, 2, 3)
 
-                ' The files are closed first so no open handle blocks the delete, and the old file
-                ' must be gone before RenameFile, which fails when the target name already exists.
                 Kill(CommonDirectory & "\SavingsAccounts.txt")
 
                 My.Computer.FileSystem.RenameFile(CommonDirectory & "\SavingsAccounts - Buf.txt", "SavingsAccounts.txt")
