@@ -51,8 +51,6 @@ Partial Public Class frmAssets
         Next inti
         If blnFound = True Then  'the entry already exists and must be replaced
             If File.Exists(CommonDirectory & "\Loans.txt") = True Then 'file exists
-                ' Both file numbers are closed first, because FileOpen fails on a number that is
-                ' still open.
                 FileSystem.FileClose(1, 2)
                 FileSystem.FileOpen(1, CommonDirectory & "\Loans.txt", OpenMode.Input)  'read
                 FileSystem.FileOpen(2, CommonDirectory & "\Loans - Buf.txt", OpenMode.Append)
@@ -73,7 +71,6 @@ Partial Public Class frmAssets
                     End If
                     WriteLine(2, intIDNum, strAssetName, strDateAquired, strNote) 'write the data
                 Loop
-                ' Both files must be closed before Kill and RenameFile can touch them.
                 FileSystem.FileClose(1, 2)
                 Kill(CommonDirectory & "\Loans.txt")   'kill old file
                 My.Computer.FileSystem.RenameFile(CommonDirectory & "\Loans - Buf.txt", "Loans.txt")   'rename it
@@ -96,8 +93,7 @@ Partial Public Class frmAssets
         If lblLoanID.Text.Length > 0 Then  'Only allow deleting of asset if there is information in the lblIDBox
             Dim intAns As Integer
             intAns = (MsgBox("Are you sure you want to delete this Loan?  This cannot be undone.", vbOKCancel + vbQuestion, "Delete Loan"))
-            ' MsgBox returns 1 for OK. Cancel returns 2 and leaves everything untouched.
-            If intAns = 1 Then
+            If intAns = MsgBoxResult.Ok Then
                 If File.Exists(CommonDirectory & "\Loans.txt") = True Then 'file exists
                     FileSystem.FileClose(1, 2)
                     FileSystem.FileOpen(1, CommonDirectory & "\Loans.txt", OpenMode.Input)  'read
@@ -131,7 +127,7 @@ Partial Public Class frmAssets
 
     Private Sub cmdUpdateLoan_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdUpdateLoan.Click
         Dim blnProperDate As Boolean = False
-        Dim sngTotal As String = ""
+        Dim strTotal As String = ""
         Dim strDateFirst As String = ""
         If File.Exists(CommonDirectory & "\Loans - " & lblLoanID.Text & ".txt") = True Then
             fxgLoan.Rows.Clear()
@@ -152,10 +148,7 @@ Partial Public Class frmAssets
                 End If
                 WriteLine(2, sinTotalVal, strDateOf)
                 fxgLoan.Rows.Add() 'add a new blank row
-                ' Month.ToString gives the month number, so month 11 shows as "11-" followed by
-                ' the four-digit year.
                 fxgLoan.Item(0, fxgLoan.RowCount - 1).Value = (Mid(CDate(strDateOf).Month.ToString, 1, 3) & "-" & CDate(strDateOf).Year) 'populate date of loan with the month and year
-                ' 12345.6 is shown as "12,345.60".
                 fxgLoan.Item(1, fxgLoan.RowCount - 1).Value = Format(sinTotalVal, "###,##0.00")
                 SortFlexGrid(fxgLoan, 0) 'sort list by date
             Loop
@@ -170,7 +163,6 @@ Partial Public Class frmAssets
             End If
             FileSystem.FileClose(1, 2)
             Kill(CommonDirectory & "\Loans - " & lblLoanID.Text & ".txt") 'kill old file
-            ' RenameFile takes only the new file name, not a path.
             My.Computer.FileSystem.RenameFile(CommonDirectory & "\Loans - " & lblLoanID.Text & " - Buf.txt", "Loans - " & lblLoanID.Text & ".txt")
             'if the file doesn't exist
         Else
