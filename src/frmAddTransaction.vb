@@ -352,7 +352,7 @@ NotEnoughInfo:
     ''' Handles Click, which also fires for keyboard toggles. The choice is saved to settings
     ''' immediately.
     ''' </summary>
-    Private Sub chkUseAdvancedTran_MouseClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles chkUseAdvancedTran.Click
+    Private Sub chkUseAdvancedTran_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles chkUseAdvancedTran.Click
         If chkUseAdvancedTran.Checked = True Then
             My.Settings.booAdvancedTrans = True
             If cmbCategory.SelectedIndex = 0 Then

@@ -661,7 +661,7 @@ Public Class frmTransactions
         On Error Resume Next
     End Sub
 
-    Private Sub CommentToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuCommentsub.Click
+    Private Sub mnuCommentsub_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuCommentsub.Click
 
         ' Uses the row made current by the right-click in fxgCatTotals_MouseClick.
         ShowCommentBox(fxgCatTotals, 0, fxgCatTotals.CurrentCell.RowIndex)
