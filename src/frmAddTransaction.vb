@@ -16,10 +16,10 @@ Public Class frmAddTransaction
 
     Private Sub frmAddTransaction_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Dim sinSavAmount As Single
-        Dim sinInterest As Single
+        Dim sinSavBalance As Single
         Dim strSavDate As String
-        Dim strAccountNum As String
-        Dim strAccountName As String
+        Dim strSavName As String
+        Dim strStartDate As String
         Dim I As Integer
 
         Owner = frmMain
@@ -79,19 +79,19 @@ Public Class frmAddTransaction
             Loop
             FileClose(1)
         End If
-        strAccountNum = ""
-        strAccountName = ""
+        strSavName = ""
+        strStartDate = ""
         strSavDate = ""
         If System.IO.File.Exists(CommonDirectory & "\" & "SavingsAccounts.txt") = True Then
             FileClose(1)
             FileOpen(1, CommonDirectory & "\" & "SavingsAccounts.txt", OpenMode.Input)
             Do While EOF(1) = False
-                Input(1, strAccountNum)
-                Input(1, strAccountName)
+                Input(1, strSavName)
+                Input(1, strStartDate)
                 Input(1, sinSavAmount)
-                Input(1, sinInterest)
+                Input(1, sinSavBalance)
                 Input(1, strSavDate)
-                cmbCategory.Items.Add(strAccountNum)
+                cmbCategory.Items.Add(strSavName)
             Loop
             FileClose(1)
         End If

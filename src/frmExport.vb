@@ -115,27 +115,27 @@ Public Class frmExport
         End If
 
         'Read saving accounts
-        Dim strAssetRate As String = ""
-        Dim strAssetDate As String = ""
-        Dim strAssetTerm As String = ""
-        Dim sinMonthlyRate As Single
-        Dim sinAssetValue As Single
+        Dim strSavName As String = ""
+        Dim strStartDate As String = ""
+        Dim strDateLastDeposit As String = ""
+        Dim sinDepAmt As Single
+        Dim sinSavBalance As Single
 
         If IO.File.Exists(CommonDirectory & "\SavingsAccounts.txt") = True Then
             FileClose(1)
             FileOpen(1, CommonDirectory & "\SavingsAccounts.txt", OpenMode.Input)
 
             While Not EOF(1)
-                Input(1, strAssetRate)
+                Input(1, strSavName)
                 ' Only the first field is listed. The other four are read just to move to the next
                 ' record.
-                Input(1, strAssetDate)
-                Input(1, sinMonthlyRate)
-                Input(1, sinAssetValue)
-                Input(1, strAssetTerm)
+                Input(1, strStartDate)
+                Input(1, sinDepAmt)
+                Input(1, sinSavBalance)
+                Input(1, strDateLastDeposit)
 
                 'Add savings accounts to combo box
-                cmbCategory.Items.Add(strAssetRate)
+                cmbCategory.Items.Add(strSavName)
 
             End While
 

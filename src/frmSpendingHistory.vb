@@ -11,8 +11,8 @@ Public Class frmSpendingHistory
     ''' </summary>
     Private Sub frmSpendingHistory_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Dim strCategory2 As String
-        Dim sinAmountIn, sinAmountOut As Single
-        Dim strName, strAcctType, strDescript2 As String
+        Dim sinAmountIn, sinSavBalance As Single
+        Dim strName, strStartDate, strDateLastDeposit As String
         If Me.MdiParent Is frmMain Then Exit Sub 'Mono loads the form again once it has its MDI parent
         ' Makes this window a child of the main window.
         MdiParent = frmMain
@@ -34,8 +34,8 @@ Public Class frmSpendingHistory
         End If
         'pull categories in savings account file
         strName = ""
-        strAcctType = ""
-        strDescript2 = ""
+        strStartDate = ""
+        strDateLastDeposit = ""
         'see if file exists - if so bring up
         If System.IO.File.Exists(CommonDirectory & "\SavingsAccounts.txt") = True Then
             FileClose(1)
@@ -45,10 +45,10 @@ Public Class frmSpendingHistory
                 ' Savings records have five fields, and all are read so the file stays aligned,
                 ' although only the name is used.
                 Input(1, strName)
-                Input(1, strAcctType)
+                Input(1, strStartDate)
                 Input(1, sinAmountIn)
-                Input(1, sinAmountOut)
-                Input(1, strDescript2)
+                Input(1, sinSavBalance)
+                Input(1, strDateLastDeposit)
                 cmbCategory2.Items.Add(strName)
                 'next item
             Loop
@@ -77,8 +77,8 @@ Public Class frmSpendingHistory
     Private Sub GraphTotalSpending()
         Dim datEndDate, datTemp As Date
         Dim lngDays As Long
-        Dim sinAmountIn, sinAmountOut As Single
-        Dim strName, strAcctType, strDescript2 As String
+        Dim sinAmountIn, sinSavBalance As Single
+        Dim strName, strStartDate, strDateLastDeposit As String
         'clear out all rows of grid
         fxgTotSpending.Rows.Clear()
         'pull categories from budget file - totals tab
@@ -104,8 +104,8 @@ Public Class frmSpendingHistory
         End If
         'pull categories from savings account file
         strName = ""
-        strAcctType = ""
-        strDescript2 = ""
+        strStartDate = ""
+        strDateLastDeposit = ""
         'see if file exists - if so bring up
         If System.IO.File.Exists(CommonDirectory & "\SavingsAccounts.txt") = True Then
             FileClose(1)
@@ -116,10 +116,10 @@ Public Class frmSpendingHistory
             Do While Not EOF(1)
                 'get name of accounts
                 Input(1, strName)
-                Input(1, strAcctType)
+                Input(1, strStartDate)
                 Input(1, sinAmountIn)
-                Input(1, sinAmountOut)
-                Input(1, strDescript2)
+                Input(1, sinSavBalance)
+                Input(1, strDateLastDeposit)
                 'add to histogram
                 fxgTotSpending.Rows.Add(strName)
                 'color the category cell of the newly added row
