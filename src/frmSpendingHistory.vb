@@ -10,7 +10,7 @@ Public Class frmSpendingHistory
     ''' handlers redraw that chart as each value is assigned.
     ''' </summary>
     Private Sub frmSpendingHistory_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        Dim strCategory2 As String
+        Dim strFirstOfMonth As String
         Dim sinAmountIn, sinSavBalance As Single
         Dim strName, strStartDate, strDateLastDeposit As String
         If Me.MdiParent Is frmMain Then Exit Sub 'Mono loads the form again once it has its MDI parent
@@ -56,13 +56,13 @@ Public Class frmSpendingHistory
         End If
         'set graph dates to previous year data 
         'start
-        strCategory2 = "01" & "-" & MonthName(DateAndTime.Month(Today), False) & "-" & Year(Today)
+        strFirstOfMonth = "01" & "-" & MonthName(DateAndTime.Month(Today), False) & "-" & Year(Today)
         'convert to date data type
-        datConvertDate = CDate(strCategory2)
+        datConvertDate = CDate(strFirstOfMonth)
         'set start date
         datStart.Value = datConvertDate
         'end
-        datConvertDate = CDate(strCategory2).AddMonths(1)   'datStart's ValueChanged reuses datConvertDate
+        datConvertDate = CDate(strFirstOfMonth).AddMonths(1)   'datStart's ValueChanged reuses datConvertDate
         ' The first of next month minus one day is the last day of the current month, so a 30-day
         ' month ends on the 30th.
         datConvertDate = datConvertDate.AddDays(-1)
@@ -240,8 +240,8 @@ Public Class frmSpendingHistory
     Private Sub cmdGraph2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdGraph2.Click
         Dim datDate2 As Date
         Dim intMonth1 As Integer
-        Dim strTemp As String
-        Dim intTemp2 As Integer
+        Dim strMonthAbbr As String
+        Dim intYear As Integer
         Dim sinBudget As Single
         'set the current spending grid contents to nothing for replacement
         fxgCategorySpending.Rows.Clear()
@@ -286,12 +286,12 @@ Public Class frmSpendingHistory
                         ' <year>". It compares characters 1 to 3 with the abbreviation and reads
                         ' the year from character 5 on. An abbreviation of any other length
                         ' matches no row.
-                        strTemp = (MonthName(datConvertDate.Month, True))
-                        intTemp2 = datConvertDate.Year
+                        strMonthAbbr = (MonthName(datConvertDate.Month, True))
+                        intYear = datConvertDate.Year
                         'increment through the rows of the spending history grid
                         For i = 0 To fxgCategorySpending.RowCount - 1
                             'compare the month abbreviation and the year with grid column 0
-                            If strTemp = Mid(fxgCategorySpending.Item(0, i).Value, 1, 3) And intTemp2 = Val(Mid(fxgCategorySpending.Item(0, i).Value, 5)) Then
+                            If strMonthAbbr = Mid(fxgCategorySpending.Item(0, i).Value, 1, 3) And intYear = Val(Mid(fxgCategorySpending.Item(0, i).Value, 5)) Then
                                 'if the record is in the budget grid then add in the amount spent
                                 fxgCategorySpending.Item(2, i).Value = Format(Val(fxgCategorySpending.Item(2, i).Value) + sinAmount, "#0.00")
                             ElseIf Val(fxgCategorySpending.Item(2, i).Value) = 0 Then
@@ -399,8 +399,8 @@ Public Class frmSpendingHistory
         Dim datDate2 As Date
         Dim intMonth1 As Integer
         Dim sinBudget As Single
-        Dim strTemp As String
-        Dim intTemp2 As Integer
+        Dim strMonthAbbr As String
+        Dim intYear As Integer
         'set the current spending grid contents to nothing for replacement
         fxgIncome.Rows.Clear()
         'calculate the history for the last year to the end date selected by the user
@@ -435,12 +435,12 @@ Public Class frmSpendingHistory
                 datConvertDate = CDate(strDate)
                 'see if the category is income
                 If strCategory = "Income" Then
-                    strTemp = (MonthName(datConvertDate.Month, True))
-                    intTemp2 = datConvertDate.Year
+                    strMonthAbbr = (MonthName(datConvertDate.Month, True))
+                    intYear = datConvertDate.Year
                     'increment through the rows of the income grid
                     For i = 0 To fxgIncome.RowCount - 1
                         'compare the month abbreviation and the year with grid column 0
-                        If strTemp = Mid(fxgIncome.Item(0, i).Value, 1, 3) And intTemp2 = Val(Mid(fxgIncome.Item(0, i).Value, 5)) Then
+                        If strMonthAbbr = Mid(fxgIncome.Item(0, i).Value, 1, 3) And intYear = Val(Mid(fxgIncome.Item(0, i).Value, 5)) Then
                             'add in the amount received
                             fxgIncome.Item(2, i).Value = Format(Val(fxgIncome.Item(2, i).Value) + sinAmount, "#0.00")
                         End If
@@ -564,7 +564,7 @@ Public Class frmSpendingHistory
     Private Sub LastYearTrend()
         Dim datTemp, datDate2 As Date
         Dim intMonth1 As Integer
-        Dim sinTemp4 As Single
+        Dim sinRowBalance As Single
         'set the current balance grid contents to nothing for replacement
         fxgBalance.Rows.Clear()
         'calculate the history for the prior year to the end date selected by the user
@@ -586,11 +586,11 @@ Public Class frmSpendingHistory
         'call the main module balance procedure to calculate the beginning balance for all accounts on the budget screen
         Call CalcBalanceMainScreen()
         'set balance amt back to 0
-        sinTemp4 = 0
+        sinRowBalance = 0
         'loop through every row on grid entering balance amt
         For i = 0 To fxgBalance.RowCount - 1
             'get the starting balance from the main screen
-            sinTemp4 = sinBalance
+            sinRowBalance = sinBalance
             'reset the date to each of the row month end dates
             datConvertDate = CDate("01-" & fxgBalance.Item(0, i).Value)
             'add a month to the date
@@ -618,14 +618,14 @@ Public Class frmSpendingHistory
                     If datTemp > datConvertDate Then
                         'check if income
                         If strCategory = "Income" Then
-                            sinTemp4 = sinTemp4 - sinAmount
+                            sinRowBalance = sinRowBalance - sinAmount
                         Else
-                            sinTemp4 = sinTemp4 + sinAmount
+                            sinRowBalance = sinRowBalance + sinAmount
                         End If
                     End If
                 Loop
                 FileClose(1)
-                fxgBalance.Item(1, i).Value = Format(sinTemp4, "#0.00")
+                fxgBalance.Item(1, i).Value = Format(sinRowBalance, "#0.00")
             End If
         Next
         'clear the existing balance data
@@ -645,7 +645,7 @@ Public Class frmSpendingHistory
     ''' </summary>
     Private Sub LastMonthTrend()
         Dim datTemp As Date
-        Dim sinTemp4 As Single
+        Dim sinRowBalance As Single
         'set the current balance grid contents to nothing for replacement
         fxgBalance.Rows.Clear()
         'calculate the history for the last 30 days to the end date selected by the user
@@ -662,11 +662,11 @@ Public Class frmSpendingHistory
         'call the main module balance procedure to calculate the beginning balance for all accounts on the budget screen
         Call CalcBalanceMainScreen()
         'set balance amt back to 0
-        sinTemp4 = 0
+        sinRowBalance = 0
         'loop through every row on grid entering balance amt
         For i = 0 To fxgBalance.RowCount - 1
             'get the starting balance from the main screen
-            sinTemp4 = sinBalance
+            sinRowBalance = sinBalance
             'reset the date to each of the row dates
             datConvertDate = CDate(fxgBalance.Item(0, i).Value)
             If System.IO.File.Exists(CommonDirectory & "\" & "Transactions.txt") = True Then
@@ -688,16 +688,16 @@ Public Class frmSpendingHistory
                     If datTemp > datConvertDate Then
                         'check if income
                         If strCategory = "Income" Then
-                            sinTemp4 = sinTemp4 - sinAmount
+                            sinRowBalance = sinRowBalance - sinAmount
                         Else
-                            sinTemp4 = sinTemp4 + sinAmount
+                            sinRowBalance = sinRowBalance + sinAmount
                         End If
                     End If
                 Loop
                 FileClose(1)
                 ' Formatted text goes in the grid, and the chart reads its Y values from this same
                 ' text.
-                fxgBalance.Item(1, i).Value = Format(sinTemp4, "#0.00")
+                fxgBalance.Item(1, i).Value = Format(sinRowBalance, "#0.00")
             End If
         Next
         'clear the existing balance data
@@ -714,7 +714,7 @@ Public Class frmSpendingHistory
 
     Private Sub Last90Trend()
         Dim datTemp As Date
-        Dim sinTemp4 As Single
+        Dim sinRowBalance As Single
         'set the current balance grid contents to nothing for replacement
         fxgBalance.Rows.Clear()
         'calculate the history for the last 90 days to the end date selected by the user
@@ -730,11 +730,11 @@ Public Class frmSpendingHistory
         'call the main module balance procedure to calculate the beginning balance for all accounts on the budget screen
         Call CalcBalanceMainScreen()
         'set balance amt back to 0
-        sinTemp4 = 0
+        sinRowBalance = 0
         'loop through every row on grid entering balance amt
         For i = 0 To fxgBalance.RowCount - 1
             'get the starting balance from the main screen
-            sinTemp4 = sinBalance
+            sinRowBalance = sinBalance
             'reset the date to each of the row dates
             datConvertDate = CDate(fxgBalance.Item(0, i).Value)
             If System.IO.File.Exists(CommonDirectory & "\" & "Transactions.txt") = True Then
@@ -756,14 +756,14 @@ Public Class frmSpendingHistory
                     If datTemp > datConvertDate Then
                         'check if income
                         If strCategory = "Income" Then
-                            sinTemp4 = sinTemp4 - sinAmount
+                            sinRowBalance = sinRowBalance - sinAmount
                         Else
-                            sinTemp4 = sinTemp4 + sinAmount
+                            sinRowBalance = sinRowBalance + sinAmount
                         End If
                     End If
                 Loop
                 FileClose(1)
-                fxgBalance.Item(1, i).Value = Format(sinTemp4, "#0.00")
+                fxgBalance.Item(1, i).Value = Format(sinRowBalance, "#0.00")
             End If
         Next
         'clear the existing balance data
