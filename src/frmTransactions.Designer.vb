@@ -75,7 +75,7 @@ Partial Class frmTransactions
         Me.fxgExpend = New System.Windows.Forms.DataGridView()
         Me.ExpendDate = New System.Windows.Forms.DataGridViewTextBoxColumn()
         Me.ExpendDescription = New System.Windows.Forms.DataGridViewTextBoxColumn()
-        Me.fxgExpendAmount = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.ExpendAmount = New System.Windows.Forms.DataGridViewTextBoxColumn()
         Me.ExpendCategory = New System.Windows.Forms.DataGridViewTextBoxColumn()
         Me.ExpendAsset = New System.Windows.Forms.DataGridViewTextBoxColumn()
         Me.ExpendTr = New System.Windows.Forms.DataGridViewTextBoxColumn()
@@ -151,7 +151,7 @@ Partial Class frmTransactions
         'mnuRtClick
         '
         Me.mnuRtClick.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.mnuDeleteTransaction, Me.mnuEdit})
-        Me.mnuRtClick.Name = "mnuDelete"
+        Me.mnuRtClick.Name = "mnuRtClick"
         Me.mnuRtClick.Size = New System.Drawing.Size(173, 48)
         '
         'mnuDeleteTransaction
@@ -326,7 +326,7 @@ Partial Class frmTransactions
         DataGridViewCellStyle6.WrapMode = System.Windows.Forms.DataGridViewTriState.[False]
         Me.fxgExpend.ColumnHeadersDefaultCellStyle = DataGridViewCellStyle6
         Me.fxgExpend.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.AutoSize
-        Me.fxgExpend.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.ExpendDate, Me.ExpendDescription, Me.fxgExpendAmount, Me.ExpendCategory, Me.ExpendAsset, Me.ExpendTr})
+        Me.fxgExpend.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.ExpendDate, Me.ExpendDescription, Me.ExpendAmount, Me.ExpendCategory, Me.ExpendAsset, Me.ExpendTr})
         DataGridViewCellStyle7.Alignment = System.Windows.Forms.DataGridViewContentAlignment.MiddleLeft
         DataGridViewCellStyle7.BackColor = System.Drawing.SystemColors.Window
         DataGridViewCellStyle7.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
@@ -369,15 +369,15 @@ Partial Class frmTransactions
         Me.ExpendDescription.ReadOnly = True
         Me.ExpendDescription.Width = 175
         '
-        'fxgExpendAmount
+        'ExpendAmount
         '
         DataGridViewCellStyle21.Alignment = System.Windows.Forms.DataGridViewContentAlignment.MiddleRight
         DataGridViewCellStyle21.Padding = New System.Windows.Forms.Padding(0, 0, 3, 0)
-        Me.fxgExpendAmount.DefaultCellStyle = DataGridViewCellStyle21
-        Me.fxgExpendAmount.HeaderText = "Amount ($)"
-        Me.fxgExpendAmount.Name = "fxgExpendAmount"
-        Me.fxgExpendAmount.ReadOnly = True
-        Me.fxgExpendAmount.Width = 70
+        Me.ExpendAmount.DefaultCellStyle = DataGridViewCellStyle21
+        Me.ExpendAmount.HeaderText = "Amount ($)"
+        Me.ExpendAmount.Name = "ExpendAmount"
+        Me.ExpendAmount.ReadOnly = True
+        Me.ExpendAmount.Width = 70
         '
         'ExpendCategory
         '
@@ -1112,7 +1112,7 @@ Partial Class frmTransactions
     Friend WithEvents IncomeTr As System.Windows.Forms.DataGridViewTextBoxColumn
     Friend WithEvents ExpendDate As System.Windows.Forms.DataGridViewTextBoxColumn
     Friend WithEvents ExpendDescription As System.Windows.Forms.DataGridViewTextBoxColumn
-    Friend WithEvents fxgExpendAmount As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents ExpendAmount As System.Windows.Forms.DataGridViewTextBoxColumn
     Friend WithEvents ExpendCategory As System.Windows.Forms.DataGridViewTextBoxColumn
     Friend WithEvents ExpendAsset As System.Windows.Forms.DataGridViewTextBoxColumn
     Friend WithEvents ExpendTr As System.Windows.Forms.DataGridViewTextBoxColumn

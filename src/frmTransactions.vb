@@ -430,19 +430,19 @@ Public Class frmTransactions
 
     Private Sub SumSelectedCells(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles fxgCatTotals.SelectionChanged, fxgExpend.SelectionChanged, fxgIncome.SelectionChanged
 
-        Dim effSum As Single = 0
-        Dim broadcastSender As DataGridView = CType(sender, DataGridView)   'Identifies the datagridview that the sub was sent from.
+        Dim sinSum As Single = 0
+        Dim fxgSender As DataGridView = CType(sender, DataGridView)   'Identifies the datagridview that the sub was sent from.
         Dim booNoNumbers As Boolean = True
         Dim intSelectedCellCount As Integer = 0
 
-        For Each c As DataGridViewCell In broadcastSender.SelectedCells
+        For Each c As DataGridViewCell In fxgSender.SelectedCells
             intSelectedCellCount = intSelectedCellCount + 1
-            effSum += Val(c.Value)
+            sinSum += Val(c.Value)
         Next
 
         ' Val takes the leading number of each cell's text. The sum is shown only when more than
         ' one cell is selected.
-        frmMain.toolSum.Text = "Sum of Selected Cells " & Format(effSum, "#0.00")
+        frmMain.toolSum.Text = "Sum of Selected Cells " & Format(sinSum, "#0.00")
         If intSelectedCellCount <= 1 Then
             frmMain.toolSum.Visible = False
         Else
@@ -463,21 +463,21 @@ Public Class frmTransactions
 
     Sub ChangeButtonColorMouseOn(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles lblShowAllButton.MouseMove, lblShowByYearButton.MouseMove, lblShowByMonthButton.MouseMove, lblShowEverythingButton.MouseMove, lblPrevMonthButton.MouseMove, lblNextMonthButton.MouseMove, lblCustomFilter.MouseMove
 
-        Dim objRefObject As Label = sender
-        objRefObject.BackColor = Color.Red
+        Dim lblButton As Label = sender
+        lblButton.BackColor = Color.Red
 
     End Sub
 
     Sub ChangeButtonColorMouseOff(ByVal sender As Object, ByVal e As System.EventArgs) Handles lblShowAllButton.MouseLeave, lblShowByYearButton.MouseLeave, lblShowEverythingButton.MouseLeave, lblShowByMonthButton.MouseLeave, lblPrevMonthButton.MouseLeave, lblNextMonthButton.MouseLeave, lblCustomFilter.MouseLeave
 
-        Dim objRefObject As Label = sender
+        Dim lblButton As Label = sender
         ' The button for the active mode keeps its red colour when the pointer leaves. Everything
         ' is active when booShowEverything is set, Years when neither flag is set, and Months when
         ' booShowByMonth is set.
-        If objRefObject.Name = "lblShowEverythingButton" And booShowEverything Then Exit Sub
-        If objRefObject.Name = "lblShowByYearButton" And booShowEverything = False And booShowByMonth = False Then Exit Sub
-        If objRefObject.Name = "lblShowByMonthButton" And booShowEverything = False And booShowByMonth = True Then Exit Sub
-        objRefObject.BackColor = Color.SandyBrown
+        If lblButton.Name = "lblShowEverythingButton" And booShowEverything Then Exit Sub
+        If lblButton.Name = "lblShowByYearButton" And booShowEverything = False And booShowByMonth = False Then Exit Sub
+        If lblButton.Name = "lblShowByMonthButton" And booShowEverything = False And booShowByMonth = True Then Exit Sub
+        lblButton.BackColor = Color.SandyBrown
 
     End Sub
 
