@@ -161,8 +161,7 @@ Public Class frmTransactions
             intResult = MsgBox("Are you sure you want to delete the selected transaction? (Transaction # " & fxgIncome(3, fxgIncome.CurrentCell.RowIndex).Value & ")", MsgBoxStyle.Question + MsgBoxStyle.YesNo, "Delete Transaction")
         End If
 
-        ' MsgBox returns 6 for Yes. Any other answer leaves the file untouched.
-        If intResult <> 6 Then Exit Sub 'User clicked No, don't delete the transaction
+        If intResult <> MsgBoxResult.Yes Then Exit Sub 'User clicked No, don't delete the transaction
 
         If Not System.IO.File.Exists(CommonDirectory & "\Transactions.txt") Then Exit Sub
         ' The file is rewritten record by record into a buffer file, skipping the matching
