@@ -460,7 +460,7 @@ NotEnoughInfo:
                 ReDim Preserve intCatSearchCount(I)
             Next I
 
-            strSearchText = txtDescription.Text.ToString.Split(" ".ToCharArray, StringSplitOptions.RemoveEmptyEntries)
+            strSearchText = txtDescription.Text.Split(" ".ToCharArray, StringSplitOptions.RemoveEmptyEntries)
             For I = 0 To strSearchText.Count - 1
                 strSearchText(I) = LCase(strSearchText(I))
             Next I

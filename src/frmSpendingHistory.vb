@@ -75,7 +75,6 @@ Public Class frmSpendingHistory
     ''' datEnd, and column 1 holds the budget for each row's group scaled to the range.
     ''' </summary>
     Private Sub GraphTotalSpending()
-        Dim datEndDate, datTemp As Date
         Dim lngDays As Long
         Dim sinAmountIn, sinSavBalance As Single
         Dim strName, strStartDate, strDateLastDeposit As String
@@ -194,11 +193,8 @@ Public Class frmSpendingHistory
                 Loop
 
                 'calculate the average monthly amount budgeted for the selected time period
-                'get date range selected
-                datTemp = datStart.Value
-                datEndDate = datEnd.Value
                 'calculate difference in number of days
-                lngDays = datEndDate.Subtract(datTemp).Days
+                lngDays = datEnd.Value.Subtract(datStart.Value).Days
                 'calculate and show new avg budget amount
                 If fxgTotSpending.Item(1, j).Value <> "" Then
                     ' Scales the monthly budget to the chosen range as amount / 30 * whole days
