@@ -220,8 +220,6 @@ Public Class frmAddTransaction
                 sinAmount = Val(RemNonNums(txtAmount.Text))
                 FileClose(1)
                 FileOpen(1, CommonDirectory & "\" & "Transactions.txt", OpenMode.Append)
-                ' WriteLine quotes strings and separates fields with commas, the same layout the
-                ' Input loops read back.
                 WriteLine(1, strDate, strCategory, strDescript, sinAmount, intAssetNum, intTransNum)
                 FileClose(1)
                 My.Settings.strDedName1 = txtDedName1.Text

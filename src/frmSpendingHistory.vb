@@ -14,7 +14,6 @@ Public Class frmSpendingHistory
         Dim sinAmountIn, sinSavBalance As Single
         Dim strName, strStartDate, strDateLastDeposit As String
         If Me.MdiParent Is frmMain Then Exit Sub 'Mono loads the form again once it has its MDI parent
-        ' Makes this window a child of the main window.
         MdiParent = frmMain
         'add categories to lists 
         cmbCategory2.Items.Add("All Categories")

@@ -121,13 +121,11 @@ Public Class frmTransactions
         If strInput = "" Then
             Exit Sub
         End If
-        ' Val gives 0 when no number can be read from the text.
         sinInitialBalance = Val(RemNonNums(strInput))
         lblInitialBalance.Text = Format(sinInitialBalance, "$  #0.00")
 
         strDate = InputBox("Enter the date for the balance correction (all transactions before this date will be ignored in balance calculations)", "Balance Correction - Date", Format(Date.Today, "dd-MMM-yy"))
         If Not IsDate(strDate) Then Exit Sub 'Cancel or a date CDate can't read leaves the file as it was
-        ' Closes file number 1 first, because FileOpen fails if that number is still open.
         FileClose(1)
         ' Output mode replaces the file, so it holds one record: the balance, then the date.
         FileOpen(1, CommonDirectory & "\InitialBalance.txt", OpenMode.Output)
@@ -644,7 +642,6 @@ Public Class frmTransactions
         Next
         lblExpendLabel.Text = "Expenditures - Containing '" & txtFilterKey.Text & "'"
         panFilter.Visible = False
-        ' The key is cleared only after it has been copied into the label.
         txtFilterKey.Text = ""
         Me.AcceptButton = Nothing
 
@@ -774,7 +771,6 @@ Public Class frmTransactions
                 intCnt = intCnt + 1
             ElseIf lblBalanceLabel.Left > intBalanceLabelStartLeft + 140 Then
                 booSwipingLeft = False
-                ' The chosen view is stored in My.Settings, so it outlasts this form.
                 If My.Settings.booShowFreeBalance Then
                     My.Settings.booShowFreeBalance = False
                     lblBalanceLabel.Text = "Total Balance"
