@@ -16,10 +16,10 @@ Public Class frmAddTransaction
 
     Private Sub frmAddTransaction_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Dim sinSavAmount As Single
-        Dim sinInterest As Single
+        Dim sinSavBalance As Single
         Dim strSavDate As String
-        Dim strAccountNum As String
-        Dim strAccountName As String
+        Dim strSavName As String
+        Dim strStartDate As String
         Dim I As Integer
 
         Owner = frmMain
@@ -79,19 +79,19 @@ Public Class frmAddTransaction
             Loop
             FileClose(1)
         End If
-        strAccountNum = ""
-        strAccountName = ""
+        strSavName = ""
+        strStartDate = ""
         strSavDate = ""
         If System.IO.File.Exists(CommonDirectory & "\" & "SavingsAccounts.txt") = True Then
             FileClose(1)
             FileOpen(1, CommonDirectory & "\" & "SavingsAccounts.txt", OpenMode.Input)
             Do While EOF(1) = False
-                Input(1, strAccountNum)
-                Input(1, strAccountName)
+                Input(1, strSavName)
+                Input(1, strStartDate)
                 Input(1, sinSavAmount)
-                Input(1, sinInterest)
+                Input(1, sinSavBalance)
                 Input(1, strSavDate)
-                cmbCategory.Items.Add(strAccountNum)
+                cmbCategory.Items.Add(strSavName)
             Loop
             FileClose(1)
         End If
@@ -220,8 +220,6 @@ Public Class frmAddTransaction
                 sinAmount = Val(RemNonNums(txtAmount.Text))
                 FileClose(1)
                 FileOpen(1, CommonDirectory & "\" & "Transactions.txt", OpenMode.Append)
-                ' WriteLine quotes strings and separates fields with commas, the same layout the
-                ' Input loops read back.
                 WriteLine(1, strDate, strCategory, strDescript, sinAmount, intAssetNum, intTransNum)
                 FileClose(1)
                 My.Settings.strDedName1 = txtDedName1.Text
@@ -352,7 +350,7 @@ NotEnoughInfo:
     ''' Handles Click, which also fires for keyboard toggles. The choice is saved to settings
     ''' immediately.
     ''' </summary>
-    Private Sub chkUseAdvancedTran_MouseClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles chkUseAdvancedTran.Click
+    Private Sub chkUseAdvancedTran_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles chkUseAdvancedTran.Click
         If chkUseAdvancedTran.Checked = True Then
             My.Settings.booAdvancedTrans = True
             If cmbCategory.SelectedIndex = 0 Then
@@ -460,7 +458,7 @@ NotEnoughInfo:
                 ReDim Preserve intCatSearchCount(I)
             Next I
 
-            strSearchText = txtDescription.Text.ToString.Split(" ".ToCharArray, StringSplitOptions.RemoveEmptyEntries)
+            strSearchText = txtDescription.Text.Split(" ".ToCharArray, StringSplitOptions.RemoveEmptyEntries)
             For I = 0 To strSearchText.Count - 1
                 strSearchText(I) = LCase(strSearchText(I))
             Next I

@@ -121,13 +121,11 @@ Public Class frmTransactions
         If strInput = "" Then
             Exit Sub
         End If
-        ' Val gives 0 when no number can be read from the text.
         sinInitialBalance = Val(RemNonNums(strInput))
         lblInitialBalance.Text = Format(sinInitialBalance, "$  #0.00")
 
         strDate = InputBox("Enter the date for the balance correction (all transactions before this date will be ignored in balance calculations)", "Balance Correction - Date", Format(Date.Today, "dd-MMM-yy"))
         If Not IsDate(strDate) Then Exit Sub 'Cancel or a date CDate can't read leaves the file as it was
-        ' Closes file number 1 first, because FileOpen fails if that number is still open.
         FileClose(1)
         ' Output mode replaces the file, so it holds one record: the balance, then the date.
         FileOpen(1, CommonDirectory & "\InitialBalance.txt", OpenMode.Output)
@@ -161,8 +159,7 @@ Public Class frmTransactions
             intResult = MsgBox("Are you sure you want to delete the selected transaction? (Transaction # " & fxgIncome(3, fxgIncome.CurrentCell.RowIndex).Value & ")", MsgBoxStyle.Question + MsgBoxStyle.YesNo, "Delete Transaction")
         End If
 
-        ' MsgBox returns 6 for Yes. Any other answer leaves the file untouched.
-        If intResult <> 6 Then Exit Sub 'User clicked No, don't delete the transaction
+        If intResult <> MsgBoxResult.Yes Then Exit Sub 'User clicked No, don't delete the transaction
 
         If Not System.IO.File.Exists(CommonDirectory & "\Transactions.txt") Then Exit Sub
         ' The file is rewritten record by record into a buffer file, skipping the matching
@@ -430,19 +427,19 @@ Public Class frmTransactions
 
     Private Sub SumSelectedCells(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles fxgCatTotals.SelectionChanged, fxgExpend.SelectionChanged, fxgIncome.SelectionChanged
 
-        Dim effSum As Single = 0
-        Dim broadcastSender As DataGridView = CType(sender, DataGridView)   'Identifies the datagridview that the sub was sent from.
+        Dim sinSum As Single = 0
+        Dim fxgSender As DataGridView = CType(sender, DataGridView)   'Identifies the datagridview that the sub was sent from.
         Dim booNoNumbers As Boolean = True
         Dim intSelectedCellCount As Integer = 0
 
-        For Each c As DataGridViewCell In broadcastSender.SelectedCells
+        For Each c As DataGridViewCell In fxgSender.SelectedCells
             intSelectedCellCount = intSelectedCellCount + 1
-            effSum += Val(c.Value)
+            sinSum += Val(c.Value)
         Next
 
         ' Val takes the leading number of each cell's text. The sum is shown only when more than
         ' one cell is selected.
-        frmMain.toolSum.Text = "Sum of Selected Cells " & Format(effSum, "#0.00")
+        frmMain.toolSum.Text = "Sum of Selected Cells " & Format(sinSum, "#0.00")
         If intSelectedCellCount <= 1 Then
             frmMain.toolSum.Visible = False
         Else
@@ -463,21 +460,21 @@ Public Class frmTransactions
 
     Sub ChangeButtonColorMouseOn(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles lblShowAllButton.MouseMove, lblShowByYearButton.MouseMove, lblShowByMonthButton.MouseMove, lblShowEverythingButton.MouseMove, lblPrevMonthButton.MouseMove, lblNextMonthButton.MouseMove, lblCustomFilter.MouseMove
 
-        Dim objRefObject As Label = sender
-        objRefObject.BackColor = Color.Red
+        Dim lblButton As Label = sender
+        lblButton.BackColor = Color.Red
 
     End Sub
 
     Sub ChangeButtonColorMouseOff(ByVal sender As Object, ByVal e As System.EventArgs) Handles lblShowAllButton.MouseLeave, lblShowByYearButton.MouseLeave, lblShowEverythingButton.MouseLeave, lblShowByMonthButton.MouseLeave, lblPrevMonthButton.MouseLeave, lblNextMonthButton.MouseLeave, lblCustomFilter.MouseLeave
 
-        Dim objRefObject As Label = sender
+        Dim lblButton As Label = sender
         ' The button for the active mode keeps its red colour when the pointer leaves. Everything
         ' is active when booShowEverything is set, Years when neither flag is set, and Months when
         ' booShowByMonth is set.
-        If objRefObject.Name = "lblShowEverythingButton" And booShowEverything Then Exit Sub
-        If objRefObject.Name = "lblShowByYearButton" And booShowEverything = False And booShowByMonth = False Then Exit Sub
-        If objRefObject.Name = "lblShowByMonthButton" And booShowEverything = False And booShowByMonth = True Then Exit Sub
-        objRefObject.BackColor = Color.SandyBrown
+        If lblButton.Name = "lblShowEverythingButton" And booShowEverything Then Exit Sub
+        If lblButton.Name = "lblShowByYearButton" And booShowEverything = False And booShowByMonth = False Then Exit Sub
+        If lblButton.Name = "lblShowByMonthButton" And booShowEverything = False And booShowByMonth = True Then Exit Sub
+        lblButton.BackColor = Color.SandyBrown
 
     End Sub
 
@@ -645,7 +642,6 @@ Public Class frmTransactions
         Next
         lblExpendLabel.Text = "Expenditures - Containing '" & txtFilterKey.Text & "'"
         panFilter.Visible = False
-        ' The key is cleared only after it has been copied into the label.
         txtFilterKey.Text = ""
         Me.AcceptButton = Nothing
 
@@ -661,7 +657,7 @@ Public Class frmTransactions
         On Error Resume Next
     End Sub
 
-    Private Sub CommentToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuCommentsub.Click
+    Private Sub mnuCommentsub_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuCommentsub.Click
 
         ' Uses the row made current by the right-click in fxgCatTotals_MouseClick.
         ShowCommentBox(fxgCatTotals, 0, fxgCatTotals.CurrentCell.RowIndex)
@@ -775,7 +771,6 @@ Public Class frmTransactions
                 intCnt = intCnt + 1
             ElseIf lblBalanceLabel.Left > intBalanceLabelStartLeft + 140 Then
                 booSwipingLeft = False
-                ' The chosen view is stored in My.Settings, so it outlasts this form.
                 If My.Settings.booShowFreeBalance Then
                     My.Settings.booShowFreeBalance = False
                     lblBalanceLabel.Text = "Total Balance"
