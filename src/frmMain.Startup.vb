@@ -234,7 +234,7 @@ Partial Public Class frmMain
         Me.Close()
     End Sub
 
-    Private Sub ToolStripMenuItem2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BudgetToolStripMenuItem.Click
+    Private Sub BudgetToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BudgetToolStripMenuItem.Click
         frmBudget.Show()
         frmBudget.BringToFront()
         frmActiveForm = frmBudget
