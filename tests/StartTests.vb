@@ -17,6 +17,11 @@ Public Class StartTests
                  Assert.Contains("$  0.00", Forms.frmMain.toolBalance.Text)
                  Assert.Single(DataLines("InitialBalance.txt"))
                  Assert.True(Directory.Exists(Path.Combine(CommonDirectory, "HistoricalBudgets")))
+                 'the first start's update check ends here, not in the next test or the runner's unload
+                 Dim datEnd = Now.AddSeconds(20)
+                 Do Until lstDialogs.Any(Function(s) s.Contains("You have the latest version")) OrElse Now > datEnd
+                     Pump()
+                 Loop
              End Sub)
     End Sub
 End Class

@@ -63,6 +63,9 @@ Public Module TestSupport
         For Each frmOpen As Form In Application.OpenForms.Cast(Of Form).ToList()
             frmOpen.Dispose()
         Next
+        'the closed windows' fonts are finalized here, while this thread waits: libgdiplus frees them
+        'through fontconfig, which is not safe beside the next test's drawing on this thread
+        GC.Collect() : GC.WaitForPendingFinalizers()
         FileClose()
         'the notices a fresh start has none of
         booMobileSynced = False : booDepositsMade = False : booFailedDeposits = False : booBillsAutoPaid = False
